@@ -1,0 +1,4 @@
+Partial Class Frm_THD
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmWatch600R
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnB_6 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_6 As System.Windows.Forms.Button
+    Friend WithEvents BtnB_5 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_5 As System.Windows.Forms.Button
+    Friend WithEvents BtnB_4 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_4 As System.Windows.Forms.Button
+    Friend WithEvents BtnB_3 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_3 As System.Windows.Forms.Button
+    Friend WithEvents BtnB_2 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_2 As System.Windows.Forms.Button
+    Friend WithEvents BtnB_1 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_1 As System.Windows.Forms.Button
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents ButtonAuto As System.Windows.Forms.Button
+    Friend WithEvents ButtonS2Main As System.Windows.Forms.Button
+    Friend WithEvents ButtonGenStop As System.Windows.Forms.Button
+    Friend WithEvents ButtonS1Main As System.Windows.Forms.Button
+    Friend WithEvents ButtonReset As System.Windows.Forms.Button
+    Friend WithEvents ButtonGenStart As System.Windows.Forms.Button
+    Friend WithEvents ButtonManual As System.Windows.Forms.Button
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents LabelLoad As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox61 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox57 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicLed2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicLed1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox19 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox26 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox56 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox24 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox23 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox22 As System.Windows.Forms.PictureBox
+    Friend WithEvents PM1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PM2 As System.Windows.Forms.PictureBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonS1 As System.Windows.Forms.Button
+    Friend WithEvents ButtonS2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonOpen As System.Windows.Forms.Button
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+End Class
