@@ -73,7 +73,7 @@ Module Main_Work
                                         Exit Sub
                                     Case 2
                                         WriteModaddr = 0
-                                        ProgressBar.Visible = False
+                                        Common.ProgressBar.Visible = False
                                         MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                         Exit Sub
                                 End Select
@@ -196,7 +196,7 @@ Module Main_Work
                                 Exit Sub
                             Case 2, 3
                                 ComCmd.WConfig = False
-                                ProgressBar.Visible = False
+                                Common.ProgressBar.Visible = False
                                 MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 Exit Sub
                         End Select
@@ -208,7 +208,7 @@ Module Main_Work
                                 Exit Sub
                             Case 2
                                 ComCmd.WConfig = False
-                                ProgressBar.Visible = False
+                                Common.ProgressBar.Visible = False
                                 MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 Exit Sub
                         End Select
@@ -287,6 +287,7 @@ Module Main_Work
                             Case 2, 3
                                 ComCmd.WriteJZData = 0
                                 MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
+                                Exit Sub
                         End Select
                         Select Case ReadModulePassword()
                             Case 0
@@ -339,6 +340,7 @@ Module Main_Work
                             Case 2, 3
                                 ComCmd.ClrEventLog = False
                                 MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
+                                Exit Sub
                         End Select
                         Select Case ReadModulePassword()
                             Case 0
@@ -347,7 +349,7 @@ Module Main_Work
                                 Exit Sub
                             Case 2
                                 ComCmd.ClrEventLog = False
-                                ProgressBar.Visible = False
+                                Common.ProgressBar.Visible = False
                                 MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 Exit Sub
                         End Select
@@ -584,7 +586,7 @@ Module Main_Work
                                     Exit Sub
                                 Case 2
                                     ComCmd.ClrMoreEventLog = False
-                                    ProgressBar.Visible = False
+                                    Common.ProgressBar.Visible = False
                                     MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                     Exit Sub
                             End Select
@@ -619,6 +621,7 @@ Module Main_Work
         InitConfig.CopyTo(ModConfig, 0)   '共用一套默认数据
         ' A baud rate that is not in the BaudRate list falls back to 9600.
         If Array.IndexOf(BaudRate, _BaudRate) = -1 Then
+            _BaudRate = 9600
             Define.COM.BaudRate = 9600
             debugPrint("####初始化波特率9600")
         Else
@@ -977,5 +980,154 @@ notWrite:
         WriteFlag = True '12-21 新增，没有这个就是函数返回了一个没有赋值的变量，默认为false了
         Return WriteFlag
     End Function
+
+#Region "通讯口"
+    ''' <summary>
+    ''' Opens the link the port combo chose: TCP/IP (ip1..ip4, port 502), USB, or else the serial
+    ''' port ComPort with _BaudRate, _Parity and _StopBits; the other links are closed. A link that is
+    ''' already open as chosen is kept, so calling again costs nothing. A link opened anew asks the
+    ''' "read configuration?" question once more (FirstConnect). Sets ComType and Com_Err.
+    ''' </summary>
+    Function OpenCom() As Boolean
+        If TCP_IP Then
+            If Define.COM.IsOpen Then Define.COM.Close()
+            If USB_HID_600R.IsOpen Then USB_HID_600R.Close()
+            If TCPClient Is Nothing OrElse Not TCPClient.Connected Then
+                If TCPClient IsNot Nothing Then TCPClient.DisConnect()
+                TCPClient = New ModbusTCP(ip1 & "." & ip2 & "." & ip3 & "." & ip4, 502)
+                TCPClient.Connect()
+                ' Connect only starts the connection; its callback ends AsynConnecting.
+                Dim t As DateTime = Now
+                While TCPClient.AsynConnecting And (Now - t).TotalMilliseconds < TCPClient.Timeout
+                    Threading.Thread.Sleep(10)
+                End While
+                If TCPClient.Connected Then FirstConnect = False
+            End If
+            Com_Err = Not TCPClient.Connected
+            ComType = _ComType.TCP_IP
+        ElseIf USB_Com Then
+            If Define.COM.IsOpen Then Define.COM.Close()
+            If TCPClient IsNot Nothing Then TCPClient.DisConnect() : TCPClient = Nothing
+            If Not USB_HID_600R.IsOpen Then
+                USB_HID_600R.Open()
+                If USB_HID_600R.IsOpen Then FirstConnect = False
+            End If
+            Com_Err = Not USB_HID_600R.IsOpen
+            ComType = _ComType.USB
+        Else
+            If TCPClient IsNot Nothing Then TCPClient.DisConnect() : TCPClient = Nothing
+            If USB_HID_600R.IsOpen Then USB_HID_600R.Close()
+            If Define.COM.IsOpen And Define.COM.PortName <> ComPort Then Define.COM.Close()
+            If Not Define.COM.IsOpen Then
+                Try
+                    Define.COM.PortName = ComPort
+                    Define.COM.BaudRate = _BaudRate
+                    Define.COM.Parity = _Parity
+                    Define.COM.StopBits = _StopBits
+                    Define.COM.DataBits = 8
+                    Define.COM.Open()
+                    FirstConnect = False
+                Catch ex As Exception
+                    debugPrint("OpenCom打开串口失败" & ComPort & " " & ex.Message, False)
+                End Try
+            End If
+            Com_Err = Not Define.COM.IsOpen
+            ComType = _ComType.COM
+        End If
+        Return Not Com_Err
+    End Function
+
+    ''' <summary>
+    ''' Reads the module-info block (Addr_ModuleInfo, 19 registers) into Common.ModuleData and
+    ''' sets the connected model and its versions ("V1.6" for 16) and dates.
+    ''' </summary>
+    Function ReadMoudleInfo() As Boolean
+        Dim d() As UShort = NorleNix.Common.ModuleData
+        If Not ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_ModuleInfo, ModuleInfo.总数, 0) Then
+            ContrMonitorName = ""
+            Return False
+        End If
+        Array.Copy(InData, d, d.Length)
+        ContrMonitorName = getContrType(d(ModuleInfo.产品型号))
+        ContrMonitorSofVersion = "V" & d(ModuleInfo.软件版本) \ 10 & "." & d(ModuleInfo.软件版本) Mod 10
+        ContrMonitorSofVersionDate = d(ModuleInfo.软件发布年) & "-" & d(ModuleInfo.软件发布月) & "-" & d(ModuleInfo.软件发布日)
+        ContrMonitorHardVersion = "V" & d(ModuleInfo.硬件版本) \ 10 & "." & d(ModuleInfo.硬件版本) Mod 10
+        ContrMonitorHardVersionDate = d(ModuleInfo.硬件发布年) & "-" & d(ModuleInfo.硬件发布月) & "-" & d(ModuleInfo.硬件发布日)
+        Return True
+    End Function
+#End Region
+
+#Region "P系列配置"
+    ''' <summary>
+    ''' The password word (index 228, register &amp;HD4B) goes back to its default and is not written.
+    ''' </summary>
+    Sub RestoreInitPassword()
+        IFWriteContrPassword = False
+        IndataConfig(228) = InitConfig(228)
+    End Sub
+
+    ''' <summary>
+    ''' The two descriptions, ten words each at IndataConfig(240) and (250): two bytes per word,
+    ''' first byte low; a character of the controller's font table ZK.StrWord is the two bytes
+    ''' &amp;HFA00 + its position, a new one is added to ZK.StrWord (ZK.WriteNewChinese).
+    ''' </summary>
+    Sub Config_string_Conversion_A()
+        string_Conversion_A(Config_string.控制器描述1, 240)
+        string_Conversion_A(Config_string.控制器描述2, 250)
+    End Sub
+
+    Sub Config_string_Conversion_B()
+        Config_string.控制器描述1 = string_Conversion_B(240)
+        Config_string.控制器描述2 = string_Conversion_B(250)
+    End Sub
+
+    Sub string_Conversion_A(ByVal inString As String, ByVal N As Integer)
+        Dim StrWord As String = ""
+        Dim Point As Integer
+        For i = 1 To Len(inString)
+            Dim c As String = Mid(inString, i, 1)
+            If AscW(c) >= 250 Or Asc(c) < 0 Then
+                Point = InStr(ZK.StrWord, c, CompareMethod.Text)
+                If Point = 0 Then
+                    ZK.StrWord = ZK.StrWord & c
+                    Point = InStr(ZK.StrWord, c, CompareMethod.Text)
+                    ZK.WriteNewChinese = True
+                End If
+                StrWord = StrWord & Hex(64000 + Point - 1)
+            Else
+                StrWord = StrWord & Right("0" & Hex(Asc(c)), 2)
+            End If
+        Next
+        For i = Len(StrWord) / 2 + 1 To 20
+            StrWord = StrWord & "20"
+        Next
+        For i = 0 To 9
+            IndataConfig(N + i) = Val("&H" & Mid(StrWord, i * 4 + 3, 2)) * 256 + Val("&H" & Mid(StrWord, i * 4 + 1, 2))
+        Next
+    End Sub
+
+    Function string_Conversion_B(ByVal N As Integer) As String
+        Dim buf(20) As Byte
+        Dim str As String = ""
+        Dim Point As Integer
+        If ZK.StrWord = "" Then Return "***"
+        For i = 0 To 9
+            buf(i * 2) = IndataConfig(N + i) And &HFF
+            buf(i * 2 + 1) = IndataConfig(N + i) >> 8
+        Next
+        Dim k As Integer = 0
+        While k < 20
+            If buf(k) >= &HFA Then
+                Point = (buf(k) - &HFA) * 256 + buf(k + 1) + 1
+                str = str & IIf(Point <= Len(ZK.StrWord), Mid(ZK.StrWord, Point, 1), " ")
+                k += 1
+            Else
+                str = str & Chr(buf(k))
+            End If
+            k += 1
+        End While
+        Return Trim(str)
+    End Function
+#End Region
 
 End Module
