@@ -1761,4 +1761,152 @@ Partial Class frmWatch600R
         Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox13 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox14 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox15 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox16 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox28 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBoxInS1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxIn4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxIn3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxIn2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxIn1 As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelInS2 As System.Windows.Forms.Label
+    Friend WithEvents LabelInS1 As System.Windows.Forms.Label
+    Friend WithEvents LabelIn4 As System.Windows.Forms.Label
+    Friend WithEvents LabelIn3 As System.Windows.Forms.Label
+    Friend WithEvents LabelIn2 As System.Windows.Forms.Label
+    Friend WithEvents LabelIn1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBoxOutS2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxOutS1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxOut6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxOut5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxOut4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxOut3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxOut2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxOut1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents LabelOut6 As System.Windows.Forms.Label
+    Friend WithEvents LabelOut5 As System.Windows.Forms.Label
+    Friend WithEvents LabelOut4 As System.Windows.Forms.Label
+    Friend WithEvents LabelOut3 As System.Windows.Forms.Label
+    Friend WithEvents LabelOut2 As System.Windows.Forms.Label
+    Friend WithEvents LabelOut1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents lbl_Status_S1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Status_ATS As System.Windows.Forms.Label
+    Friend WithEvents lbl_Status_Gen As System.Windows.Forms.Label
+    Friend WithEvents lbl_Status_S2 As System.Windows.Forms.Label
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxInS2 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+
+
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnB_6 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_6 As System.Windows.Forms.Button
+    Friend WithEvents BtnB_5 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_5 As System.Windows.Forms.Button
+    Friend WithEvents BtnB_4 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_4 As System.Windows.Forms.Button
+    Friend WithEvents BtnB_3 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_3 As System.Windows.Forms.Button
+    Friend WithEvents BtnB_2 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_2 As System.Windows.Forms.Button
+    Friend WithEvents BtnB_1 As System.Windows.Forms.Button
+    Friend WithEvents BtnA_1 As System.Windows.Forms.Button
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents ButtonAuto As System.Windows.Forms.Button
+    Friend WithEvents ButtonS2Main As System.Windows.Forms.Button
+    Friend WithEvents ButtonGenStop As System.Windows.Forms.Button
+    Friend WithEvents ButtonS1Main As System.Windows.Forms.Button
+    Friend WithEvents ButtonReset As System.Windows.Forms.Button
+    Friend WithEvents ButtonGenStart As System.Windows.Forms.Button
+    Friend WithEvents ButtonManual As System.Windows.Forms.Button
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents LabelLoad As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox61 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox57 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicLed2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicLed1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox19 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox26 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox56 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox24 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox23 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox22 As System.Windows.Forms.PictureBox
+    Friend WithEvents PM1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PM2 As System.Windows.Forms.PictureBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonS1 As System.Windows.Forms.Button
+    Friend WithEvents ButtonS2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonOpen As System.Windows.Forms.Button
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
 End Class
