@@ -1,5 +1,5 @@
 Imports NorleNix.Common
-Imports Mod_MoreEvent600R
+Imports HAT600R_Module.Mod_MoreEvent600R
 ''' <summary>
 ''' Shows every sample of one selected event. Load fills the grid and also collects the same values
 ''' as numbers for the curve window.
@@ -166,9 +166,9 @@ Public Class Frm_Data
             End If
             Dim saveDlg As New SaveFileDialog
 
-            If Language = _Language.Chinese Then
+            If Language = _Language.简体中文 Then
                 saveDlg.Filter = "文本文件(.txt)|*.txt"
-            ElseIf Language = _Language.Chinese_Tra Then
+            ElseIf Language = _Language.繁体中文 Then
                 saveDlg.Filter = "文本文件(.txt)|*.txt"
             Else
                 saveDlg.Filter = "File(.txt)|*.txt"
@@ -267,9 +267,10 @@ Public Class Frm_Data
 
     Private Sub Linguister()
 
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
             Me.Text = "数据记录"
             GroupBox18.Text = "数据记录"
+            Column1.HeaderText = "序号"
 
             With DataGridView1
             End With
@@ -281,9 +282,10 @@ Public Class Frm_Data
             Button2.Text = "导出到文本"
             Button3.Text = "退出"
 
-        ElseIf Language = _Language.Chinese_Tra Then
+        ElseIf Language = _Language.繁体中文 Then
             Me.Text = "數據記錄"
             GroupBox18.Text = "數據記錄"
+            Column1.HeaderText = "序號"
 
             With DataGridView1
             End With
@@ -298,6 +300,7 @@ Public Class Frm_Data
         Else
             Me.Text = "Data Log"
             GroupBox18.Text = "Data Log"
+            Column1.HeaderText = "No."
 
             With DataGridView1
             End With
@@ -335,8 +338,8 @@ Public Class Frm_Data
                 ColumnVB2.Visible = True
                 ColumnVC2.Visible = False
 
-                ColumnIA.Visible = True
-                ColumnIB.Visible = True
+                ColumnIA.Visible = CBool(ColumnIA.Tag)
+                ColumnIB.Visible = CBool(ColumnIB.Tag)
                 ColumnIC.Visible = False
 
             Case 3
@@ -348,7 +351,7 @@ Public Class Frm_Data
                 ColumnVB2.Visible = False
                 ColumnVC2.Visible = False
 
-                ColumnIA.Visible = True
+                ColumnIA.Visible = CBool(ColumnIA.Tag)
                 ColumnIB.Visible = False
                 ColumnIC.Visible = False
 
@@ -360,9 +363,9 @@ Public Class Frm_Data
                 ColumnVB2.Visible = True
                 ColumnVC2.Visible = True
 
-                ColumnIA.Visible = True
-                ColumnIB.Visible = True
-                ColumnIC.Visible = True
+                ColumnIA.Visible = CBool(ColumnIA.Tag)
+                ColumnIB.Visible = CBool(ColumnIB.Tag)
+                ColumnIC.Visible = CBool(ColumnIC.Tag)
         End Select
 
     End Sub

@@ -91,7 +91,8 @@ Public Class Frm_Power_600P_2
     ''' Any language other than the two Chinese variants falls back to English.
     ''' </summary>
     Private Sub Linguister()
-        If Language = _Language.Chinese Then
+        If Language = _Language.简体中文 Then
+            Me.Text = "电力监控2"
             GroupBox2.Text = "电参量显示"
             GroupBox5.Text = "累计"
 
@@ -103,7 +104,8 @@ Public Class Frm_Power_600P_2
             Label97.Text = "累计无功电能(kvarh)"
             Label101.Text = "累计合闸次数"
 
-        ElseIf Language = _Language.TChinese Then
+        ElseIf Language = _Language.繁体中文 Then
+            Me.Text = "電力監控2"
             GroupBox2.Text = "電參量顯示"
             GroupBox5.Text = "累計 "
 
@@ -116,6 +118,7 @@ Public Class Frm_Power_600P_2
             Label101.Text = "累計合閘次數"
 
         Else
+            Me.Text = "Electricity Display 2"
             GroupBox2.Text = "Electricity quantity"
             GroupBox5.Text = "Total "
 

@@ -32,7 +32,7 @@ Public Class Frm_Sync
         End If
         ' Items must be added before ReadValue runs, or setting SelectedIndex on an empty list
         ' throws and the rest of ReadValue is skipped.
-        NorleNix.SharedFun.AddComboItem(ComboBox1, ParaSet_600R.BreakAction_C, ParaSet_600R.BreakAction_TW, ParaSet_600R.BreakAction_E)
+        Common_600R.AddComboItem(ComboBox1, ParaSet_600R.BreakAction_C, ParaSet_600R.BreakAction_TW, ParaSet_600R.BreakAction_E)
 
         Linguister()
         ReadValue()
@@ -84,8 +84,9 @@ Public Class Frm_Sync
         End Try
     End Sub
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.SimpleChinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             '简体中文
+            Me.Text = "同步"
             GroupBox2.Text = "同步设置"
             Label3.Text = "同步失败报警动作"
             CheckBox1.Text = "同步并联切换使能"
@@ -98,8 +99,9 @@ Public Class Frm_Sync
             EditConfig_3.CName = "同步相位差"
             EditConfig_4.CName = "同步失败延时"
             EditConfig_5.CName = "同步合分闸检测时间"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TraditionalChinese Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             '繁体中文
+            Me.Text = "同步"
             GroupBox2.Text = "同步設置"
             Label3.Text = "同步失敗報警動作"
             CheckBox1.Text = "同步並聯切換使能"
@@ -114,6 +116,7 @@ Public Class Frm_Sync
             EditConfig_5.CName = "同步合分閘檢測時間"
         Else
             '英文
+            Me.Text = "Sync"
             GroupBox2.Text = "Sync Settings"
             Label3.Text = "Fail to Sync Action"
             CheckBox1.Text = "Sync Parallel Enabled"
@@ -129,7 +132,7 @@ Public Class Frm_Sync
         End If
     End Sub
 
-    Private Sub EditConfig_5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditConfig_5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_5.Load
 
     End Sub
 

@@ -22,4 +22,38 @@ Partial Public Class Frm_THD
         ' window is drawn. It is applied only here, not on each timer tick.
         Linguister()
     End Sub
+
+    ''' <summary>
+    ''' 谐波比率与谐波畸变率: channel c (UA1, UB1, UC1, UA2, UB2, UC2, IA, IB, IC) shows its THD in
+    ''' precentX0 (RealTimeData(230 + c)) and its ratios 1 to 10 (harmonics 3, 5, ... 21) in precentX1 to
+    ''' precentX10 (RealTimeData(140 + 10c + h - 1)), in tenths of a percent.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Dim 通道() As String = {"precentA", "precentB", "precentC", "precent2A", "precent2B", "precent2C", "precent3A", "precent3B", "precent3C"}
+        Dim 离线 As Boolean = ComData_Err Or Com_Err Or ContrConfigName <> ContrMonitorName
+        For c As Integer = 0 To 8
+            For h As Integer = 0 To 10
+                Dim lbl As Control = Panel1.Controls.Find(通道(c) & h, True)(0)
+                If 离线 Then
+                    lbl.Text = "---"
+                ElseIf h = 0 Then
+                    lbl.Text = Format(RealTimeData(230 + c) / 10, "0.0")
+                Else
+                    lbl.Text = Format(RealTimeData(140 + 10 * c + h - 1) / 10, "0.0")
+                End If
+            Next
+        Next
+    End Sub
+
+    Private Sub Linguister()
+        Select Case Language
+            Case _Language.简体中文
+                Me.Text = "谐波分析"
+            Case _Language.繁体中文
+                Me.Text = "諧波分析"
+            Case Else
+                Me.Text = "Harmonics Analysis"
+        End Select
+        GroupBox2.Text = Me.Text
+    End Sub
 End Class

@@ -203,22 +203,22 @@ Partial Public Class frmWatch600R
                 End If
             End If
 
-            If NorleNix.SharedFun.BitByteN(RealTimeByteData(1), 0) Then
+            If BitState(RealTimeByteData(1), 0) Then
                 PicLed1.Image = My.Resources.c2
             Else
                 PicLed1.Image = My.Resources.c1
             End If
-            If NorleNix.SharedFun.BitByteN(RealTimeByteData(7), 4) Then
+            If BitState(RealTimeByteData(7), 4) Then
                 PM1.Image = My.Resources.开关_竖上左合
             Else
                 PM1.Image = My.Resources.开关_竖上左开
             End If
-            If NorleNix.SharedFun.BitByteN(RealTimeByteData(2), 0) Then
+            If BitState(RealTimeByteData(2), 0) Then
                 PicLed2.Image = My.Resources.c2
             Else
                 PicLed2.Image = My.Resources.c1
             End If
-            If NorleNix.SharedFun.BitByteN(RealTimeByteData(7), 5) Then
+            If BitState(RealTimeByteData(7), 5) Then
                 PM2.Image = My.Resources.开关_竖上右合
             Else
                 PM2.Image = My.Resources.开关_竖上右开
@@ -231,19 +231,19 @@ Partial Public Class frmWatch600R
             Label87.Text = GetStr(UseStr.主用)
             ' Bits 8 to 11 of RealTimeByteData(0) are tested, so each element of that array must
             ' carry at least a 16-bit word, not a single byte.
-            If NorleNix.SharedFun.BitByteN(RealTimeByteData(0), 10) Then
+            If BitState(RealTimeByteData(0), 10) Then
                 Label87.Text = GetStr(UseStr.主用)
             Else
                 Label87.Text = GetStr(UseStr.备用)
             End If
-            If NorleNix.SharedFun.BitByteN(RealTimeByteData(0), 11) Then
+            If BitState(RealTimeByteData(0), 11) Then
                 Label88.Text = GetStr(UseStr.主用)
             Else
                 Label88.Text = GetStr(UseStr.备用)
             End If
             ' Bit 8 lights exactly one of the two indicators. The other always shows the grey
             ' image.
-            If NorleNix.SharedFun.BitByteN(RealTimeByteData(0), 8) Then
+            If BitState(RealTimeByteData(0), 8) Then
                 PictureBox57.Image = My.Resources.Gray_ULight
                 PictureBox61.Image = My.Resources.LED亮
             Else
@@ -258,7 +258,7 @@ Partial Public Class frmWatch600R
             If RealTimeData(89) = 0 Then
                 lbl_Status_S1.Text = GetDisplayStr(Status_S1_C, Status_S1_TW, Status_S1_E, RealTimeData(88))
             Else
-                If NorleNix.SharedFun.BitByteN(RealTimeData(89), 15) Then
+                If BitState(RealTimeData(89), 15) Then
                     lbl_Status_S1.Text = GetDisplayStr(Status_S1_C, Status_S1_TW, Status_S1_E, RealTimeData(88)) & "    " & NorleNix.SharedFun.DisplayTime_min(RealTimeData(89) And 32767)
                 Else
                     lbl_Status_S1.Text = GetDisplayStr(Status_S1_C, Status_S1_TW, Status_S1_E, RealTimeData(88)) & "    " & NorleNix.SharedFun.DisplayTime_sec(RealTimeData(89))
@@ -267,7 +267,7 @@ Partial Public Class frmWatch600R
             If RealTimeData(91) = 0 Then
                 lbl_Status_S2.Text = GetDisplayStr(Status_S2_C, Status_S2_TW, Status_S2_E, RealTimeData(90))
             Else
-                If NorleNix.SharedFun.BitByteN(RealTimeData(91), 15) Then
+                If BitState(RealTimeData(91), 15) Then
                     lbl_Status_S2.Text = GetDisplayStr(Status_S2_C, Status_S2_TW, Status_S2_E, RealTimeData(90)) & "    " & NorleNix.SharedFun.DisplayTime_min(RealTimeData(91) And 32767)
                 Else
                     lbl_Status_S2.Text = GetDisplayStr(Status_S2_C, Status_S2_TW, Status_S2_E, RealTimeData(90)) & "    " & NorleNix.SharedFun.DisplayTime_sec(RealTimeData(91))
@@ -276,7 +276,7 @@ Partial Public Class frmWatch600R
             If RealTimeData(93) = 0 Then
                 lbl_Status_Gen.Text = GetDisplayStr(Status_Gen_C, Status_Gen_TW, Status_Gen_E, RealTimeData(92))
             Else
-                If NorleNix.SharedFun.BitByteN(RealTimeData(93), 15) Then
+                If BitState(RealTimeData(93), 15) Then
                     lbl_Status_Gen.Text = GetDisplayStr(Status_Gen_C, Status_Gen_TW, Status_Gen_E, RealTimeData(92)) & "    " & NorleNix.SharedFun.DisplayTime_min(RealTimeData(93) And 32767)
                 Else
                     lbl_Status_Gen.Text = GetDisplayStr(Status_Gen_C, Status_Gen_TW, Status_Gen_E, RealTimeData(92)) & "    " & NorleNix.SharedFun.DisplayTime_sec(RealTimeData(93))
@@ -547,7 +547,8 @@ Partial Public Class frmWatch600R
         ButtonS2Main.Text = GetStr(UseStr.S2主用)
 
         ' Any language value other than the two Chinese ones falls through to the English branch.
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
+            Me.Text = "实时监控"
             LabelLoad.Text = "负载"
             Label88.Text = "备用"
             Label87.Text = "主用"
@@ -600,7 +601,8 @@ Partial Public Class frmWatch600R
             Label57.Text = GetStr(UseStr.警告报警)
             Label10.Text = GetStr(UseStr.故障报警)
 
-        ElseIf Common.Language = Common._Language.TraditionalChinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
+            Me.Text = "實時監控"
             LabelLoad.Text = "負載"
             Label88.Text = "備用"
             Label87.Text = "主用"
@@ -657,6 +659,7 @@ Partial Public Class frmWatch600R
             ' place.
             Label17.Text = "S1"
             Label19.Text = "S2"
+            Me.Text = "Monitoring"
             LabelLoad.Text = "Load"
             Label88.Text = "Slave"
             Label87.Text = "Master"
@@ -708,6 +711,9 @@ Partial Public Class frmWatch600R
             Label10.Text = GetStr(UseStr.故障报警)
 
         End If
+        For Each btn As Button In New Button() {BtnA_1, BtnA_2, BtnA_3, BtnA_4, BtnA_5, BtnA_6, BtnB_1, BtnB_2, BtnB_3, BtnB_4, BtnB_5, BtnB_6}
+            btn.Text = GetDisplayStr(New String() {"输出", "不输出"}, New String() {"輸出", "不輸出"}, New String() {"On", "Off"}, IIf(btn.Name.StartsWith("BtnA"), 0, 1))
+        Next
        
     End Sub
 
@@ -717,9 +723,9 @@ Partial Public Class frmWatch600R
     ''' IndexOutOfRangeException.
     ''' </summary>
     Private Function GetStr(ByVal _UseStr As UseStr) As String
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Return UseStr_C(_UseStr)
-        ElseIf Common.Language = Common._Language.TraditionalChinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Return UseStr_TW(_UseStr)
         Else
             Return UseStr_E(_UseStr)

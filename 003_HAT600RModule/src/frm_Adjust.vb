@@ -102,7 +102,7 @@ Partial Public Class frm_Adjust
     Private Sub Linguister()
         ' Each branch must set the same controls. The Else branch covers every language value
         ' other than the two Chinese ones, so English is the fallback.
-        If Language = _Language._Chinese Then
+        If Language = _Language.简体中文 Then
             Me.GroupBox1.Text = "数据校准"
             Me.GroupBox2.Text = "S1"
             Me.Button1.Text = "设置"
@@ -146,7 +146,7 @@ Partial Public Class frm_Adjust
             Me.ButtonMR5.Text = "恢复默认"
             Me.GroupBox6.Text = "控制器型号"
             Me.Button27.Text = "设置"
-        ElseIf Language = _Language._TraditionalChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Me.GroupBox1.Text = "數據校準"
             Me.GroupBox2.Text = "S1"
             Me.Button1.Text = "設置"
@@ -249,7 +249,7 @@ Partial Public Class frm_Adjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Dim nAddr As Integer
         ' Every handler here goes on only while WriteJZData is zero, so JZDataBuf is never
         ' refilled while an address is still set. The buffer is always sized and filled first, and
@@ -299,7 +299,7 @@ Partial Public Class frm_Adjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -317,7 +317,7 @@ Partial Public Class frm_Adjust
         ' live reading RealTimeData(40). For example, entering 50 with a reading of 500 and a
         ' stored factor of 1000 gives 50 × 10 × 1000 ÷ 500 = 1000, which leaves the factor
         ' unchanged. With a reading of 520 the same entry gives about 961.
-        JZDataBuf(0) = (CDec(NumericUpDown13.Value) * 10 * CDec(JZCSData(13))) / CDec(RealTimeData(40))
+        JZDataBuf(0) = Math.Min((CDec(NumericUpDown13.Value) * 10 * CDec(JZCSData(13))) / CDec(RealTimeData(40)), 65535D)
 
         ' Only factors from 700 to 1300 are written, a band of ±30 % around the default 1000 that
         ' the restore buttons send. Outside it nothing is sent, a message box is shown, and the
@@ -337,7 +337,7 @@ Partial Public Class frm_Adjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -348,7 +348,7 @@ Partial Public Class frm_Adjust
 
         ReDim JZDataBuf(0)
 
-        JZDataBuf(0) = (CDec(NumericUpDown18.Value) * 10 * CDec(JZCSData(14))) / CDec(RealTimeData(41))
+        JZDataBuf(0) = Math.Min((CDec(NumericUpDown18.Value) * 10 * CDec(JZCSData(14))) / CDec(RealTimeData(41)), 65535D)
 
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 14 + Addr_Adjust_9000
@@ -363,7 +363,7 @@ Partial Public Class frm_Adjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -374,7 +374,7 @@ Partial Public Class frm_Adjust
 
         ReDim JZDataBuf(0)
 
-        JZDataBuf(0) = (CDec(NumericUpDown17.Value) * 10 * CDec(JZCSData(15))) / CDec(RealTimeData(42))
+        JZDataBuf(0) = Math.Min((CDec(NumericUpDown17.Value) * 10 * CDec(JZCSData(15))) / CDec(RealTimeData(42)), 65535D)
 
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 15 + Addr_Adjust_9000
@@ -384,12 +384,12 @@ Partial Public Class frm_Adjust
         End If
     End Sub
     ''' <summary>
-    ''' Load IN设置
+    ''' Load 负载电压设置
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -402,7 +402,7 @@ Partial Public Class frm_Adjust
 
         ' Unlike I1 to I3, this factor has no × 10, so NumericUpDown19 is taken at the reading's
         ' own scale. Entering 220 with a factor of 1000 and a reading of 220 gives 1000.
-        JZDataBuf(0) = (CDec(NumericUpDown19.Value) * CDec(JZCSData(30))) / CDec(RealTimeData(79))
+        JZDataBuf(0) = Math.Min((CDec(NumericUpDown19.Value) * CDec(JZCSData(30))) / CDec(RealTimeData(79)), 65535D)
 
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 30 + Addr_Adjust_9000
@@ -417,7 +417,7 @@ Partial Public Class frm_Adjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         Dim nAddr As Integer
         If ComCmd.WriteJZData <> 0 Then
 
@@ -427,8 +427,8 @@ Partial Public Class frm_Adjust
         If JZCSFlag = False Then
             Exit Sub
         End If
-        ' This restores only I1 to I3 at addresses 13 to 15. IN at address 30 is restored by
-        ' Button7.
+        ' This restores only I1 to I3 at addresses 13 to 15. The load voltage at address 30 is
+        ' restored by ButtonMR5.
         ReDim JZDataBuf(2)
 
         JZDataBuf(0) = 1000    'Load I1
@@ -448,7 +448,7 @@ Partial Public Class frm_Adjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         Dim nAddr As Integer
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -469,7 +469,7 @@ Partial Public Class frm_Adjust
             ' channel's error marker untouched.
             JZDataBuf(0) = &HFFFF
         Else
-            JZDataBuf(0) = (CDec(NumericUpDown13.Value) * 10 * CDec(JZCSData(13))) / CDec(RealTimeData(40))
+            JZDataBuf(0) = Math.Min((CDec(NumericUpDown13.Value) * 10 * CDec(JZCSData(13))) / CDec(RealTimeData(40)), 65535D)
             If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown13, "")
             Else
@@ -486,7 +486,7 @@ Partial Public Class frm_Adjust
         If RealTimeData(41) = 0 Then
             JZDataBuf(1) = &HFFFF
         Else
-            JZDataBuf(1) = (CDec(NumericUpDown18.Value) * 10 * CDec(JZCSData(14))) / CDec(RealTimeData(41))
+            JZDataBuf(1) = Math.Min((CDec(NumericUpDown18.Value) * 10 * CDec(JZCSData(14))) / CDec(RealTimeData(41)), 65535D)
             If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown18, "")
             Else
@@ -500,7 +500,7 @@ Partial Public Class frm_Adjust
         If RealTimeData(42) = 0 Then
             JZDataBuf(2) = &HFFFF
         Else
-            JZDataBuf(2) = (CDec(NumericUpDown17.Value) * 10 * CDec(JZCSData(15))) / CDec(RealTimeData(42))
+            JZDataBuf(2) = Math.Min((CDec(NumericUpDown17.Value) * 10 * CDec(JZCSData(15))) / CDec(RealTimeData(42)), 65535D)
             If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown17, "")
             Else
@@ -526,7 +526,7 @@ Partial Public Class frm_Adjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -540,7 +540,7 @@ Partial Public Class frm_Adjust
         ' The battery factor uses the reading RealTimeData(80) and the present factor
         ' JZCSData(17). Entering 27.6 with a reading of 276 and a factor of 1000 gives 27.6 × 10 ×
         ' 1000 ÷ 276 = 1000.
-        JZDataBuf(0) = (CDec(NumericUpDown14.Value) * 10 * CDec(JZCSData(17))) / CDec(RealTimeData(80))
+        JZDataBuf(0) = Math.Min((CDec(NumericUpDown14.Value) * 10 * CDec(JZCSData(17))) / CDec(RealTimeData(80)), 65535D)
 
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 17 + Addr_Adjust_9000
@@ -555,7 +555,7 @@ Partial Public Class frm_Adjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -571,7 +571,7 @@ Partial Public Class frm_Adjust
         ComCmd.WriteJZData = 17 + Addr_Adjust_9000
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMR5.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -592,7 +592,7 @@ Partial Public Class frm_Adjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -604,7 +604,7 @@ Partial Public Class frm_Adjust
 
         ' This uses the same calculation, range and address as Button30, but it does not clear the
         ' error marker on NumericUpDown14.
-        JZDataBuf(0) = (CDec(NumericUpDown14.Value) * 10 * CDec(JZCSData(17))) / CDec(RealTimeData(80))
+        JZDataBuf(0) = Math.Min((CDec(NumericUpDown14.Value) * 10 * CDec(JZCSData(17))) / CDec(RealTimeData(80)), 65535D)
 
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 17 + Addr_Adjust_9000
@@ -615,7 +615,7 @@ Partial Public Class frm_Adjust
 #End Region
 
 #Region "硬件信息"
-    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
         ' Hardware-information writes check neither JZCSFlag nor any live reading. They only
         ' require that no write is pending.
         If ComCmd.WriteJZData <> 0 Then
@@ -643,7 +643,7 @@ Partial Public Class frm_Adjust
         ComCmd.WriteJZData = 16 + Addr_ModuleInfo
     End Sub
 
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -656,7 +656,7 @@ Partial Public Class frm_Adjust
         ComCmd.WriteJZData = 10 + Addr_ModuleInfo
     End Sub
 
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -774,7 +774,7 @@ Partial Public Class frm_Adjust
         Version_No = 1.0
     End Sub
 
-    Private Sub Button50_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button50_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button50.Click
         ' This only resets the on-screen values to the InitXSValue defaults; nothing is written to
         ' the controller.
         InitXSValue()
@@ -782,12 +782,27 @@ Partial Public Class frm_Adjust
     End Sub
 
     Private Sub ResizedFlowLayoutPanel()
-        ' The current group is shown only for HAT600RS, and every other model hides it.
-        If ContrMonitorName = "HAT600RS" Then
+        ' The current group is shown only for the current-measuring models, as in Frm_Data.
+        If ContrMonitorName = "HAT600RS" Or ContrMonitorName = "HAT600RBI" Or ContrMonitorName = "HAT600RI" Then
             GroupBox4.Visible = True
         Else
             GroupBox4.Visible = False
         End If
+    End Sub
+
+    Private Sub frm_Adjust_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Linguister()
+        If Mains_U12 = 0 Then InitXSValue()
+        LoadXSValue()
+        ' The factors are read (JZCSData, JZCSFlag) and the live values refreshed while the page is open.
+        ComCmd.ReadJZData = True
+        ComCmd.RMonitorConfig = True
+    End Sub
+
+    Private Sub frm_Adjust_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        SaveXSValue()
+        ComCmd.ReadJZData = False
+        ComCmd.RMonitorConfig = False
     End Sub
 
     Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
