@@ -13,4 +13,19 @@ Public Class UserControlTests
         Assert.True(raised > 0)
     End Sub
 
+    <Fact>
+    Public Sub EditConfig_ShowsRawOverScaleAndGivesBackRaw()
+        Dim ec As New UserControl.EditConfig_   ' set as Frm_Sync's designer sets EditConfig_2
+        ec.CNTScale = 100 : ec.CNumIncrement = 0.01 : ec.CNumMax = 0.5 : ec.CNumMin = 0 : ec.CNumPoint = 2
+        ec.CTrackMax = 50 : ec.CTrackMin = 0 : ec.CValue = 50
+        Dim num = CType(ec.Controls("NumericUpDown1"), NumericUpDown)
+        Assert.Equal(0.5D, num.Value)
+        Assert.Equal(2, num.DecimalPlaces)
+        num.Value = 0.07D                        ' the user sets 0.07 Hz
+        Assert.Equal(7L, ec.CValue)
+        Assert.Equal(7, CType(ec.Controls("TrackBar1"), TrackBar).Value)
+        ec.CValue = 9999                         ' out of range: clamped, no throw
+        Assert.Equal(50L, ec.CValue)
+    End Sub
+
 End Class
