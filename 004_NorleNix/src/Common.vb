@@ -400,20 +400,21 @@ Public Class Common
         清除历史记录失败
         操作失败下位机不允许远程控制
         字库超限部分字符未写入
+        文件打开失败
     End Enum
 
     Public Shared info_Text_C() As String = {"提示", "警告", "保存", "新建配置将清除当前配置，是否继续？", "未连接", "已连接", "严重故障", "一般告警",
         "通讯已连接，是否读取配置？", "请选择正确的控制器型号", "确认将配置写入模块？非专业人员请勿操作！", "文件保存成功", "文件保存失败",
         "写入数据失败", "写入失败，下位机不允许远程配置", "密码错误", "读取配置完成", "模块配置写入完成", "读历史记录成功", "读历史记录失败",
-        "清除历史记录成功", "清除历史记录失败", "操作失败，下位机不允许远程控制", "字库超限，部分字符未写入"}
+        "清除历史记录成功", "清除历史记录失败", "操作失败，下位机不允许远程控制", "字库超限，部分字符未写入", "文件打开失败"}
     Public Shared info_Text_TW() As String = {"提示", "警告", "保存", "新建配置將清除當前配置，是否繼續？", "未連接", "已連接", "嚴重故障", "一般告警",
         "通訊已連接，是否讀取配置？", "請選擇正確的控制器型號", "確認將配置寫入模組？非專業人員請勿操作！", "文件保存成功", "文件保存失敗",
         "寫入數據失敗", "寫入失敗，下位機不允許遠程配置", "密碼錯誤", "讀取配置完成", "模組配置寫入完成", "讀歷史記錄成功", "讀歷史記錄失敗",
-        "清除歷史記錄成功", "清除歷史記錄失敗", "操作失敗，下位機不允許遠程控制", "字庫超限，部分字元未寫入"}
+        "清除歷史記錄成功", "清除歷史記錄失敗", "操作失敗，下位機不允許遠程控制", "字庫超限，部分字元未寫入", "文件打開失敗"}
     Public Shared info_Text_E() As String = {"Info", "Warning", "Save", "A new configuration replaces the current one. Continue?", "Not connected", "Connected", "Serious fault", "Warning alarm",
         "Connected. Read the configuration?", "Please select the correct controller model", "Write the configuration to the module? Non-specialists must not do this!", "File saved", "File save failed",
         "Write data failed", "Write failed: remote configuration is not allowed by the controller", "Wrong password", "Configuration read", "Module configuration written", "History read", "History read failed",
-        "History cleared", "Clearing history failed", "Operation failed: remote control is not allowed by the controller", "Font area full; some characters were not written"}
+        "History cleared", "Clearing history failed", "Operation failed: remote control is not allowed by the controller", "Font area full; some characters were not written", "File open failed"}
 
     ''Modbus功能码
     Public Enum MODBUS_CMD As Byte
