@@ -1566,20 +1566,18 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Writes the P configuration to a *.hgm file: the model on the first line, then one
-    ''' "index=value" line per IndataConfig word and the two descriptions.
+    ''' Writes the P configuration to a *.hgm file in the R family's form: "Model=" the model,
+    ''' "IndataConfig=" the words separated by commas, and the two descriptions.
     ''' </summary>
     Public Function SaveFile(ByVal FileName As String) As Boolean
         If FileName = "" Then Return False
         Try
             Dim lines As New List(Of String)
-            lines.Add(ContrConfigName)
-            For i = 0 To IndataConfig.Length - 1
-                lines.Add(i & "=" & IndataConfig(i))
-            Next
-            lines.Add("描述1=" & Config_string.控制器描述1)
-            lines.Add("描述2=" & Config_string.控制器描述2)
-            File.WriteAllLines(FileName, lines)
+            lines.Add("Model=" & ContrConfigName)
+            lines.Add("IndataConfig=" & String.Join(",", IndataConfig))
+            lines.Add("控制器描述1=" & Config_string.控制器描述1)
+            lines.Add("控制器描述2=" & Config_string.控制器描述2)
+            File.WriteAllLines(FileName, lines, System.Text.Encoding.UTF8)
             Return True
         Catch ex As Exception
             Return False
@@ -1587,23 +1585,23 @@ Partial Public Class FrmMain
     End Function
 
     ''' <summary>
-    ''' Reads a file SaveFile wrote back into IndataConfig and Config_string.
+    ''' Reads a file SaveFile wrote for the configured model back into IndataConfig and
+    ''' Config_string. Another model or a damaged file gives False.
     ''' </summary>
     Public Function LoadFile(ByVal FileName As String) As Boolean
         Try
-            For Each line As String In File.ReadAllLines(FileName)
-                Dim k As Integer = line.IndexOf("=")
-                If k < 1 Then Continue For
-                Dim key As String = line.Substring(0, k)
-                Dim v As String = line.Substring(k + 1)
-                If key = "描述1" Then
-                    Config_string.控制器描述1 = v
-                ElseIf key = "描述2" Then
-                    Config_string.控制器描述2 = v
-                Else
-                    IndataConfig(CInt(key)) = CUShort(v)
-                End If
+            Dim d As New Dictionary(Of String, String)
+            For Each l As String In File.ReadAllLines(FileName, System.Text.Encoding.UTF8)
+                If l.IndexOf("=") > 0 Then d(l.Substring(0, l.IndexOf("="))) = l.Substring(l.IndexOf("=") + 1)
             Next
+            If d("Model") <> ContrConfigName Then Return False
+            Dim v() As String = d("IndataConfig").Split(",")
+            If v.Length <> IndataConfig.Length Then Return False
+            For i = 0 To v.Length - 1
+                IndataConfig(i) = UShort.Parse(v(i))
+            Next
+            Config_string.控制器描述1 = d("控制器描述1")
+            Config_string.控制器描述2 = d("控制器描述2")
             Return True
         Catch ex As Exception
             Return False
@@ -1621,7 +1619,7 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The file's first line names its model, which is set up as New does; the model's
+    ''' The file's first line "Model=" names its model, which is set up as New does; the model's
     ''' controller (FrmMain for the P family) then loads the file, and its path is shown as Save As
     ''' shows it.
     ''' </summary>
@@ -1629,7 +1627,7 @@ Partial Public Class FrmMain
         Dim b As Boolean = False
         Dim name As String = ""
         Try
-            name = File.ReadAllLines(path)(0).Trim
+            name = File.ReadAllLines(path, System.Text.Encoding.UTF8)(0).Replace("Model=", "").Trim
         Catch ex As Exception
         End Try
         Select Case name
