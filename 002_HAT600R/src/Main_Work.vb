@@ -983,7 +983,7 @@ notWrite:
 
 #Region "通讯口"
     ''' <summary>
-    ''' Opens the link the port combo chose: TCP/IP (ip1..ip4, port 502), USB, or else the serial
+    ''' Opens the link the port combo chose: TCP/IP (ip1..ip4, port TCPPort), USB, or else the serial
     ''' port ComPort with _BaudRate, _Parity and _StopBits; the other links are closed. A link that is
     ''' already open as chosen is kept, so calling again costs nothing. A link opened anew asks the
     ''' "read configuration?" question once more (FirstConnect). Sets ComType and Com_Err.
@@ -994,7 +994,7 @@ notWrite:
             If USB_HID_600R.IsOpen Then USB_HID_600R.Close()
             If TCPClient Is Nothing OrElse Not TCPClient.Connected Then
                 If TCPClient IsNot Nothing Then TCPClient.DisConnect()
-                TCPClient = New ModbusTCP(ip1 & "." & ip2 & "." & ip3 & "." & ip4, 502)
+                TCPClient = New ModbusTCP(ip1 & "." & ip2 & "." & ip3 & "." & ip4, TCPPort)
                 TCPClient.Connect()
                 ' Connect only starts the connection; its callback ends AsynConnecting.
                 Dim t As DateTime = Now
