@@ -127,7 +127,7 @@ Partial Class frm_Adjust
         Me.GroupBox1.Controls.Add(Me.Button50)
         Me.GroupBox1.Location = New System.Drawing.Point(12, 12)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(770, 590)
+        Me.GroupBox1.Size = New System.Drawing.Size(770, 515)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
@@ -702,7 +702,7 @@ Partial Class frm_Adjust
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(794, 614)
+        Me.ClientSize = New System.Drawing.Size(794, 540)
         Me.Controls.Add(Me.GroupBox1)
         Me.Name = "frm_Adjust"
         Me.Text = "数据校准"
