@@ -6,7 +6,7 @@ Imports NorleNix.DllExportCore
 Imports NorleNix.Plat_PC_HMI
 Imports NorleNix.Module1
 Imports System.Math
-Module Common_600R
+Public Module Common_600R
     Public Enum ReadPWResult
         通讯失败
         密码正确
@@ -772,6 +772,9 @@ Err:
             Return False
         End If
 
+        Tmr_Rxd_Flag = False
+        Tmr_Rxd.Interval = 100
+        Tmr_Rxd.Enabled = True
         While Tmr_Rxd_Flag = False
             Application.DoEvents()
         End While
@@ -845,16 +848,16 @@ Err:
         ' The dialog is shown only for Operators or Maintainer; other permissions go on without
         ' it.
         If OperatePower = Permission.Operators Or OperatePower = Permission.Maintainer Then
-            inPw.TopMost = True
-            inPw.ShowDialog(Frm_MDI)
+            Common.inPw.TopMost = True
+            Common.inPw.ShowDialog(Frm_MDI)
         End If
     End Sub
     Sub ShowPassWordInPutClearHistory()
 
         ' Only Operators see the dialog here.
         If OperatePower = Permission.Operators Then
-            inPw.TopMost = True
-            inPw.ShowDialog(Frm_MDI)
+            Common.inPw.TopMost = True
+            Common.inPw.ShowDialog(Frm_MDI)
         End If
     End Sub
 
@@ -862,8 +865,8 @@ Err:
     Sub ShowPassWordInPutWConfig()
         ' Only Operators or Engineer see the dialog here.
         If OperatePower = Permission.Operators Or OperatePower = Permission.Engineer Then
-            inPw.TopMost = True
-            inPw.ShowDialog(Frm_MDI)
+            Common.inPw.TopMost = True
+            Common.inPw.ShowDialog(Frm_MDI)
         End If
     End Sub
 
@@ -900,6 +903,7 @@ Err:
         If ReadWriteData(ModAddr, &H3, Addr_Config_3400 + Addr_Config_3400_OF.ContrPassword, 1) = False Then Return ReadPWResult.通讯失败
         ContrPassword = InData(0)
         If ContrPassword <> SoftPassword Then
+            InPW.DevicePassword = ContrPassword
             Dim inp As New InPW
             If inp.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Return ReadPWResult.密码正确

@@ -1,4 +1,4 @@
-Module Define_600R
+﻿Public Module Define_600R
     ''' <summary>
     ''' Declared without a size, so it is Nothing until it is assigned or ReDim'd, and indexing it
     ''' before then throws.
@@ -98,6 +98,9 @@ Module Define_600R
         Public 转速 As String
         Public 电池电压 As String
         Public 有功功率 As String
+        ' The fields of the R-family record that Mod_Event600R.ReadEventlogF decodes.
+        Public VA1, VB1, VC1, VA2, VB2, VC2, IA, IB, IC As String
+        Public Frequency1, Frequency2, PF, kW, VoltStatus1, VoltStatus2 As String
     End Structure
     ''' <summary>
     ''' This is Nothing until it is ReDim'd.

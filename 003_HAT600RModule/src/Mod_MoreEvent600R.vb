@@ -117,7 +117,7 @@ Module Mod_MoreEvent600R
 
             For i = 0 To EndIndex - 1
                 If Not ReadWriteData(ModAddr, 3, MoreEventAddr + 2 + ItemSize * i, 4, 0) Then Return False
-                WorkMain_600R.SetProgressBarValue(40 + 10 * (i + 1))
+                WorkMain_600R.SetProgressBarValue(40 + 50 * (i + 1) \ EndIndex)
 
                 tEvent = InData(0)
 

@@ -4,7 +4,7 @@ Imports System.Text
 Imports System.Windows.Forms
 Imports NorleNix.Common
 
-Module Mod_RWWord600R
+Public Module Mod_RWWord600R
     Public Structure ZK
         Public Shared MenuString As String
         Public Shared StrWord As String

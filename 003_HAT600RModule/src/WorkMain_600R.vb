@@ -107,8 +107,8 @@ Module WorkMain_600R
                         ' ModAddr; TestConnect is True only for this one exchange.
                         If Not ReadWriteData(0, 6, Addr_Config_3400 + 1, CUShort(WriteModaddr), 0, -1, 100) Then
                             WorkNum = 0
-                            WriteModaddr = 0
                         End If
+                        WriteModaddr = 0
                         TestConnect = False
                     End If
                     ' Jumps to WorkNum_读取字库 - 1 so the increment on the next call lands on the
@@ -124,7 +124,7 @@ Module WorkMain_600R
                     ' outer Catch only logs.
                     ii = Integer.Parse(ContrMonitorSofVersion.Replace("V", "").Replace(".", ""))
                     If ii >= 16 And NewReadWriteFont.CommonStr <> "" Then
-                        NewReadWriteFont.ModAddr = ModAddr
+                        NewReadWriteFont.ModAddr = NorleNix.Common.ModAddr
                         Call NewReadWriteFont.monitorCheck()
                     End If
                     If ComCmd.OnCommunicationSet Then   '通讯设置
@@ -143,14 +143,14 @@ Module WorkMain_600R
                     ubYxNum = 2  '公共故障报警
                     ' In the first status register, bit 2 gives the common fault alarm and bit 1
                     ' gives the common warning alarm.
-                    If BitByteN(ubYxVal, ubYxNum) Then
+                    If BitState(ubYxVal, ubYxNum) Then
                         公共故障报警 = True
                     Else
                         公共故障报警 = False
                     End If
                     ubYxVal = RealTimeByteData(0)
                     ubYxNum = 1  '公共警告报警
-                    If BitByteN(ubYxVal, ubYxNum) Then
+                    If BitState(ubYxVal, ubYxNum) Then
                         公共警告报警 = True
                     Else
                         公共警告报警 = False
@@ -297,7 +297,7 @@ Module WorkMain_600R
                                 ' When more new font entries are queued than the device can take,
                                 ' the font table is cleared first and WConfig stays True, so the
                                 ' write is retried on a later pass.
-                                If Len(NewReadWriteFont.AddFontUum) > NewReadWriteFont.AddFontUumMax Then
+                                If Len(NewReadWriteFont.AddFontStr) > NewReadWriteFont.AddFontUumMax Then
                                     If Not NewReadWriteFont.ClearZK() Then
                                         WorkNum = 0
                                         ComCmd.WConfig = False
@@ -655,7 +655,7 @@ Module WorkMain_600R
                             End If
                         Next
                     Else
-                        NewReadWriteFont.ModAddr = ModAddr
+                        NewReadWriteFont.ModAddr = NorleNix.Common.ModAddr
                         If Not NewReadWriteFont.ReadUnicode() Then
                             WorkNum = 0
                             Exit Sub
