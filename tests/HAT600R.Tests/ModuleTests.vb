@@ -1,0 +1,241 @@
+Imports System.IO
+Imports NorleNix
+Imports HAT600R_Module
+
+''' <summary>
+''' 003's link layer, configuration blocks, logs and the HAT600R controller class, against the device stand-in
+''' (image R) over the USB stand-in. Message boxes the code shows are closed; InPW is given 密码.
+''' </summary>
+Public Class ModuleTests
+    Private Shared 密码 As String = ""
+
+    ' Links the shared state of 004/003 to the stand-in, as FrmMain_Load and OpenCom do, and builds R defaults.
+    Private Shared Function 连接(dev As DeviceStandIn, Optional model As String = "HAT600R") As HAT600R_Module.HAT600R
+        Common.Frm_MDI = New Form With {.IsMdiContainer = True}
+        Common.ProgressBar = New ToolStripProgressBar
+        Common.ButtonCancel = New Button
+        Common.LableModeName = New Label
+        Common.TopLable = New Label
+        Common.Tree = New TreeView
+        Common.COM = New IO.Ports.SerialPort
+        Common.ContrMonitorSofVersion = "V1.6"
+        Common.ContrMonitorName = model
+        Common.USB_Com = True
+        Common.TCP_IP = False
+        Common.Com_Err = False
+        Common.ModAddr = 1
+        Common.ComCmd = New Common.Cmd
+        Common.Language = Common._Language.简体中文
+        If dev IsNot Nothing Then
+            USB_HID_600R.Port = dev.RtuPort
+            Assert.True(USB_HID_600R.Open())
+        End If
+        Return New HAT600R_Module.HAT600R(model, True)
+    End Function
+
+    ' Closes message boxes and answers InPW while the code under test waits in a modal loop.
+    Private Shared ReadOnly 应答 As Timer = 新应答()
+    Private Shared Function 新应答() As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If TypeOf f Is InPW Then
+                                       f.Controls.Find("TextBox1", True)(0).Text = 密码
+                                       CType(f.Controls.Find("Button2", True)(0), Button).PerformClick()
+                                   ElseIf f.Modal AndAlso Not TypeOf f Is InPW Then
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Function 读寄存器(addr As Integer) As UShort
+        Assert.True(ReadWriteData(0, 3, addr, 1))
+        Return Define_600R.InData(0)
+    End Function
+    Private Shared Sub 写寄存器(addr As Integer, v As Integer)
+        Assert.True(ReadWriteData(0, 6, addr, v))
+    End Sub
+    ' Runs Main_Cycle from state 'next' - 1 (as FrmMain sets WorkNum) until done() or 40 calls.
+    Private Shared Sub 循环(c As Common, 状态 As Integer, done As Func(Of Boolean))
+        Common.WorkNum = 状态 - 1
+        For i As Integer = 1 To 40
+            c.Main_Cycle()
+            If done() Then Exit Sub
+        Next
+        Assert.True(done(), "cycle did not finish")
+    End Sub
+
+    <Fact>
+    Public Sub BigConfig_WritesOnlyTheChangedWordsAndReadsThemBack()
+        Using dev As New DeviceStandIn("R")
+            连接(dev)
+            Dim b = BigConfig_2200
+            Assert.True(b.ReadConfig())
+            Assert.Equal(5, b.ConfigList(13).IndataValue)      ' 2213 in the image
+            Assert.Equal(20, b.ConfigList(14).ModValue)
+            b.ConfigList(13).IndataValue = 7
+            写寄存器(2214, 33)                                   ' changed on the device, not edited here
+            Assert.True(b.WriteConfig(0, 10))
+            Assert.True(b.ReadModValue())
+            Assert.Equal(7, b.ConfigList(13).ModValue)
+            Assert.Equal(33, b.ConfigList(14).ModValue)           ' unchanged word not written
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HAT600R_Cycle_ReadsAndWritesTheConfiguration()
+        Using dev As New DeviceStandIn("R")
+            Dim c = 连接(dev)
+            Common.ComCmd.RConfig = True
+            循环(c, WorkNum_读取参数, Function() Not Common.ComCmd.RConfig)
+            Assert.Equal(53, BigConfig_3200.ConfigList(1).IndataValue)   ' 3201: 53 on the device, 49 by default
+            BigConfig_2400.ConfigList(3).IndataValue = 700
+            Common.ComCmd.WConfig = True
+            循环(c, WorkNum_写入设置, Function() Not Common.ComCmd.WConfig)
+            Assert.Equal(700, 读寄存器(2403))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadEventlogF_DecodesTheRecordsNewestFirst()
+        Using dev As New DeviceStandIn("R")
+            连接(dev)
+            Assert.True(ReadEventlogF())
+            Assert.Equal(3, EventRecord.Length)
+            With EventRecord(0)                                  ' the third record at 10040
+                Assert.Equal("故障事件", .EventType)
+                Assert.Equal("S1合闸失败", .EventItem)
+                Assert.Equal("2024-03-21 12:05:42", .EventDate & " " & .EventTime)
+                Assert.Equal("0", .VA1)
+                Assert.Equal("50.00", .Frequency2)
+                Assert.Equal("S1异常鉴别", .VoltStatus1)
+                Assert.Equal("S2电压正常", .VoltStatus2)
+            End With
+            With EventRecord(2)                                  ' the first record at 10002
+                Assert.Equal("S1合闸输出", .EventItem)
+                Assert.Equal("10:30:05", .EventTime)
+                Assert.Equal("12.3", .IA)
+                Assert.Equal("0.95", .PF)
+                Assert.Equal("50.0", .kW)
+            End With
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveFile_ThenLoadFile_RestoresEveryBlock()
+        Dim c = 连接(Nothing, "HAT600RS")
+        Dim blocks = {BigConfig_2000, BigConfig_2200, BigConfig_2400, BigConfig_2600, BigConfig_2800, BigConfig_3000, BigConfig_3200, BigConfig_3400, BigConfig_3600}
+        For Each b In blocks
+            For i = 0 To b.Count - 1
+                b.ConfigList(i).IndataValue = (b.StartAddr * 7 + i * 13) And &HFFFF
+            Next
+        Next
+        Define_600R.Config_string.控制器描述1 = "一号, =A"
+        Define_600R.Config_string.控制器描述2 = "Two"
+        Dim f = Path.GetTempFileName()
+        Assert.False(c.SaveFile(""))
+        Assert.True(c.SaveFile(f))
+        c = New HAT600R_Module.HAT600R("HAT600RS", True)              ' defaults again
+        Define_600R.Config_string = Nothing
+        Assert.True(c.LoadFile(f))
+        blocks = {BigConfig_2000, BigConfig_2200, BigConfig_2400, BigConfig_2600, BigConfig_2800, BigConfig_3000, BigConfig_3200, BigConfig_3400, BigConfig_3600}
+        For Each b In blocks
+            For i = 0 To b.Count - 1
+                Assert.Equal((b.StartAddr * 7 + i * 13) And &HFFFF, CInt(b.ConfigList(i).IndataValue))
+            Next
+        Next
+        Assert.Equal("一号, =A", Define_600R.Config_string.控制器描述1)
+        Assert.Equal("Two", Define_600R.Config_string.控制器描述2)
+        c = New HAT600R_Module.HAT600R("HAT600R", True)               ' another model refuses the file
+        Assert.False(c.LoadFile(f))
+        File.Delete(f)
+    End Sub
+
+    <Fact>
+    Public Sub LoadTree_GivesTheRootsAndKeysFrmMainUses()
+        Dim c = 连接(Nothing)
+        Dim tv As New TreeView
+        Common.Language = Common._Language.英文
+        c.LoadTree(tv)
+        Assert.Equal({"模块配置", "模块监控", "模块校准"}, tv.Nodes.Cast(Of TreeNode).Select(Function(n) n.Name).ToArray())
+        Assert.Equal("Module Monitoring", tv.Nodes(1).Text)
+        Assert.NotNull(tv.Nodes(0).Nodes("开关设置").Nodes("同步"))
+        Assert.Equal({"实时监控", "电力监控2", "谐波分析", "历史记录", "数据分析"}, tv.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Name).ToArray())
+        c.LoadTree(tv)                                           ' rebuilt, not added to
+        Assert.Equal(3, tv.Nodes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ReadModulePasswordAndRCC_GiveAllowedAndRefused()
+        Using dev As New DeviceStandIn("R")
+            连接(dev)
+            Assert.Equal(ReadPWResult.密码正确, ReadModulePassword())      ' 3403 = 318, the soft password
+            Assert.Equal(ReadRCCResult.遥调遥控使能, ReadModuleRCC())        ' 3408 = 0
+            写寄存器(3403, 1234)
+            写寄存器(3408, 2)
+            密码 = "1111"
+            Assert.Equal(ReadPWResult.密码错误, ReadModulePassword())
+            密码 = "1234"
+            Assert.Equal(ReadPWResult.密码正确, ReadModulePassword())
+            Assert.Equal(ReadRCCResult.遥调不使能, ReadModuleRCC())
+            USB_HID_600R.Close()
+            Assert.Equal(ReadRCCResult.通讯失败, ReadModuleRCC())
+        End Using
+    End Sub
+
+    Private Shared Function 打开(c As Common, key As String) As Form
+        Dim tv As New TreeView
+        c.LoadTree(tv)
+        c.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find(key, True)(0)))
+        Return Common.fr
+    End Function
+    Private Shared Function 表格(f As Form) As DataGridView
+        Return CType(f.Controls.Find("DataGridView1", True)(0), DataGridView)
+    End Function
+    Private Shared Sub 按(f As Form, name As String)
+        CType(f.Controls.Find(name, True)(0), Button).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Frm_Event_ReadsAndClearsTheLogThroughTheCycle()
+        Using dev As New DeviceStandIn("R")
+            Dim c = 连接(dev)
+            Common.Frm_MDI.Show()
+            Dim f = 打开(c, "历史记录")
+            Assert.IsType(Of Frm_Event)(f)
+            按(f, "ButtonRead")
+            循环(c, WorkNum_读取历史记录, Function() Not Common.ComCmd.ReadEventLog)
+            Assert.Equal(3, 表格(f).Rows.Count)
+            Assert.Equal("S1合闸失败", 表格(f).Rows(0).Cells(2).Value)
+            按(f, "ButtonClear")
+            循环(c, WorkNum_清除历史记录, Function() Not Common.ComCmd.ClrEventLog)
+            Assert.Equal(0, 表格(f).Rows.Count)
+            Assert.Equal(0, 读寄存器(10000))
+            Common.Frm_MDI.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Frm_DataAnalysis_ListsOpensAndClearsTheBlackBoxThroughTheCycle()
+        Using dev As New DeviceStandIn("R")
+            Dim c = 连接(dev)
+            Common.Frm_MDI.Show()
+            Dim f = 打开(c, "数据分析")
+            Assert.IsType(Of Frm_DataAnalysis)(f)
+            按(f, "ButtonRead")
+            循环(c, WorkNum_读取类MoreEvent, Function() Not Common.ComCmd.ReadMoreEventLog_Big)
+            Assert.Equal(2, 表格(f).Rows.Count)
+            Assert.Equal("分闸输出", 表格(f).Rows(0).Cells(1).Value)      ' newest first: the record at 30904
+            按(f, "ButtonData")
+            循环(c, WorkNum_读取类MoreEvent, Function() Not Common.ComCmd.ReadMoreEventLog_Small)
+            按(f, "ButtonClear")
+            循环(c, WorkNum_清除类MoreEvent, Function() Not Common.ComCmd.ClrMoreEventLog)
+            Assert.Equal(0, 表格(f).Rows.Count)
+            Assert.Equal(0, 读寄存器(30000))
+            Common.Frm_MDI.Close()
+        End Using
+    End Sub
+End Class
