@@ -316,12 +316,12 @@ Public Class ModbusTCP
     Private RecLen As Integer
     Private Sub OnReceive(result As IAsyncResult)
         ' 0 bytes means the peer closed the link. A reply split across segments is read on until
-        ' ReadByteLen bytes are in.
+        ' ReadByteLen bytes, or the whole frame its MBAP length gives, are in.
         Dim n As Integer = 0
         Try
             n = DirectCast(result.AsyncState, Socket).EndReceive(result)
             RecLen += n
-            If n > 0 And RecLen < ReadByteLen Then
+            If n > 0 And RecLen < ReadByteLen And (RecLen < 6 OrElse RecLen < 6 + tcpSyncClBuffer(4) * 256 + tcpSyncClBuffer(5)) Then
                 DirectCast(result.AsyncState, Socket).BeginReceive(tcpSyncClBuffer, RecLen, ReadByteLen - RecLen, SocketFlags.None, AddressOf OnReceive, result.AsyncState)
                 Return
             End If
