@@ -47,6 +47,9 @@ Public Class Frm_DataAnalysis
     End Sub
 
     Private Sub ShowData()
+        Dim f As New Frm_Data
+        f.Tag = MoreEventRecord_Small
+        f.ShowDialog()
     End Sub
 
     Private Sub Linguister()

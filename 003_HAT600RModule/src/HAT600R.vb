@@ -77,6 +77,14 @@ Public Class HAT600R
                 page = New Frm_Event
             Case "数据分析"
                 page = New Frm_DataAnalysis
+            Case "同步"
+                page = New Frm_Sync
+            Case "电力监控2"
+                page = New Frm_Power_600P_2
+            Case "谐波分析"
+                page = New Frm_THD
+            Case "数据校准"
+                page = New frm_Adjust
         End Select
         If page Is Nothing Then Exit Sub
         ' The calibration read runs only while 数据校准 is the open page.

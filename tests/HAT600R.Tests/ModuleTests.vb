@@ -10,7 +10,7 @@ Public Class ModuleTests
     Private Shared 密码 As String = ""
 
     ' Links the shared state of 004/003 to the stand-in, as FrmMain_Load and OpenCom do, and builds R defaults.
-    Private Shared Function 连接(dev As DeviceStandIn, Optional model As String = "HAT600R") As HAT600R_Module.HAT600R
+    Friend Shared Function 连接(dev As DeviceStandIn, Optional model As String = "HAT600R") As HAT600R_Module.HAT600R
         Common.Frm_MDI = New Form With {.IsMdiContainer = True}
         Common.ProgressBar = New ToolStripProgressBar
         Common.ButtonCancel = New Button
@@ -51,15 +51,15 @@ Public Class ModuleTests
         Return t
     End Function
 
-    Private Shared Function 读寄存器(addr As Integer) As UShort
+    Friend Shared Function 读寄存器(addr As Integer) As UShort
         Assert.True(ReadWriteData(0, 3, addr, 1))
         Return Define_600R.InData(0)
     End Function
-    Private Shared Sub 写寄存器(addr As Integer, v As Integer)
+    Friend Shared Sub 写寄存器(addr As Integer, v As Integer)
         Assert.True(ReadWriteData(0, 6, addr, v))
     End Sub
     ' Runs Main_Cycle from state 'next' - 1 (as FrmMain sets WorkNum) until done() or 40 calls.
-    Private Shared Sub 循环(c As Common, 状态 As Integer, done As Func(Of Boolean))
+    Friend Shared Sub 循环(c As Common, 状态 As Integer, done As Func(Of Boolean))
         Common.WorkNum = 状态 - 1
         For i As Integer = 1 To 40
             c.Main_Cycle()
@@ -186,7 +186,7 @@ Public Class ModuleTests
         End Using
     End Sub
 
-    Private Shared Function 打开(c As Common, key As String) As Form
+    Friend Shared Function 打开(c As Common, key As String) As Form
         Dim tv As New TreeView
         c.LoadTree(tv)
         c.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find(key, True)(0)))
@@ -195,7 +195,7 @@ Public Class ModuleTests
     Private Shared Function 表格(f As Form) As DataGridView
         Return CType(f.Controls.Find("DataGridView1", True)(0), DataGridView)
     End Function
-    Private Shared Sub 按(f As Form, name As String)
+    Friend Shared Sub 按(f As Form, name As String)
         CType(f.Controls.Find(name, True)(0), Button).PerformClick()
     End Sub
 
