@@ -149,4 +149,30 @@ Public Class PagesTests
         Assert.True(金 > 50)
         log.Close()
     End Sub
+
+    <Fact>
+    Public Sub Frm_WriteLanguage600R_WritesTheLanguagePackThroughTheCycle()
+        Using dev As New DeviceStandIn("R")
+            Dim c = ModuleTests.连接(dev)
+            Common.ComCmd.ReadUcode = True                                  ' the font of the device first
+            ModuleTests.循环(c, WorkNum_串口开始, Function() Not Common.ComCmd.ReadUcode)
+            Common.Frm_MDI.Show()
+            Dim f As New Frm_WriteLanguage600R With {.MdiParent = Common.Frm_MDI}   ' as FrmMain's 写入语言包
+            f.Show()
+            Assert.Equal("写入语言包", f.Text)
+            控件(Of TextBox)(f, "TextBox2").Lines = {"Menu", "控制器"}
+            计时(f)
+            ModuleTests.按(f, "Button2")
+            Dim 文本 = Mod_RWWord600R.ZK.MenuString
+            Assert.Equal(88, 文本.Length)                                    ' two entries of 22 bytes
+            Assert.StartsWith("4D656E7520", 文本)
+            ModuleTests.循环(c, WorkNum_写标准文本, Function() Not Common.ComCmd.WriteLangString)
+            Dim m = GetType(Frm_Data).Assembly.GetType("HAT600R_Module.NewReadWriteFont")
+            Dim 读回 = CType(m.GetField("readzkList").GetValue(Nothing), List(Of Byte))
+            读回.Clear()
+            Assert.True(m.GetMethod("ReadWriteZiKuNew").Invoke(Nothing, {CByte(0), CByte(11), &H8038000UL, CUShort(88), "0", False, CByte(0), CByte(100)}))
+            Assert.Equal(文本, String.Concat(读回.Select(Function(b) b.ToString("X2"))))
+            Common.Frm_MDI.Close()
+        End Using
+    End Sub
 End Class
