@@ -1,10 +1,13 @@
-Imports HAT600R
-
 ''' <summary>
 ''' 002 P family (issue 7): Main_Work's cycle on 003's link layer, driven through FrmMain against the stand-in's P
 ''' image (HAT600P, V1.2).
 ''' </summary>
 Public Class PFamilyTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Prog.Quiet()
+    End Sub
 
     ''' <summary>Reads (-1) or writes one holding register of the stand-in over Modbus TCP, apart from the program.</summary>
     Private Shared Function Register(dev As DeviceStandIn, addr As Integer, Optional value As Integer = -1) As Integer
@@ -25,11 +28,11 @@ Public Class PFamilyTests
         Using dev As New DeviceStandIn("P")
             Register(dev, 500, &H506)
             Dim f = Prog.Connect(dev, DialogResult.Cancel)
-            Assert.True(Prog.Pump(Function() f.Warn1.Visible And f.Warn2.Visible))
+            Assert.True(Prog.Pump(Function() Prog.C("Warn1").Visible And Prog.C("Warn2").Visible))
             Assert.True(NorleNix.Common.公共故障报警 And NorleNix.Common.公共警告报警)
             Register(dev, 500, &H504)
-            Assert.True(Prog.Pump(Function() Not f.Warn2.Visible))
-            Assert.True(f.Warn1.Visible)
+            Assert.True(Prog.Pump(Function() Not Prog.C("Warn2").Visible))
+            Assert.True(Prog.C("Warn1").Visible)
         End Using
     End Sub
 
@@ -38,17 +41,17 @@ Public Class PFamilyTests
         Using dev As New DeviceStandIn("P")
             Register(dev, 2010, 4321)
             Dim f = Prog.Connect(dev, DialogResult.Cancel)
-            Assert.True(Prog.Pump(Function() f.ReadToolStripButton.Enabled And NorleNix.Common.ContrMonitorName = "HAT600P"))
+            Assert.True(Prog.Pump(Function() Prog.C("ReadToolStripButton").Enabled And NorleNix.Common.ContrMonitorName = "HAT600P"))
             Prog.Boxes.Clear()
-            f.ReadToolStripButton.PerformClick()
+            Prog.C("ReadToolStripButton").PerformClick()
             Assert.True(Prog.Pump(Function() Prog.Boxes.Contains("读取配置完成")))
             Assert.Equal("HAT600P", NorleNix.Common.ContrConfigName)
-            Assert.Equal(4321, Define.IndataConfig(10))
-            Assert.Equal(100, Define.IndataConfig(11))
+            Assert.Equal(4321, CInt(Prog.D("IndataConfig")(10)))
+            Assert.Equal(100, CInt(Prog.D("IndataConfig")(11)))
 
-            Define.IndataConfig(11) = 77
+            Prog.D("IndataConfig")(11) = 77
             Prog.Reply = DialogResult.OK
-            f.WriteToolStripButton.PerformClick()
+            Prog.C("WriteToolStripButton").PerformClick()
             Assert.True(Prog.Pump(Function() Prog.Boxes.Contains("模块配置写入完成")))
             Assert.Equal(77, Register(dev, 2011))
             Assert.Equal(4321, Register(dev, 2010))
@@ -60,17 +63,17 @@ Public Class PFamilyTests
         Dim f = Prog.Main()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "prog-test-p.hgm")
         f.NewContr(NorleNix.Common.Enum_ContrName.HAT600PS, "HAT600PS", False)
-        Define.IndataConfig(20) = 1234
-        Define.Config_string.控制器描述1 = "描述A"
+        Prog.D("IndataConfig")(20) = 1234
+        Prog.Desc1 = "描述A"
         Assert.True(f.SaveFile(path))
         f.NewContr(NorleNix.Common.Enum_ContrName.HAT600PI, "HAT600PI", False)
-        Assert.Equal(0, Define.IndataConfig(20))
-        Define.Config_string.控制器描述1 = ""
+        Assert.Equal(0, CInt(Prog.D("IndataConfig")(20)))
+        Prog.Desc1 = ""
         Assert.True(f.OpenConfigFile(path))
         Assert.Equal("HAT600PS", NorleNix.Common.ContrConfigName)
-        Assert.Equal(1234, Define.IndataConfig(20))
-        Assert.Equal("描述A", Define.Config_string.控制器描述1)
-        Assert.Equal("同步", f.TreeView1.Nodes(0).Nodes("开关设置").Nodes(1).Text)
+        Assert.Equal(1234, CInt(Prog.D("IndataConfig")(20)))
+        Assert.Equal("描述A", Prog.Desc1)
+        Assert.Equal("同步", Prog.C("TreeView1").Nodes(0).Nodes("开关设置").Nodes(1).Text)
     End Sub
 
 End Class
