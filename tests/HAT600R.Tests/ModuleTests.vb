@@ -34,6 +34,7 @@ Public Class ModuleTests
     End Function
 
     ' Closes message boxes and answers InPW while the code under test waits in a modal loop.
+    Private Shared ReadOnly 已关闭 As New List(Of Form)
     Private Shared ReadOnly 应答 As Timer = 新应答()
     Private Shared Function 新应答() As Timer
         Dim t As New Timer With {.Interval = 100}
@@ -43,6 +44,7 @@ Public Class ModuleTests
                                        f.Controls.Find("TextBox1", True)(0).Text = 密码
                                        CType(f.Controls.Find("Button2", True)(0), Button).PerformClick()
                                    ElseIf f.Modal AndAlso Not TypeOf f Is InPW Then
+                                       已关闭.Add(f)
                                        f.Close()
                                    End If
                                Next
@@ -231,6 +233,7 @@ Public Class ModuleTests
             Assert.Equal("分闸输出", 表格(f).Rows(0).Cells(1).Value)      ' newest first: the record at 30904
             按(f, "ButtonData")
             循环(c, WorkNum_读取类MoreEvent, Function() Not Common.ComCmd.ReadMoreEventLog_Small)
+            Assert.Contains(已关闭, Function(d) TypeOf d Is Frm_Data AndAlso CType(d.Tag, Array).Length = 60)
             按(f, "ButtonClear")
             循环(c, WorkNum_清除类MoreEvent, Function() Not Common.ComCmd.ClrMoreEventLog)
             Assert.Equal(0, 表格(f).Rows.Count)
