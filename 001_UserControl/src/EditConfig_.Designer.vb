@@ -30,9 +30,9 @@ Partial Class EditConfig_
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(0, 8)
+        Me.Label1.Location = New System.Drawing.Point(0, 3)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(150, 12)
+        Me.Label1.Size = New System.Drawing.Size(150, 16)
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "CName"
         '
