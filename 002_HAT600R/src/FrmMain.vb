@@ -1661,6 +1661,14 @@ Partial Public Class FrmMain
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
+
+    ''' <summary>
+    ''' Closing the main window ends the program. The link is read in loops that run the message queue
+    ''' (Application.DoEvents), and Mono drops the quit message there, so the run is ended here.
+    ''' </summary>
+    Private Sub FrmMain_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        End
+    End Sub
 #End Region
 
 End Class

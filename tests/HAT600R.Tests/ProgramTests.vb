@@ -160,6 +160,7 @@ Friend Module Prog
         Timers(False)
         answer.Stop()
         If others IsNot Nothing Then others.Start()
+        NorleNix.Common.Frm_MDI = Nothing       ' closing FrmMain would end the test run
         If NorleNix.Common.TCPClient IsNot Nothing Then NorleNix.Common.TCPClient.DisConnect()
         NorleNix.Common.TCPClient = Nothing
         NorleNix.Common.TCP_IP = False
