@@ -1229,6 +1229,8 @@ Partial Public Class FrmMain
         If InitValue(0) = "HAT600R" Or InitValue(0) = "HAT600RBI" Or InitValue(0) = "HAT600RB" Or InitValue(0) = "HAT600RI" Or InitValue(0) = "HAT600RS" Then
             fr = New Frm_WriteLanguage600R
         End If
+        ' Other models have no writer: the page closed above is not shown again.
+        If fr.IsDisposed Then Exit Sub
         fr.AutoScroll = True
         fr.AutoSize = True
         fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
