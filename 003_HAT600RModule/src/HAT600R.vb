@@ -79,6 +79,8 @@ Public Class HAT600R
                 page = New Frm_DataAnalysis
             Case "同步"
                 page = New Frm_Sync
+            Case "实时监控"
+                page = New frmWatch600R
             Case "电力监控2"
                 page = New Frm_Power_600P_2
             Case "谐波分析"

@@ -27,6 +27,28 @@ Public Class PagesTests
     End Function
 
     <Fact>
+    Public Sub FrmWatch600R_ShowsTheLiveValuesAndSendsARemoteControlCoil()
+        Using dev As New DeviceStandIn("R")
+            Dim c = ModuleTests.连接(dev)
+            Common.Frm_MDI.Show()
+            Dim f = ModuleTests.打开(c, "实时监控")
+            ModuleTests.写寄存器(1088, 4)                                    ' S1 voltage too high, 5 min to go
+            ModuleTests.写寄存器(1089, &H8005)
+            ModuleTests.循环(c, WorkNum_串口开始, Function() Define_600R.RealTimeData(88) = 4)
+            计时(f)
+            Assert.Equal("S1电压过高    5min", 控件(Of Label)(f, "lbl_Status_S1").Text)
+            Assert.Equal("主用", 控件(Of Label)(f, "Label87").Text)           ' 500 bit 10: S1 main
+            Assert.True(控件(Of Button)(f, "BtnA_1").Visible)                ' output 1 is a remote output (3201 = 53)
+            ModuleTests.按(f, "ButtonS2")
+            c.Main_Cycle()                                                  ' coil 15002 on: the device closes S2
+            Assert.Equal(0, Common.ComCmd.RemoteControl)
+            Assert.Equal(&H24, ModuleTests.读寄存器(507))
+            Common.Frm_MDI.Close()
+            Assert.False(Common.ComCmd.RMonitorConfig)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Frm_Sync_KeepsItsSettingsThroughReadWriteAndSave()
         Using dev As New DeviceStandIn("R")
             Dim c = ModuleTests.连接(dev, "HAT600RS")
