@@ -1229,6 +1229,8 @@ Partial Public Class FrmMain
         If InitValue(0) = "HAT600R" Or InitValue(0) = "HAT600RBI" Or InitValue(0) = "HAT600RB" Or InitValue(0) = "HAT600RI" Or InitValue(0) = "HAT600RS" Then
             fr = New Frm_WriteLanguage600R
         End If
+        ' Other models have no writer: the page closed above is not shown again.
+        If fr.IsDisposed Then Exit Sub
         fr.AutoScroll = True
         fr.AutoSize = True
         fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
@@ -1660,6 +1662,14 @@ Partial Public Class FrmMain
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Closing the main window ends the program. The link is read in loops that run the message queue
+    ''' (Application.DoEvents), and Mono drops the quit message there, so the run is ended here.
+    ''' </summary>
+    Private Sub FrmMain_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        End
     End Sub
 #End Region
 
