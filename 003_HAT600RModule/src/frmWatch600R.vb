@@ -259,27 +259,27 @@ Partial Public Class frmWatch600R
                 lbl_Status_S1.Text = GetDisplayStr(Status_S1_C, Status_S1_TW, Status_S1_E, RealTimeData(88))
             Else
                 If BitState(RealTimeData(89), 15) Then
-                    lbl_Status_S1.Text = GetDisplayStr(Status_S1_C, Status_S1_TW, Status_S1_E, RealTimeData(88)) & "    " & NorleNix.SharedFun.DisplayTime_min(RealTimeData(89) And 32767)
+                    lbl_Status_S1.Text = GetDisplayStr(Status_S1_C, Status_S1_TW, Status_S1_E, RealTimeData(88)) & "    " & DisTime(RealTimeData(89) And 32767, 60)
                 Else
-                    lbl_Status_S1.Text = GetDisplayStr(Status_S1_C, Status_S1_TW, Status_S1_E, RealTimeData(88)) & "    " & NorleNix.SharedFun.DisplayTime_sec(RealTimeData(89))
+                    lbl_Status_S1.Text = GetDisplayStr(Status_S1_C, Status_S1_TW, Status_S1_E, RealTimeData(88)) & "    " & DisTime(RealTimeData(89))
                 End If
             End If
             If RealTimeData(91) = 0 Then
                 lbl_Status_S2.Text = GetDisplayStr(Status_S2_C, Status_S2_TW, Status_S2_E, RealTimeData(90))
             Else
                 If BitState(RealTimeData(91), 15) Then
-                    lbl_Status_S2.Text = GetDisplayStr(Status_S2_C, Status_S2_TW, Status_S2_E, RealTimeData(90)) & "    " & NorleNix.SharedFun.DisplayTime_min(RealTimeData(91) And 32767)
+                    lbl_Status_S2.Text = GetDisplayStr(Status_S2_C, Status_S2_TW, Status_S2_E, RealTimeData(90)) & "    " & DisTime(RealTimeData(91) And 32767, 60)
                 Else
-                    lbl_Status_S2.Text = GetDisplayStr(Status_S2_C, Status_S2_TW, Status_S2_E, RealTimeData(90)) & "    " & NorleNix.SharedFun.DisplayTime_sec(RealTimeData(91))
+                    lbl_Status_S2.Text = GetDisplayStr(Status_S2_C, Status_S2_TW, Status_S2_E, RealTimeData(90)) & "    " & DisTime(RealTimeData(91))
                 End If
             End If
             If RealTimeData(93) = 0 Then
                 lbl_Status_Gen.Text = GetDisplayStr(Status_Gen_C, Status_Gen_TW, Status_Gen_E, RealTimeData(92))
             Else
                 If BitState(RealTimeData(93), 15) Then
-                    lbl_Status_Gen.Text = GetDisplayStr(Status_Gen_C, Status_Gen_TW, Status_Gen_E, RealTimeData(92)) & "    " & NorleNix.SharedFun.DisplayTime_min(RealTimeData(93) And 32767)
+                    lbl_Status_Gen.Text = GetDisplayStr(Status_Gen_C, Status_Gen_TW, Status_Gen_E, RealTimeData(92)) & "    " & DisTime(RealTimeData(93) And 32767, 60)
                 Else
-                    lbl_Status_Gen.Text = GetDisplayStr(Status_Gen_C, Status_Gen_TW, Status_Gen_E, RealTimeData(92)) & "    " & NorleNix.SharedFun.DisplayTime_sec(RealTimeData(93))
+                    lbl_Status_Gen.Text = GetDisplayStr(Status_Gen_C, Status_Gen_TW, Status_Gen_E, RealTimeData(92)) & "    " & DisTime(RealTimeData(93))
                 End If
             End If
             ' Same timer encoding as the other status lines, but with a single space before the
@@ -288,9 +288,9 @@ Partial Public Class frmWatch600R
                 lbl_Status_ATS.Text = GetDisplayStr(Status_ATS_C, Status_ATS_TW, Status_ATS_E, RealTimeData(94))
             Else
                 If BitState(RealTimeData(95), 15) Then
-                    lbl_Status_ATS.Text = GetDisplayStr(Status_ATS_C, Status_ATS_TW, Status_ATS_E, RealTimeData(94)) & " " & NorleNix.SharedFun.DisplayTime_min(RealTimeData(95) And 32767)
+                    lbl_Status_ATS.Text = GetDisplayStr(Status_ATS_C, Status_ATS_TW, Status_ATS_E, RealTimeData(94)) & " " & DisTime(RealTimeData(95) And 32767, 60)
                 Else
-                    lbl_Status_ATS.Text = GetDisplayStr(Status_ATS_C, Status_ATS_TW, Status_ATS_E, RealTimeData(94)) & " " & NorleNix.SharedFun.DisplayTime_sec(RealTimeData(95))
+                    lbl_Status_ATS.Text = GetDisplayStr(Status_ATS_C, Status_ATS_TW, Status_ATS_E, RealTimeData(94)) & " " & DisTime(RealTimeData(95))
                 End If
             End If
 

@@ -27,14 +27,4 @@ Public Module SharedFun
         Return CInt(value)
     End Function
 
-    ''' <summary>实时监控的倒计时(秒):90 为 "90s"。</summary>
-    Public Function DisplayTime_sec(ByVal seconds As Integer) As String
-        Return seconds & "s"
-    End Function
-
-    ''' <summary>实时监控的倒计时(分):5 为 "5min"。</summary>
-    Public Function DisplayTime_min(ByVal minutes As Integer) As String
-        Return minutes & "min"
-    End Function
-
 End Module
