@@ -53,7 +53,8 @@ Public Module ParaSet_600R
     Public Status_S2_TW() As String = {"S2正常鑒別", "S2异常鑒別", "S2電壓正常", "S2電壓無", "S2電壓過高", "S2電壓過低", "S2頻率過高", "S2頻率過低", "S2缺相", "S2逆相序"}
     Public Status_S2_E() As String = {"S2 Normal Delay", "S2 Abnormal Delay", "S2 Normal", "S2 Inactive", "S2 Over Volt", "S2 Under Volt", "S2 Over Freq ", "S2 Under Freq", "S2 Loss Of Phase", "S2 Phase Seq Wrong"}
 
-    ' The code gives only entry 8 of the genset states (发电机组开机); the other states, the ATS
+    ' The code gives only entry 8 of the genset states (发电机组开机) and output function &H35, the
+    ' remote output that frmWatch600R.RemoteOutput shows buttons for; the other states, the ATS
     ' states and the input/output function names are not known, so they show by number.
     Public Status_Gen_C() As String = 编号表("发电机组状态", 8, "发电机组开机")
     Public Status_Gen_TW() As String = 编号表("發電機組狀態", 8, "發電機啟動")
@@ -64,9 +65,9 @@ Public Module ParaSet_600R
     Public Input_C() As String = 编号表("输入功能", 9)
     Public Input_TW() As String = 编号表("輸入功能", 9)
     Public Input_E() As String = 编号表("Input Function ", 9)
-    Public Output_C() As String = 编号表("输出功能", 53)
-    Public Output_TW() As String = 编号表("輸出功能", 53)
-    Public Output_E() As String = 编号表("Output Function ", 53)
+    Public Output_C() As String = 编号表("输出功能", 53, "远程输出")
+    Public Output_TW() As String = 编号表("輸出功能", 53, "遠程輸出")
+    Public Output_E() As String = 编号表("Output Function ", 53, "Remote Output")
 
     ' 同步失败报警动作 (2200 offset 16): a warning or a fault alarm (002 JianKong4 同步失败警告,
     ' JianKong3 同步失败故障).
