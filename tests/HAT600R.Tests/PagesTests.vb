@@ -36,7 +36,7 @@ Public Class PagesTests
             ModuleTests.写寄存器(1089, &H8005)
             ModuleTests.循环(c, WorkNum_串口开始, Function() Define_600R.RealTimeData(88) = 4)
             计时(f)
-            Assert.Equal("S1电压过高    5min", 控件(Of Label)(f, "lbl_Status_S1").Text)
+            Assert.Equal("S1电压过高    5min ", 控件(Of Label)(f, "lbl_Status_S1").Text)
             Assert.Equal("主用", 控件(Of Label)(f, "Label87").Text)           ' 500 bit 10: S1 main
             Assert.True(控件(Of Button)(f, "BtnA_1").Visible)                ' output 1 is a remote output (3201 = 53)
             ModuleTests.按(f, "ButtonS2")
