@@ -38,8 +38,18 @@ Public Class HAT600R
         End If
     End Sub
 
+    Private Shared OpenNode As String = ""
+    Private Shared TreeLanguage As _Language
+
     Public Overrides Sub LoadTree(ByRef TV As TreeView)
+        ' A language switch rebuilds the tree: the open page is opened again in the new language.
+        Dim reopen As Boolean = TreeLanguage <> Language AndAlso OpenNode <> "" AndAlso fr IsNot Nothing AndAlso Not fr.IsDisposed
+        TreeLanguage = Language
         BuildTree(TV)
+        If reopen Then
+            Dim n As TreeNode() = TV.Nodes.Find(OpenNode, True)
+            If n.Length > 0 Then TreeViewEvents(New TreeViewEventArgs(n(0)))
+        End If
     End Sub
 
     ''' <summary>Keys stay in simplified Chinese; only the Text follows the language.</summary>
@@ -100,6 +110,7 @@ Public Class HAT600R
         fr.AutoScroll = True
         fr.Show()
         TopLable.Text = fr.Text
+        OpenNode = e.Node.Name
     End Sub
 
     Public Overrides Sub Main_Cycle()

@@ -76,9 +76,11 @@ Public Class ProgramTests
     Public Sub Language_SwitchesMenusCombosAndTree()
         Dim f = Prog.Main()
         Prog.C("HAT600RBIToolStripMenuItem").PerformClick()
+        Prog.C("TreeView1").SelectedNode = Prog.C("TreeView1").Nodes.Find("谐波分析", True)(0)
         Try
             Prog.C("英文EnglishToolStripMenuItem").PerformClick()
             Assert.Equal("&File", Prog.C("FileMenu").Text)
+            Assert.Equal("Harmonics Analysis", NorleNix.Common.fr.Text)   ' the open page too
             Assert.Equal("None", Prog.C("ToolStripComboBox2").Items(0))
             Prog.C("繁体中文ToolStripMenuItem").PerformClick()
             Assert.Equal("打開配置(&O)", Prog.C("OpenToolStripMenuItem").Text)
