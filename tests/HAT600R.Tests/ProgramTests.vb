@@ -123,6 +123,7 @@ Friend Module Prog
     Public StartModel As String
     Public StartTree As String()
     Private f As HAT600R.FrmMain
+    Private model As String
     Private ReadOnly answer As New Timer With {.Interval = 50}
 
     Function Main() As HAT600R.FrmMain
@@ -148,6 +149,8 @@ Friend Module Prog
         NorleNix.Common.LableModeName = C("Label2")
         NorleNix.Common.TopLable = C("Label1")
         NorleNix.Common.Tree = C("TreeView1")
+        ' the model FrmMain's CurrentContr was made for (ModuleTests' own controllers set another)
+        If model IsNot Nothing Then NorleNix.Common.ContrConfigName = model
         If others IsNot Nothing Then others.Stop()
         answer.Start()
         Timers(True)
@@ -166,6 +169,7 @@ Friend Module Prog
         If NorleNix.Common.TCPClient IsNot Nothing Then NorleNix.Common.TCPClient.DisConnect()
         NorleNix.Common.TCPClient = Nothing
         NorleNix.Common.TCP_IP = False
+        model = NorleNix.Common.ContrConfigName
     End Sub
 
     Private ReadOnly others As Timer = TryCast(GetType(ModuleTests).GetField("应答", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)?.GetValue(Nothing), Timer)
