@@ -26,20 +26,16 @@ Public Class Frm_Rewrite
     End Sub
 
     Private Sub Frm_Rewrite_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Me.Text = Common.Info(Common.info_Text.提示)
+        Label1.Text = Common.Info(Common.info_Text.写入数据失败)
         Select Case Common.Language
             Case Common._Language.简体中文
-                Me.Text = "写入失败"
-                Label1.Text = "写入数据失败，是否重试？"
                 Button1.Text = "重试"
                 Button2.Text = "取消"
             Case Common._Language.繁体中文
-                Me.Text = "寫入失敗"
-                Label1.Text = "寫入數據失敗，是否重試？"
                 Button1.Text = "重試"
                 Button2.Text = "取消"
             Case Else
-                Me.Text = "Write failed"
-                Label1.Text = "Writing the data failed. Try again?"
                 Button1.Text = "Retry"
                 Button2.Text = "Cancel"
         End Select
