@@ -1568,18 +1568,14 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Writes the P configuration to a *.hgm file in the R family's form: "Model=" the model,
+    ''' Writes the P configuration to a *.hgm file in the R family's form (HAT600R.WriteHgm),
     ''' "IndataConfig=" the words separated by commas, and the two descriptions.
     ''' </summary>
     Public Function SaveFile(ByVal FileName As String) As Boolean
         If FileName = "" Then Return False
         Try
-            Dim lines As New List(Of String)
-            lines.Add("Model=" & ContrConfigName)
-            lines.Add("IndataConfig=" & String.Join(",", IndataConfig))
-            lines.Add("控制器描述1=" & Config_string.控制器描述1)
-            lines.Add("控制器描述2=" & Config_string.控制器描述2)
-            File.WriteAllLines(FileName, lines, System.Text.Encoding.UTF8)
+            HAT600R_Module.HAT600R.WriteHgm(FileName, {"IndataConfig=" & String.Join(",", IndataConfig),
+                "控制器描述1=" & Config_string.控制器描述1, "控制器描述2=" & Config_string.控制器描述2})
             Return True
         Catch ex As Exception
             Return False
@@ -1592,11 +1588,8 @@ Partial Public Class FrmMain
     ''' </summary>
     Public Function LoadFile(ByVal FileName As String) As Boolean
         Try
-            Dim d As New Dictionary(Of String, String)
-            For Each l As String In File.ReadAllLines(FileName, System.Text.Encoding.UTF8)
-                If l.IndexOf("=") > 0 Then d(l.Substring(0, l.IndexOf("="))) = l.Substring(l.IndexOf("=") + 1)
-            Next
-            If d("Model") <> ContrConfigName Then Return False
+            Dim d As Dictionary(Of String, String) = HAT600R_Module.HAT600R.ReadHgm(FileName)
+            If d Is Nothing Then Return False
             Dim v() As String = d("IndataConfig").Split(",")
             If v.Length <> IndataConfig.Length Then Return False
             For i = 0 To v.Length - 1

@@ -135,13 +135,12 @@ Public Class HAT600R
                 UI_Set_fr_From()
             End If
             Dim lines As New List(Of String)
-            lines.Add("Model=" & ContrConfigName)
             For Each b As BigConfig In Blocks()
                 lines.Add(b.Name & "=" & String.Join(",", b.ConfigList.Select(Function(c) c.IndataValue.ToString())))
             Next
             lines.Add("控制器描述1=" & Config_string.控制器描述1)
             lines.Add("控制器描述2=" & Config_string.控制器描述2)
-            File.WriteAllLines(FileName, lines, System.Text.Encoding.UTF8)
+            WriteHgm(FileName, lines)
             Return True
         Catch ex As Exception
             debugPrint(ex.ToString(), False)
@@ -155,12 +154,8 @@ Public Class HAT600R
     ''' </summary>
     Public Overrides Function LoadFile(ByVal FileName As String) As Boolean
         Try
-            Dim d As New Dictionary(Of String, String)
-            For Each l As String In File.ReadAllLines(FileName, System.Text.Encoding.UTF8)
-                Dim k As Integer = l.IndexOf("="c)
-                If k > 0 Then d(l.Substring(0, k)) = l.Substring(k + 1)
-            Next
-            If d("Model") <> ContrConfigName Then Return False
+            Dim d As Dictionary(Of String, String) = ReadHgm(FileName)
+            If d Is Nothing Then Return False
             Dim v As New List(Of UShort())
             For Each b As BigConfig In Blocks()
                 v.Add(d(b.Name).Split(","c).Select(Function(s) UShort.Parse(s)).ToArray())
@@ -180,5 +175,21 @@ Public Class HAT600R
             debugPrint(ex.ToString(), False)
             Return False
         End Try
+    End Function
+
+    ''' <summary>Writes a *.hgm: "Model=" the configured model, then the given lines (also FrmMain's P family).</summary>
+    Public Shared Sub WriteHgm(ByVal FileName As String, ByVal lines As IEnumerable(Of String))
+        File.WriteAllLines(FileName, {"Model=" & ContrConfigName}.Concat(lines), System.Text.Encoding.UTF8)
+    End Sub
+
+    ''' <summary>A *.hgm's "key=value" lines; Nothing when it is for another model than the configured one.</summary>
+    Public Shared Function ReadHgm(ByVal FileName As String) As Dictionary(Of String, String)
+        Dim d As New Dictionary(Of String, String)
+        For Each l As String In File.ReadAllLines(FileName, System.Text.Encoding.UTF8)
+            Dim k As Integer = l.IndexOf("="c)
+            If k > 0 Then d(l.Substring(0, k)) = l.Substring(k + 1)
+        Next
+        If d("Model") <> ContrConfigName Then Return Nothing
+        Return d
     End Function
 End Class
