@@ -99,8 +99,6 @@ Public Class HAT600R
                 page = New frm_Adjust
         End Select
         If page Is Nothing Then Exit Sub
-        ' The calibration read runs only while 数据校准 is the open page.
-        ComCmd.ReadJZData = e.Node.Name = "数据校准"
         fr.Close()
         fr = page
         fr.MdiParent = Frm_MDI

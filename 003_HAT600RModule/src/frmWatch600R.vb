@@ -711,9 +711,6 @@ Partial Public Class frmWatch600R
             Label10.Text = GetStr(UseStr.故障报警)
 
         End If
-        For Each btn As Button In New Button() {BtnA_1, BtnA_2, BtnA_3, BtnA_4, BtnA_5, BtnA_6, BtnB_1, BtnB_2, BtnB_3, BtnB_4, BtnB_5, BtnB_6}
-            btn.Text = GetDisplayStr(New String() {"输出", "不输出"}, New String() {"輸出", "不輸出"}, New String() {"On", "Off"}, IIf(btn.Name.StartsWith("BtnA"), 0, 1))
-        Next
        
     End Sub
 

@@ -782,8 +782,8 @@ Partial Public Class frm_Adjust
     End Sub
 
     Private Sub ResizedFlowLayoutPanel()
-        ' The current group is shown only for the current-measuring models, as in Frm_Data.
-        If ContrMonitorName = "HAT600RS" Or ContrMonitorName = "HAT600RBI" Or ContrMonitorName = "HAT600RI" Then
+        ' The current group is shown only for HAT600RS, and every other model hides it.
+        If ContrMonitorName = "HAT600RS" Then
             GroupBox4.Visible = True
         Else
             GroupBox4.Visible = False
