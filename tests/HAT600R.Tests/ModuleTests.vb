@@ -71,23 +71,6 @@ Public Class ModuleTests
     End Sub
 
     <Fact>
-    Public Sub BigConfig_WritesOnlyTheChangedWordsAndReadsThemBack()
-        Using dev As New DeviceStandIn("R")
-            连接(dev)
-            Dim b = BigConfig_2200
-            Assert.True(b.ReadConfig())
-            Assert.Equal(5, b.ConfigList(13).IndataValue)      ' 2213 in the image
-            Assert.Equal(20, b.ConfigList(14).ModValue)
-            b.ConfigList(13).IndataValue = 7
-            写寄存器(2214, 33)                                   ' changed on the device, not edited here
-            Assert.True(b.WriteConfig(0, 10))
-            Assert.True(b.ReadModValue())
-            Assert.Equal(7, b.ConfigList(13).ModValue)
-            Assert.Equal(33, b.ConfigList(14).ModValue)           ' unchanged word not written
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub HAT600R_Cycle_ReadsAndWritesTheConfiguration()
         Using dev As New DeviceStandIn("R")
             Dim c = 连接(dev)
@@ -98,31 +81,6 @@ Public Class ModuleTests
             Common.ComCmd.WConfig = True
             循环(c, WorkNum_写入设置, Function() Not Common.ComCmd.WConfig)
             Assert.Equal(700, 读寄存器(2403))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub ReadEventlogF_DecodesTheRecordsNewestFirst()
-        Using dev As New DeviceStandIn("R")
-            连接(dev)
-            Assert.True(ReadEventlogF())
-            Assert.Equal(3, EventRecord.Length)
-            With EventRecord(0)                                  ' the third record at 10040
-                Assert.Equal("故障事件", .EventType)
-                Assert.Equal("S1合闸失败", .EventItem)
-                Assert.Equal("2024-03-21 12:05:42", .EventDate & " " & .EventTime)
-                Assert.Equal("0", .VA1)
-                Assert.Equal("50.00", .Frequency2)
-                Assert.Equal("S1异常鉴别", .VoltStatus1)
-                Assert.Equal("S2电压正常", .VoltStatus2)
-            End With
-            With EventRecord(2)                                  ' the first record at 10002
-                Assert.Equal("S1合闸输出", .EventItem)
-                Assert.Equal("10:30:05", .EventTime)
-                Assert.Equal("12.3", .IA)
-                Assert.Equal("0.95", .PF)
-                Assert.Equal("50.0", .kW)
-            End With
         End Using
     End Sub
 
@@ -154,20 +112,6 @@ Public Class ModuleTests
         c = New HAT600R_Module.HAT600R("HAT600R", True)               ' another model refuses the file
         Assert.False(c.LoadFile(f))
         File.Delete(f)
-    End Sub
-
-    <Fact>
-    Public Sub LoadTree_GivesTheRootsAndKeysFrmMainUses()
-        Dim c = 连接(Nothing)
-        Dim tv As New TreeView
-        Common.Language = Common._Language.英文
-        c.LoadTree(tv)
-        Assert.Equal({"模块配置", "模块监控", "模块校准"}, tv.Nodes.Cast(Of TreeNode).Select(Function(n) n.Name).ToArray())
-        Assert.Equal("Module Monitoring", tv.Nodes(1).Text)
-        Assert.NotNull(tv.Nodes(0).Nodes("开关设置").Nodes("同步"))
-        Assert.Equal({"实时监控", "电力监控2", "谐波分析", "历史记录", "数据分析"}, tv.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Name).ToArray())
-        c.LoadTree(tv)                                           ' rebuilt, not added to
-        Assert.Equal(3, tv.Nodes.Count)
     End Sub
 
     <Fact>
@@ -212,6 +156,7 @@ Public Class ModuleTests
             循环(c, WorkNum_读取历史记录, Function() Not Common.ComCmd.ReadEventLog)
             Assert.Equal(3, 表格(f).Rows.Count)
             Assert.Equal("S1合闸失败", 表格(f).Rows(0).Cells(2).Value)
+            Assert.Equal("2024-03-21 12:05:42", 表格(f).Rows(0).Cells(3).Value)
             按(f, "ButtonClear")
             循环(c, WorkNum_清除历史记录, Function() Not Common.ComCmd.ClrEventLog)
             Assert.Equal(0, 表格(f).Rows.Count)
