@@ -7,7 +7,7 @@
 ' It listens on 127.0.0.1 only. The first port speaks Modbus TCP (MBAP framing as NorleNix.ModbusTCP builds it); the
 ' second takes Modbus RTU frames (CRC low byte first) over TCP: socat makes it a serial port, and the USB stand-in
 ' (stubs/USB_HID_600R.vb) carries its reports to it. Each port takes any number of clients, one after another or at once.
-' Memory: 65536 holding registers, 65536 coils, and flash 0x08000000-0x0803FFFF (functions 9/10/11; byte addresses
+' Memory: 65536 holding registers and flash 0x08000000-0x0803FFFF (functions 9/10/11; byte addresses
 ' below 0x08000000 reach the registers, byte B being half of register 10000 + B \ 2, high byte first).
 ' Every slave address is answered and echoed, 0 included. From version 16 at 9905 ("V1.6") functions 9 and 10 get
 ' the 11-byte "02 55 AA" reply; below it function 9 is echoed and function 10 gets its 7-byte header back.
@@ -20,7 +20,6 @@ Imports System.Threading
 
 Module DeviceStandIn
     ReadOnly 寄存器(65535) As UShort
-    ReadOnly 线圈(65535) As Boolean
     Const FlashBase As Long = &H8000000
     ReadOnly Flash(&H3FFFF) As Byte
     ReadOnly 锁 As New Object
@@ -137,7 +136,7 @@ Module DeviceStandIn
             Do While buf.Count >= 2
                 Dim len As Integer
                 Select Case buf(1)
-                    Case 1 To 6 : len = 8
+                    Case 3, 5, 6 : len = 8
                     Case 9 : len = 10
                     Case 11 : len = 9
                     Case 10 : len = If(buf.Count >= 7, 9 + buf(6), 7)
@@ -183,29 +182,16 @@ Module DeviceStandIn
         Dim r As New List(Of Byte) From {a, fn}
         SyncLock 锁
             Select Case fn
-                Case 1, 3, 4
+                Case 3
                     Dim start = Word(q, 2), n = Word(q, 4)
-                    If fn = 1 Then
-                        r.Add(CByte(((n + 7) \ 8) And 255))
-                        For i = 0 To (n + 7) \ 8 - 1
-                            Dim v = 0
-                            For k = 0 To 7
-                                If i * 8 + k < n AndAlso 线圈((start + i * 8 + k) And &HFFFF) Then v = v Or (1 << k)
-                            Next
-                            r.Add(CByte(v))
-                        Next
-                    Else
-                        If start <= 1106 AndAlso start + n > 1100 Then 走时()
-                        r.Add(CByte((2 * n) And 255))
-                        For i = 0 To n - 1
-                            Dim v = 寄存器((start + i) And &HFFFF)
-                            r.Add(CByte(v >> 8))
-                            r.Add(CByte(v And 255))
-                        Next
-                    End If
+                    r.Add(CByte((2 * n) And 255))
+                    For i = 0 To n - 1
+                        Dim v = 寄存器((start + i) And &HFFFF)
+                        r.Add(CByte(v >> 8))
+                        r.Add(CByte(v And 255))
+                    Next
                 Case 5, 6
                     If fn = 5 Then
-                        线圈(Word(q, 2)) = Word(q, 4) <> 0
                         线圈动作(Word(q, 2), Word(q, 4) <> 0)
                     Else
                         寄存器(Word(q, 2)) = CUShort(Word(q, 4))
@@ -262,15 +248,6 @@ Module DeviceStandIn
             Dim r = CInt(10000 + b \ 2)
             寄存器(r) = CUShort(If(b Mod 2 = 0, (寄存器(r) And &HFF) Or (CInt(v) << 8), (寄存器(r) And &HFF00) Or v))
         End If
-    End Sub
-
-    ''' <summary>The controller clock at 1100-1106: yy, month, day, weekday, hour, minute, second.</summary>
-    Sub 走时()
-        Dim t = Now
-        Dim v() As Integer = {t.Year Mod 100, t.Month, t.Day, t.DayOfWeek, t.Hour, t.Minute, t.Second}
-        For i = 0 To 6
-            寄存器(1100 + i) = CUShort(v(i))
-        Next
     End Sub
 
     ''' <summary>Remote-control coils (15000 + code - 1) move the status bits the watch page shows.</summary>
