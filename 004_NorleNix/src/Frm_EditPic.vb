@@ -282,9 +282,6 @@ Public Class Frm_EditPic
         Next
     End Sub
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
-        Call AddRecord()
-        Button8.Enabled = True
-        Button9.Enabled = False
         For i = 0 To PointArr.GetLength(0) - 1
             For j = 0 To PointArr.GetLength(1) - 1
                 If PointArr(i, j) Then

@@ -28,10 +28,6 @@ Public Class InPW
         End If
         Me.Close()
     End Sub
-    '只允许输入数字
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
-        If Not Char.IsDigit(e.KeyChar) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
-    End Sub
 
     Public Sub Linguister()
         If Common.Language = Common._Language.简体中文 Then

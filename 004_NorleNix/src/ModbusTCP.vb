@@ -310,10 +310,10 @@ Public Class ModbusTCP
             CallReturnInfo(&HFF, &HFF, InfoNum.Err_SendFail)
         End If
     End Sub
+    Private RecLen As Integer
     ''' <summary>
     ''' Callers poll ReadSuccess and ReadData. ReadSuccess was cleared in WriteAsyncData.
     ''' </summary>
-    Private RecLen As Integer
     Private Sub OnReceive(result As IAsyncResult)
         ' 0 bytes means the peer closed the link. A reply split across segments is read on until
         ' ReadByteLen bytes, or the whole frame its MBAP length gives, are in.
