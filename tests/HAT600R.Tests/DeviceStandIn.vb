@@ -4,22 +4,17 @@ Imports System.Net.Sockets
 
 ''' <summary>
 ''' Test fixture: starts the built device stand-in (stubs/DeviceStandIn, a stand-in for the controller) with mono on
-''' 127.0.0.1 and stops it on Dispose. Image "R" (HAT600R.image, model 223, V1.6), "P" (HAT600P.image, model 203,
-''' V1.2) or the path of an image file; a port of 0 takes a free one. The constructor returns once both ports accept.
-''' Usage: Using dev As New DeviceStandIn("R") ... dev.TcpPort / dev.RtuPort ... End Using (or IClassFixture).
+''' 127.0.0.1 on two free ports and stops it on Dispose. Image "R" (HAT600R.image, model 223, V1.6) or "P"
+''' (HAT600P.image, model 203, V1.2). The constructor returns once both ports accept.
+''' Usage: Using dev As New DeviceStandIn("R") ... dev.TcpPort / dev.RtuPort ... End Using.
 ''' </summary>
 Public Class DeviceStandIn
     Implements IDisposable
     Public ReadOnly TcpPort As Integer
     Public ReadOnly RtuPort As Integer
-    Public ReadOnly ImageFile As String
     Private ReadOnly 进程 As Process
 
-    Public Sub New()
-        Me.New("R")
-    End Sub
-
-    Public Sub New(image As String, Optional tcpPort As Integer = 0, Optional rtuPort As Integer = 0)
+    Public Sub New(image As String)
         ' tests/HAT600R.Tests/bin/<Configuration>/net48 -> the stand-in built in the same configuration
         Dim here = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
         Dim root = here
@@ -27,19 +22,15 @@ Public Class DeviceStandIn
             root = Path.GetDirectoryName(root)
         End While
         Dim exeDir = Path.Combine(root, "stubs", "DeviceStandIn", "bin", Path.GetFileName(Path.GetDirectoryName(here)), "net48")
-        Select Case image
-            Case "R" : ImageFile = Path.Combine(exeDir, "HAT600R.image")
-            Case "P" : ImageFile = Path.Combine(exeDir, "HAT600P.image")
-            Case Else : ImageFile = Path.GetFullPath(image)
-        End Select
-        Dim l1 As New TcpListener(IPAddress.Loopback, tcpPort), l2 As New TcpListener(IPAddress.Loopback, rtuPort)
+        Dim imageFile = Path.Combine(exeDir, "HAT600" & image & ".image")
+        Dim l1 As New TcpListener(IPAddress.Loopback, 0), l2 As New TcpListener(IPAddress.Loopback, 0)
         l1.Start()
         l2.Start()
         Me.TcpPort = CType(l1.LocalEndpoint, IPEndPoint).Port
         Me.RtuPort = CType(l2.LocalEndpoint, IPEndPoint).Port
         l1.Stop()
         l2.Stop()
-        Dim psi As New ProcessStartInfo("mono", String.Format("""{0}"" {1} {2} ""{3}""", Path.Combine(exeDir, "DeviceStandIn.exe"), Me.TcpPort, Me.RtuPort, ImageFile))
+        Dim psi As New ProcessStartInfo("mono", String.Format("""{0}"" {1} {2} ""{3}""", Path.Combine(exeDir, "DeviceStandIn.exe"), Me.TcpPort, Me.RtuPort, imageFile))
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
         psi.RedirectStandardError = True

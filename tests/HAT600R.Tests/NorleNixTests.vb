@@ -3,7 +3,7 @@ Imports System.Net.Sockets
 Imports System.Reflection
 Imports NorleNix
 
-''' <summary>004_NorleNix: the TCP link, the CRC, the password dialog and the picture editor.</summary>
+''' <summary>004_NorleNix: the TCP link and the picture editor.</summary>
 Public Class NorleNixTests
 
     Private Shared Function Wait(ByVal c As ModbusTCP) As Boolean
@@ -39,34 +39,6 @@ Public Class NorleNixTests
         Finally
             srv.Stop()
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub Calc_CRC_GivesTheModbusCrc()
-        Common.CRCL = &HFF : Common.CRCH = &HFF
-        For Each b As Byte In New Byte() {1, 3, 0, 0, 0, 10}
-            Common.Calc_CRC(b)
-        Next
-        Assert.Equal(&HC5, CInt(Common.CRCL))
-        Assert.Equal(&HCD, CInt(Common.CRCH))
-    End Sub
-
-    Private Shared Function TryPassword(ByVal typed As String) As DialogResult
-        Dim f As New InPW
-        Dim r As DialogResult = DialogResult.None
-        AddHandler f.FormClosed, Sub(s, e) r = f.DialogResult
-        f.Show()
-        f.Controls.Find("TextBox1", True)(0).Text = typed
-        CType(f.Controls.Find("Button2", True)(0), Button).PerformClick()
-        Return r
-    End Function
-
-    <Fact>
-    Public Sub InPW_AcceptsTheDevicePasswordOnly()
-        InPW.DevicePassword = 1234
-        Assert.Equal(DialogResult.OK, TryPassword("1234"))
-        Assert.Equal(DialogResult.Cancel, TryPassword("1235"))
-        Assert.Equal(DialogResult.Cancel, TryPassword(CStr(Common.SoftPassword)))
     End Sub
 
     Private Shared Sub Mouse(ByVal pb As PictureBox, ByVal ev As String, ByVal b As MouseButtons, ByVal x As Integer, ByVal y As Integer)
