@@ -17,22 +17,8 @@ Public Class Frm_Event
         ComCmd.ClrEventLog = True
     End Sub
 
-    ''' <summary>
-    ''' One row per EventRecord, newest first. Currents, PF and kW show for HAT600RS/RBI/RI only;
-    ''' the wiring mode (2000 offset 8) hides phase C (2) or phases B and C (3).
-    ''' </summary>
+    ''' <summary>One row per EventRecord, newest first.</summary>
     Public Sub UI_ReadLog()
-        Dim 电流 As Boolean = ContrConfigName = "HAT600RS" Or ContrConfigName = "HAT600RBI" Or ContrConfigName = "HAT600RI"
-        Dim 接线 As Integer = BigConfig_2000.ConfigList(8).ModValue
-        ColumnVB1.Visible = 接线 <> 3
-        ColumnVB2.Visible = 接线 <> 3
-        ColumnVC1.Visible = 接线 <> 2 And 接线 <> 3
-        ColumnVC2.Visible = 接线 <> 2 And 接线 <> 3
-        ColumnIA.Visible = 电流
-        ColumnIB.Visible = 电流 And 接线 <> 3
-        ColumnIC.Visible = 电流 And 接线 <> 2 And 接线 <> 3
-        ColumnPF.Visible = 电流
-        ColumnkW.Visible = 电流
         DataGridView1.Rows.Clear()
         If EventRecord Is Nothing Then Exit Sub
         For i As Integer = 0 To EventRecord.Length - 1

@@ -132,7 +132,7 @@ Public Class Frm_Sync
         End If
     End Sub
 
-    Private Sub EditConfig_5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_5.Load
+    Private Sub EditConfig_5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
 

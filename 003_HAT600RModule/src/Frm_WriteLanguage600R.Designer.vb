@@ -24,7 +24,6 @@ Partial Class Frm_WriteLanguage600R
         Me.Button1 = New System.Windows.Forms.Button
         Me.TextBox2 = New System.Windows.Forms.TextBox
         Me.Button2 = New System.Windows.Forms.Button
-        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.SuspendLayout()
         '
         'TextBox1
@@ -61,10 +60,6 @@ Partial Class Frm_WriteLanguage600R
         Me.Button2.TabIndex = 3
         Me.Button2.UseVisualStyleBackColor = True
         '
-        'Timer1
-        '
-        Me.Timer1.Interval = 500
-        '
         'Frm_WriteLanguage600R
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
@@ -83,5 +78,4 @@ Partial Class Frm_WriteLanguage600R
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Timer1 As System.Windows.Forms.Timer
 End Class

@@ -9,8 +9,6 @@ Public Class Frm_WriteLanguage600R
     Private Sub Frm_WriteLanguage600R_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
         TextBox1.Text = ZK.LanguagePath
-        Timer1.Enabled = True
-        Timer1_Tick(sender, e)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -39,10 +37,6 @@ Public Class Frm_WriteLanguage600R
             NewLangString_WriteZk = Len(AddFontStr) > 原字数
         End If
         ComCmd.WriteLangString = True
-    End Sub
-
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Button2.Enabled = Not (ComData_Err Or Com_Err Or ContrConfigName <> ContrMonitorName Or ComCmd.WriteLangString)
     End Sub
 
     Private Sub Linguister()

@@ -183,7 +183,6 @@ Public Class PagesTests
             f.Show()
             Assert.Equal("写入语言包", f.Text)
             控件(Of TextBox)(f, "TextBox2").Lines = {"Menu", "控制器"}
-            计时(f)
             ModuleTests.按(f, "Button2")
             Dim 文本 = Mod_RWWord600R.ZK.MenuString
             Assert.Equal(88, 文本.Length)                                    ' two entries of 22 bytes
