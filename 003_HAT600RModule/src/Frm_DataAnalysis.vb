@@ -21,7 +21,7 @@ Public Class Frm_DataAnalysis
         ComCmd.ReadMoreEventLog_Big = True
     End Sub
 
-    Private Sub ButtonData_Click(sender As Object, e As EventArgs) Handles ButtonData.Click, DataGridView1.CellDoubleClick
+    Private Sub ButtonData_Click(sender As Object, e As EventArgs) Handles ButtonData.Click
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         selectID = DataGridView1.CurrentRow.Index
         MoreEventRecord_SmallAddr = MoreEventRecord_Big(selectID).MoreEvent_SmallAddr
