@@ -270,7 +270,6 @@ Public Class Frm_Data
         If Language = _Language.简体中文 Then
             Me.Text = "数据记录"
             GroupBox18.Text = "数据记录"
-            Column1.HeaderText = "序号"
 
             With DataGridView1
             End With
@@ -285,7 +284,6 @@ Public Class Frm_Data
         ElseIf Language = _Language.繁体中文 Then
             Me.Text = "數據記錄"
             GroupBox18.Text = "數據記錄"
-            Column1.HeaderText = "序號"
 
             With DataGridView1
             End With
@@ -300,7 +298,6 @@ Public Class Frm_Data
         Else
             Me.Text = "Data Log"
             GroupBox18.Text = "Data Log"
-            Column1.HeaderText = "No."
 
             With DataGridView1
             End With
