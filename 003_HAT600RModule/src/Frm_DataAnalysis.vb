@@ -1,5 +1,3 @@
-Imports NorleNix.Common
-Imports HAT600R_Module.Mod_MoreEvent600R
 ''' <summary>
 ''' Black-box page (node 数据分析): the list of recorded events, one record's 60 samples opened in
 ''' Frm_Data, and clearing. The buttons raise request flags for Main_BigCycle; the module events

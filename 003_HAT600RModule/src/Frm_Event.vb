@@ -1,4 +1,3 @@
-Imports NorleNix.Common
 ''' <summary>
 ''' History-log page (node 历史记录). Read and Clear only raise the request flags; Main_BigCycle
 ''' reads or clears the log and then calls UI_ReadLog or ClearDatagridView while this is fr.

@@ -1,4 +1,3 @@
-Imports NorleNix.Common
 ''' <summary>
 ''' 曲线分析: the curves of one black-box record. Frm_Data hands in Points (Double(12, n - 1)) through
 ''' Tag; row i is the series Display_Item_C(i) and column j the sample j + 1. Each checked series is

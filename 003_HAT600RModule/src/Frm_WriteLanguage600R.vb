@@ -1,4 +1,3 @@
-Imports NorleNix.Common
 ''' <summary>
 ''' 写入语言包: a language pack is a text file with one menu string per line. Each line is encoded by
 ''' WriteZiKu into ZK.MenuString (22 bytes each); WriteLangString then lets Main_BigCycle's 写标准文本

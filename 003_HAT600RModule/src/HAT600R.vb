@@ -1,4 +1,3 @@
-Imports System.IO
 ''' <summary>
 ''' The controller class of the R family (HAT600RBI/RI/RB/R/RS) that FrmMain creates. Its tree uses
 ''' the node keys of FrmMain's tree (root 0 configuration, 1 monitoring, 2 calibration, where
@@ -139,7 +138,7 @@ Public Class HAT600R
             Next
             lines.Add("控制器描述1=" & Config_string.控制器描述1)
             lines.Add("控制器描述2=" & Config_string.控制器描述2)
-            File.WriteAllLines(FileName, lines, System.Text.Encoding.UTF8)
+            IO.File.WriteAllLines(FileName, lines, System.Text.Encoding.UTF8)
             Return True
         Catch ex As Exception
             debugPrint(ex.ToString(), False)
@@ -154,7 +153,7 @@ Public Class HAT600R
     Public Overrides Function LoadFile(ByVal FileName As String) As Boolean
         Try
             Dim d As New Dictionary(Of String, String)
-            For Each l As String In File.ReadAllLines(FileName, System.Text.Encoding.UTF8)
+            For Each l As String In IO.File.ReadAllLines(FileName, System.Text.Encoding.UTF8)
                 Dim k As Integer = l.IndexOf("="c)
                 If k > 0 Then d(l.Substring(0, k)) = l.Substring(k + 1)
             Next

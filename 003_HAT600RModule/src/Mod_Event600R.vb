@@ -1,4 +1,3 @@
-Imports NorleNix.SharedFun
 ''' <summary>
 ''' The event log at EventAddr (Define_600R): 10000 = record count, 10001 = split point, then 19
 ''' registers per record from 10002 (as 002 Mod_Event does for the sibling family). The records go
