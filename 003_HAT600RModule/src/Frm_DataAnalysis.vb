@@ -1,5 +1,3 @@
-Imports NorleNix.Common
-Imports HAT600R_Module.Mod_MoreEvent600R
 ''' <summary>
 ''' Black-box page (node 数据分析): the list of recorded events, one record's 60 samples opened in
 ''' Frm_Data, and clearing. The buttons raise request flags for Main_BigCycle; the module events
@@ -21,7 +19,7 @@ Public Class Frm_DataAnalysis
         ComCmd.ReadMoreEventLog_Big = True
     End Sub
 
-    Private Sub ButtonData_Click(sender As Object, e As EventArgs) Handles ButtonData.Click, DataGridView1.CellDoubleClick
+    Private Sub ButtonData_Click(sender As Object, e As EventArgs) Handles ButtonData.Click
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         selectID = DataGridView1.CurrentRow.Index
         MoreEventRecord_SmallAddr = MoreEventRecord_Big(selectID).MoreEvent_SmallAddr

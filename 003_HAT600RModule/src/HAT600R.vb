@@ -1,4 +1,3 @@
-Imports System.IO
 ''' <summary>
 ''' The controller class of the R family (HAT600RBI/RI/RB/R/RS) that FrmMain creates. Its tree uses
 ''' the node keys of FrmMain's tree (root 0 configuration, 1 monitoring, 2 calibration, where
@@ -99,8 +98,6 @@ Public Class HAT600R
                 page = New frm_Adjust
         End Select
         If page Is Nothing Then Exit Sub
-        ' The calibration read runs only while 数据校准 is the open page.
-        ComCmd.ReadJZData = e.Node.Name = "数据校准"
         fr.Close()
         fr = page
         fr.MdiParent = Frm_MDI
@@ -179,13 +176,13 @@ Public Class HAT600R
 
     ''' <summary>Writes a *.hgm: "Model=" the configured model, then the given lines (also FrmMain's P family).</summary>
     Public Shared Sub WriteHgm(ByVal FileName As String, ByVal lines As IEnumerable(Of String))
-        File.WriteAllLines(FileName, {"Model=" & ContrConfigName}.Concat(lines), System.Text.Encoding.UTF8)
+        IO.File.WriteAllLines(FileName, {"Model=" & ContrConfigName}.Concat(lines), System.Text.Encoding.UTF8)
     End Sub
 
     ''' <summary>A *.hgm's "key=value" lines; Nothing when it is for another model than the configured one.</summary>
     Public Shared Function ReadHgm(ByVal FileName As String) As Dictionary(Of String, String)
         Dim d As New Dictionary(Of String, String)
-        For Each l As String In File.ReadAllLines(FileName, System.Text.Encoding.UTF8)
+        For Each l As String In IO.File.ReadAllLines(FileName, System.Text.Encoding.UTF8)
             Dim k As Integer = l.IndexOf("="c)
             If k > 0 Then d(l.Substring(0, k)) = l.Substring(k + 1)
         Next
