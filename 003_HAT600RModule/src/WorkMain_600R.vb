@@ -107,8 +107,8 @@ Module WorkMain_600R
                         ' ModAddr; TestConnect is True only for this one exchange.
                         If Not ReadWriteData(0, 6, Addr_Config_3400 + 1, CUShort(WriteModaddr), 0, -1, 100) Then
                             WorkNum = 0
+                            WriteModaddr = 0
                         End If
-                        WriteModaddr = 0
                         TestConnect = False
                     End If
                     ' Jumps to WorkNum_读取字库 - 1 so the increment on the next call lands on the
