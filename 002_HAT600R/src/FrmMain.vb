@@ -636,11 +636,11 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The menu item (Ctrl+R) reads as the toolbar button does, switching the model first when the
-    ''' connected one differs.
+    ''' Unlike the toolbar button, this only raises the read flag. It does no model comparison or
+    ''' switch.
     ''' </summary>
     Private Sub ReadToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ReadToolStripMenuItem.Click
-        ReadToolStripButton_Click(sender, e)
+        ComCmd.RConfig = True
     End Sub
 
     Private Sub BtnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCancel.Click

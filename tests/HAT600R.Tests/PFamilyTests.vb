@@ -43,7 +43,7 @@ Public Class PFamilyTests
             Dim f = Prog.Connect(dev, DialogResult.Cancel)
             Assert.True(Prog.Pump(Function() Prog.C("ReadToolStripButton").Enabled And NorleNix.Common.ContrMonitorName = "HAT600P"))
             Prog.Boxes.Clear()
-            Prog.C("ReadToolStripMenuItem").PerformClick()
+            Prog.C("ReadToolStripButton").PerformClick()
             Assert.True(Prog.Pump(Function() Prog.Boxes.Contains("读取配置完成")))
             Assert.Equal("HAT600P", NorleNix.Common.ContrConfigName)
             Assert.Equal(4321, CInt(Prog.D("IndataConfig")(10)))
