@@ -1,6 +1,6 @@
 ' USB_HID_600R: a STAND-IN for the controller's USB HID device (compiled into NorleNix from stubs/). It carries each
 ' report, an RTU frame with its CRC, to the device stand-in's RTU port over loopback TCP ("localhost", IPv4) and hands
-' back the reply. Port: the stand-in's RTU port (5020, tests set theirs).
+' back the reply. Port: the stand-in's RTU port, set from the settings file.
 Imports System.Net.Sockets
 
 Public Class USB_HID_600R

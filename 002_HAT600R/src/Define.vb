@@ -83,7 +83,7 @@ Module Define
 #Region "系统设置"
     ''' <summary>
     ''' The settings file that ships beside the program: one "key=value" per line. The keys are
-    ''' InitStr (into InitValue by index) and 波特率, 校验位, 停止位, IP, 模块地址.
+    ''' InitStr (into InitValue by index) and 波特率, 校验位, 停止位, IP, 模块地址, USB.
     ''' </summary>
     Public SettingFile As String = IO.Path.Combine(Application.StartupPath, "HAT600R.ini")
     ''' <summary>The Modbus TCP port OpenCom connects to (tests point it at their stand-in).</summary>
@@ -106,6 +106,7 @@ Module Define
                 Case "校验位" : Common._Parity = Val(v)
                 Case "停止位" : Common._StopBits = Val(v)
                 Case "模块地址" : Common.ModAddr = Val(v)
+                Case "USB" : USB_HID_600R.Port = Val(v)
                 Case "IP"
                     Dim ip() As String = v.Split(".")
                     If ip.Length = 4 Then

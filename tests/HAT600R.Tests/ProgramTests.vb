@@ -130,7 +130,7 @@ Friend Module Prog
         If f Is Nothing Then
             Prog.SetD("SettingFile", IO.Path.Combine(IO.Path.GetTempPath(), "prog-test.ini"))
             IO.File.WriteAllLines(Prog.D("SettingFile"), {"模块=HAT600PB", "语言=简体中文", "端口=TCP/IP", "技术员1=11", "技术员2=22", "工程师=33",
-                "Update=0", "波特率=19200", "校验位=2", "停止位=2", "IP=127.0.0.1", "模块地址=5"})
+                "Update=0", "波特率=19200", "校验位=2", "停止位=2", "IP=127.0.0.1", "模块地址=5", "USB=1"})
             AddHandler answer.Tick, AddressOf Answer_Tick
             f = New HAT600R.FrmMain
             f.Show()
