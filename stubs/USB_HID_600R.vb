@@ -1,6 +1,7 @@
 ' USB_HID_600R: a STAND-IN for the controller's USB HID device (compiled into NorleNix from stubs/). It carries each
 ' report, an RTU frame with its CRC, to the device stand-in's RTU port over loopback TCP ("localhost", IPv4) and hands
-' back the reply. Port: the stand-in's RTU port, set from the settings file.
+' back the reply. A USB link names no slave: the report goes on as address 0, which the device answers whatever its
+' module address. Port: the stand-in's RTU port, set from the settings file.
 Imports System.Net.Sockets
 
 Public Class USB_HID_600R
@@ -39,7 +40,14 @@ Public Class USB_HID_600R
         Try
             收取()
             收到.Clear()
-            Return 连接.Client.Send(data)
+            Dim f = CType(data.Clone(), Byte())
+            f(0) = 0
+            Common.CRCL = &HFF : Common.CRCH = &HFF
+            For i = 0 To f.Length - 3
+                Common.Calc_CRC(f(i))
+            Next
+            f(f.Length - 2) = Common.CRCL : f(f.Length - 1) = Common.CRCH
+            Return 连接.Client.Send(f)
         Catch ex As Exception
             Close()
             Return 0

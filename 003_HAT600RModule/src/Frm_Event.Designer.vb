@@ -54,13 +54,13 @@ Partial Class Frm_Event
         Me.DataGridView1.Location = New System.Drawing.Point(12, 12)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.RowHeadersVisible = False
-        Me.DataGridView1.Size = New System.Drawing.Size(1016, 680)
+        Me.DataGridView1.Size = New System.Drawing.Size(616, 480)
         Me.DataGridView1.TabIndex = 0
         '
         'ButtonRead
         '
         Me.ButtonRead.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ButtonRead.Location = New System.Drawing.Point(832, 704)
+        Me.ButtonRead.Location = New System.Drawing.Point(432, 504)
         Me.ButtonRead.Name = "ButtonRead"
         Me.ButtonRead.Size = New System.Drawing.Size(90, 30)
         Me.ButtonRead.TabIndex = 1
@@ -69,7 +69,7 @@ Partial Class Frm_Event
         'ButtonClear
         '
         Me.ButtonClear.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ButtonClear.Location = New System.Drawing.Point(938, 704)
+        Me.ButtonClear.Location = New System.Drawing.Point(538, 504)
         Me.ButtonClear.Name = "ButtonClear"
         Me.ButtonClear.Size = New System.Drawing.Size(90, 30)
         Me.ButtonClear.TabIndex = 2
@@ -139,7 +139,7 @@ Partial Class Frm_Event
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1040, 746)
+        Me.ClientSize = New System.Drawing.Size(640, 546)
         Me.Controls.Add(Me.DataGridView1)
         Me.Controls.Add(Me.ButtonRead)
         Me.Controls.Add(Me.ButtonClear)

@@ -167,6 +167,7 @@ Public Class HAT600R
             Config_string.控制器描述2 = d("控制器描述2")
             ReadValueFlag = True
             If fr IsNot Nothing AndAlso Not fr.IsDisposed AndAlso fr.Visible Then UI_Set_fr_From()
+            ReadValueFlag = False
             Return True
         Catch ex As Exception
             debugPrint(ex.ToString(), False)

@@ -221,6 +221,8 @@ Module WorkMain_600R
                         Threading.Thread.Sleep(450)
                         ReadValueFlag = True
                         FromRefresh()
+                        ' Once the page shows what was read, its edits are its own again.
+                        ReadValueFlag = False
                         ProgressBarShow(-1)
                         If bResetConfigLib Then
                             RaiseEvent Ev_ChangeTreeview()

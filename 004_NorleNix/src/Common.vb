@@ -513,8 +513,8 @@ Public Class Common
         End If
     End Sub
     Public Shared Sub UI_Set_fr_From()
-        If fr IsNot Nothing AndAlso Not fr.IsDisposed Then
-            ' Hiding then showing again forces fr to re-show and repaint.
+        If fr IsNot Nothing AndAlso Not fr.IsDisposed AndAlso fr.Visible Then
+            ' Hiding then showing again forces a shown page to re-show and repaint.
             fr.Visible = False
             fr.Visible = True
         End If

@@ -9,8 +9,9 @@
 ' (stubs/USB_HID_600R.vb) carries its reports to it. Each port takes any number of clients, one after another or at once.
 ' Memory: 65536 holding registers and flash 0x08000000-0x0803FFFF (functions 9/10/11; byte addresses
 ' below 0x08000000 reach the registers, byte B being half of register 10000 + B \ 2, high byte first).
-' Every slave address is answered and echoed, 0 included. From version 16 at 9905 ("V1.6") functions 9 and 10 get
-' the 11-byte "02 55 AA" reply; below it function 9 is echoed and function 10 gets its 7-byte header back.
+' Over RTU a request is answered, its slave address echoed, only for address 0 or the module address held at 3401
+' (a USB report comes as address 0); Modbus TCP answers every unit id. From version 16 at 9905 ("V1.6") functions
+' 9 and 10 get the 11-byte "02 55 AA" reply; below it function 9 is echoed and function 10 gets its 7-byte header back.
 ' Image lines: "address value [value ...] [*count]": the values fill consecutive registers (decimal or 0x hex),
 ' "*count" repeats them; "#" starts a comment. Registers not named are 0; flash starts erased (FF).
 Imports System.IO
@@ -151,6 +152,7 @@ Module DeviceStandIn
                     Exit Do
                 End If
                 buf.RemoveRange(0, len)
+                If frame(0) <> 0 AndAlso frame(0) <> 寄存器(3401) Then Continue Do
                 Dim ans = Answer(frame.Take(len - 2).ToArray(), False)
                 Dim reply(ans.Length + 1) As Byte
                 ans.CopyTo(reply, 0)

@@ -150,8 +150,11 @@ Public Class ModuleTests
         Using dev As New DeviceStandIn("R")
             Dim c = 连接(dev)
             Common.Frm_MDI.Show()
+            Common.Frm_MDI.ClientSize = New Size(982, 726)                 ' FrmMain's page area at the start
             Dim f = 打开(c, "历史记录")
             Assert.IsType(Of Frm_Event)(f)
+            Application.DoEvents()
+            Assert.InRange(f.Controls("ButtonClear").Right, 0, f.ClientSize.Width)
             按(f, "ButtonRead")
             循环(c, WorkNum_读取历史记录, Function() Not Common.ComCmd.ReadEventLog)
             Assert.Equal(3, 表格(f).Rows.Count)

@@ -51,9 +51,11 @@ Public Class PFamilyTests
 
             Prog.D("IndataConfig")(11) = 77
             Prog.Reply = DialogResult.OK
+            NorleNix.Common.fr = New Form                                   ' as at the start: the P family opens no page
             Prog.C("WriteToolStripButton").PerformClick()
             Assert.True(Prog.Pump(Function() Prog.Boxes.Contains("模块配置写入完成")))
             Assert.Equal(77, Register(dev, 2011))
+            Assert.False(NorleNix.Common.fr.Visible)                        ' the bare fr is not shown
             Assert.Equal(4321, Register(dev, 2010))
         End Using
     End Sub

@@ -59,7 +59,9 @@ Public Class PagesTests
             Common.ComCmd.RConfig = True
             ModuleTests.循环(c, WorkNum_读取参数, Function() Not Common.ComCmd.RConfig)
             Assert.Equal(8L, 压差.CValue)
-            压差.CValue = 9                                                  ' written as FrmMain's Write does
+            压差.CValue = 9
+            f.Enabled = False : f.Enabled = True                             ' the write's dialog disables the page (Mono)
+            Common.ReadValueFlag = False                                     ' written as FrmMain's Write does
             Common.ReadValueFlag = False
             Common.UI_Set_fr_From()
             Common.ComCmd.WConfig = True
@@ -71,6 +73,8 @@ Public Class PagesTests
             压差.CValue = 3
             Assert.True(c.LoadFile(file))
             Assert.Equal(11L, 压差.CValue)
+            压差.CValue = 4 : f.Enabled = False                              ' Save As's dialog after an open
+            Assert.Equal(4L, 压差.CValue)
             IO.File.Delete(file)
             Common.Frm_MDI.Close()
         End Using
@@ -136,7 +140,7 @@ Public Class PagesTests
         Dim small As Array
         Using dev As New DeviceStandIn("R")
             ModuleTests.连接(dev)                                           ' HAT600R: no current columns
-            ModuleTests.写寄存器(30006 + 15 * 5, 205)                       ' black box 1, sample 6, UA1
+            ModuleTests.写寄存器(30006 + 15 * 59, 205)                      ' black box 1, sample 60, UA1
             Assert.True(m.GetMethod("ReadMoreEventlog_Big").Invoke(Nothing, Nothing))
             Assert.True(m.GetMethod("ReadMoreEventlog_Small").Invoke(Nothing, {30002UI}))
             small = m.GetField("MoreEventRecord_Small").GetValue(Nothing)   ' as Frm_DataAnalysis hands it on
@@ -147,7 +151,7 @@ Public Class PagesTests
         f.Show()
         Dim g = 控件(Of DataGridView)(f, "DataGridView1")
         Assert.Equal(60, g.Rows.Count)
-        Assert.Equal("205", g.Item(g.Columns("ColumnVA1").Index, 5).Value)
+        Assert.Equal("205", g.Item(g.Columns("ColumnVA1").Index, 59).Value)
         计时(f)                                                             ' the 500 ms tick keeps the model's columns
         Assert.False(g.Columns("ColumnIA").Visible)
         Dim pts = CType(GetType(Frm_Data).GetField("Points", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Double(,))
