@@ -20,7 +20,12 @@ Public Class BigConfig
         Me.Count = Count
         Me.Name = Name
         For i As Integer = 0 To Count - 1
-            ConfigList.Add(New ConfigItem With {.InitValue = InitValues(i), .IndataValue = InitValues(i), .ModValue = InitValues(i), .Address = StartAddr + i})
+            Dim c As New ConfigItem
+            c.InitValue = InitValues(i)
+            c.IndataValue = InitValues(i)
+            c.ModValue = InitValues(i)
+            c.Address = StartAddr + i
+            ConfigList.Add(c)
         Next
     End Sub
 

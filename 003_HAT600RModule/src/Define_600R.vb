@@ -1,4 +1,4 @@
-﻿Public Module Define_600R
+Public Module Define_600R
     ''' <summary>
     ''' Declared without a size, so it is Nothing until it is assigned or ReDim'd, and indexing it
     ''' before then throws.

@@ -92,7 +92,6 @@ Public Class Frm_Power_600P_2
     ''' </summary>
     Private Sub Linguister()
         If Language = _Language.简体中文 Then
-            Me.Text = "电力监控2"
             GroupBox2.Text = "电参量显示"
             GroupBox5.Text = "累计"
 
@@ -105,7 +104,6 @@ Public Class Frm_Power_600P_2
             Label101.Text = "累计合闸次数"
 
         ElseIf Language = _Language.繁体中文 Then
-            Me.Text = "電力監控2"
             GroupBox2.Text = "電參量顯示"
             GroupBox5.Text = "累計 "
 
@@ -118,7 +116,6 @@ Public Class Frm_Power_600P_2
             Label101.Text = "累計合閘次數"
 
         Else
-            Me.Text = "Electricity Display 2"
             GroupBox2.Text = "Electricity quantity"
             GroupBox5.Text = "Total "
 

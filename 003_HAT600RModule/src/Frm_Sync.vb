@@ -86,7 +86,6 @@ Public Class Frm_Sync
     Private Sub Linguister()
         If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             '简体中文
-            Me.Text = "同步"
             GroupBox2.Text = "同步设置"
             Label3.Text = "同步失败报警动作"
             CheckBox1.Text = "同步并联切换使能"
@@ -101,7 +100,6 @@ Public Class Frm_Sync
             EditConfig_5.CName = "同步合分闸检测时间"
         ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             '繁体中文
-            Me.Text = "同步"
             GroupBox2.Text = "同步設置"
             Label3.Text = "同步失敗報警動作"
             CheckBox1.Text = "同步並聯切換使能"
@@ -116,7 +114,6 @@ Public Class Frm_Sync
             EditConfig_5.CName = "同步合分閘檢測時間"
         Else
             '英文
-            Me.Text = "Sync"
             GroupBox2.Text = "Sync Settings"
             Label3.Text = "Fail to Sync Action"
             CheckBox1.Text = "Sync Parallel Enabled"

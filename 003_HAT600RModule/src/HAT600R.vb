@@ -106,7 +106,7 @@ Public Class HAT600R
         fr.BackColor = Color.White
         fr.AutoScroll = True
         fr.Show()
-        TopLable.Text = fr.Text
+        TopLable.Text = e.Node.Text
         OpenNode = e.Node.Name
     End Sub
 
@@ -133,7 +133,11 @@ Public Class HAT600R
             End If
             Dim lines As New List(Of String)
             For Each b As BigConfig In Blocks()
-                lines.Add(b.Name & "=" & String.Join(",", b.ConfigList.Select(Function(c) c.IndataValue.ToString())))
+                Dim w(b.Count - 1) As String
+                For j As Integer = 0 To b.Count - 1
+                    w(j) = b.ConfigList(j).IndataValue.ToString()
+                Next
+                lines.Add(b.Name & "=" & String.Join(",", w))
             Next
             lines.Add("控制器描述1=" & Config_string.控制器描述1)
             lines.Add("控制器描述2=" & Config_string.控制器描述2)
@@ -155,8 +159,13 @@ Public Class HAT600R
             If d Is Nothing Then Return False
             Dim v As New List(Of UShort())
             For Each b As BigConfig In Blocks()
-                v.Add(d(b.Name).Split(","c).Select(Function(s) UShort.Parse(s)).ToArray())
-                If v.Last.Length <> b.Count Then Return False
+                Dim t As String() = d(b.Name).Split(","c)
+                If t.Length <> b.Count Then Return False
+                Dim w(t.Length - 1) As UShort
+                For j As Integer = 0 To t.Length - 1
+                    w(j) = UShort.Parse(t(j))
+                Next
+                v.Add(w)
             Next
             For i As Integer = 0 To v.Count - 1
                 For j As Integer = 0 To Blocks()(i).Count - 1

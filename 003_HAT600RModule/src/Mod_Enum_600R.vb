@@ -13,7 +13,6 @@ Public Module Mod_Enum_600R
     Public Const Addr_Config_3000 As UShort = 3000
     Public Const Addr_Config_3200 As UShort = 3200
     Public Const Addr_Config_3400 As UShort = 3400
-    Public Const Addr_Config_3600 As UShort = 3600
     Public Const Addr_Adjust_9000 As UShort = 9000
     Public Const Addr_ModuleInfo As UShort = 9900
     Public Const Addr_Fun_05 As UShort = 15000

@@ -548,7 +548,6 @@ Partial Public Class frmWatch600R
 
         ' Any language value other than the two Chinese ones falls through to the English branch.
         If Common.Language = Common._Language.简体中文 Then
-            Me.Text = "实时监控"
             LabelLoad.Text = "负载"
             Label88.Text = "备用"
             Label87.Text = "主用"
@@ -602,7 +601,6 @@ Partial Public Class frmWatch600R
             Label10.Text = GetStr(UseStr.故障报警)
 
         ElseIf Common.Language = Common._Language.繁体中文 Then
-            Me.Text = "實時監控"
             LabelLoad.Text = "負載"
             Label88.Text = "備用"
             Label87.Text = "主用"
@@ -659,7 +657,6 @@ Partial Public Class frmWatch600R
             ' place.
             Label17.Text = "S1"
             Label19.Text = "S2"
-            Me.Text = "Monitoring"
             LabelLoad.Text = "Load"
             Label88.Text = "Slave"
             Label87.Text = "Master"

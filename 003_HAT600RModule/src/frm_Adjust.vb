@@ -384,7 +384,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
     ''' <summary>
-    ''' Load 负载电压设置
+    ''' Load IN设置
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
@@ -427,8 +427,8 @@ Partial Public Class frm_Adjust
         If JZCSFlag = False Then
             Exit Sub
         End If
-        ' This restores only I1 to I3 at addresses 13 to 15. The load voltage at address 30 is
-        ' restored by ButtonMR5.
+        ' This restores only I1 to I3 at addresses 13 to 15. IN at address 30 is restored by
+        ' Button7.
         ReDim JZDataBuf(2)
 
         JZDataBuf(0) = 1000    'Load I1

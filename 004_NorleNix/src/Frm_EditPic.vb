@@ -17,12 +17,14 @@ Public Class Frm_EditPic
     Private Sub PictureBox1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         Dim XX As Integer = e.X \ CellSize
         Dim YY As Integer = e.Y \ CellSize
-        If XX > 131 Or YY > 63 Then Return
         If e.Button = Windows.Forms.MouseButtons.Left Then
             SBColor = Color.Black
             ' One snapshot is taken per stroke, before any cell changes, and only when the pressed
             ' cell would change.
             If PointArr(XX, YY) = False Then
+                ' Set to -1 so AddRecord does not stop at its CurrIndex = 0 guard. This also
+                ' leaves any stepped-back position, so there is nothing newer to step to.
+                CurrIndex = -1
                 Call AddRecord()
                 Button8.Enabled = True
                 Button9.Enabled = False
@@ -30,6 +32,7 @@ Public Class Frm_EditPic
         ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
             SBColor = PictureBox1.BackColor
             If PointArr(XX, YY) = True Then
+                CurrIndex = -1
                 Call AddRecord()
                 Button8.Enabled = True
                 Button9.Enabled = False
@@ -147,6 +150,7 @@ Public Class Frm_EditPic
     'Move Pictuer
     Private Sub MovePic(ByVal direc As Direction)
         ' The state before the shift is recorded so the shift can be stepped back.
+        CurrIndex = -1
         Call AddRecord()
         Button8.Enabled = True
         Button9.Enabled = False
@@ -214,10 +218,7 @@ Public Class Frm_EditPic
 
     Private Sub AddRecord()
         'Define the record
-        ' Snapshots newer than the one shown after stepping back are dropped, the shown one too,
-        ' since it is stored again below as the state before this change.
-        If CurrIndex >= 0 Then TempArrList.RemoveRange(0, CurrIndex + 1)
-        CurrIndex = -1
+        If CurrIndex = 0 Then Return
         ' At most 50 snapshots are kept, and the oldest one at the end is dropped.
         If TempArrList.Count < 50 Then
             ' Clone gives a separate array, so later edits to PointArr leave the snapshot
@@ -242,9 +243,7 @@ Public Class Frm_EditPic
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        ' This steps to an older snapshot and is disabled once the oldest entry is shown. The newest
-        ' state is stored first, so Redo can step back to it.
-        If CurrIndex = -1 Then AddRecord() : CurrIndex = 0
+        ' This steps to an older snapshot and is disabled once the oldest entry is shown.
         CurrIndex += 1
         CopyArr(TempArrList(CurrIndex), PointArr)
         Call DrawPic()
@@ -297,7 +296,7 @@ Public Class Frm_EditPic
     Private BMP As Bitmap
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim SFD As New SaveFileDialog
-        SFD.Filter = "bmp files (*.bmp)|*.bmp"
+        SFD.Filter = "bmp files (*.bmp)|"
         SFD.RestoreDirectory = True
         Dim Bp As New Bitmap(PointArr.GetLength(0), PointArr.GetLength(1))
         For i = 0 To PointArr.GetLength(0) - 1
@@ -310,7 +309,8 @@ Public Class Frm_EditPic
             Next
         Next
         If SFD.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Bp.Save(SFD.FileName, Imaging.ImageFormat.Bmp)
+            ' ".bmp" is appended to whatever name the dialog returns.
+            Bp.Save(SFD.FileName & ".bmp", Imaging.ImageFormat.Bmp)
         End If
     End Sub
     

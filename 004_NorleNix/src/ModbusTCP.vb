@@ -62,8 +62,8 @@ Public Class ModbusTCP
     End Sub
 
     ''' <summary>
-    ''' Waits up to Timeout for the attempt and gives True once connected. The outcome is also
-    ''' raised through OnRetrunInfo from ConnectCallback. An unparsable IP raises Err_IP at once.
+    ''' This only starts the attempt. The outcome is raised later through OnRetrunInfo from
+    ''' ConnectCallback. An unparsable IP raises Err_IP at once.
     ''' </summary>
     Public Function Connect() As Boolean
         Try
@@ -79,10 +79,7 @@ Public Class ModbusTCP
             tcpAsyCl.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReceiveTimeout, _timeout)
             Dim ipep As New IPEndPoint(ip, _port)
             AsynConnecting = True
-            connectDone.Reset()
             tcpAsyCl.BeginConnect(ipep, New AsyncCallback(AddressOf ConnectCallback), tcpAsyCl)
-            connectDone.WaitOne(_timeout)
-            Return tcpAsyCl.Connected
         Catch ex As System.Exception
             _connected = False
 
@@ -115,7 +112,7 @@ Public Class ModbusTCP
             End Try
 
         End If
-        connectDone.Set()
+
     End Sub
 
     Protected Overridable Sub CallReturnInfo(id As UShort, funNum As Byte, InfoNum As Byte)
@@ -292,7 +289,6 @@ Public Class ModbusTCP
                 Next
 
                 RecTimes = 0
-                RecLen = 0
                 tcpAsyCl.BeginReceive(tcpSyncClBuffer, 0, tcpSyncClBuffer.Length, SocketFlags.None, AddressOf OnReceive, tcpAsyCl)
             Catch ex As System.Exception
                 ' Reconnect only when the failure dropped the link. The request is not resent.
@@ -310,25 +306,11 @@ Public Class ModbusTCP
             CallReturnInfo(&HFF, &HFF, InfoNum.Err_SendFail)
         End If
     End Sub
-    Private RecLen As Integer
     ''' <summary>
     ''' Callers poll ReadSuccess and ReadData. ReadSuccess was cleared in WriteAsyncData.
     ''' </summary>
     Private Sub OnReceive(result As IAsyncResult)
-        ' 0 bytes means the peer closed the link. A reply split across segments is read on until
-        ' ReadByteLen bytes, or the whole frame its MBAP length gives, are in.
-        Dim n As Integer = 0
-        Try
-            n = DirectCast(result.AsyncState, Socket).EndReceive(result)
-            RecLen += n
-            If n > 0 And RecLen < ReadByteLen And (RecLen < 6 OrElse RecLen < 6 + tcpSyncClBuffer(4) * 256 + tcpSyncClBuffer(5)) Then
-                DirectCast(result.AsyncState, Socket).BeginReceive(tcpSyncClBuffer, RecLen, ReadByteLen - RecLen, SocketFlags.None, AddressOf OnReceive, result.AsyncState)
-                Return
-            End If
-        Catch ex As Exception
-            n = 0
-        End Try
-        If n = 0 Then
+        If Not result.IsCompleted Then
             ReadSuccess = False
 
             CallReturnInfo(&HFF, &HFF, InfoNum.Err_ReadFail)

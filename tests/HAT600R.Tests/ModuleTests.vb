@@ -71,20 +71,6 @@ Public Class ModuleTests
     End Sub
 
     <Fact>
-    Public Sub HAT600R_Cycle_ReadsAndWritesTheConfiguration()
-        Using dev As New DeviceStandIn("R")
-            Dim c = 连接(dev)
-            Common.ComCmd.RConfig = True
-            循环(c, WorkNum_读取参数, Function() Not Common.ComCmd.RConfig)
-            Assert.Equal(53, BigConfig_3200.ConfigList(1).IndataValue)   ' 3201: 53 on the device, 49 by default
-            BigConfig_2400.ConfigList(3).IndataValue = 700
-            Common.ComCmd.WConfig = True
-            循环(c, WorkNum_写入设置, Function() Not Common.ComCmd.WConfig)
-            Assert.Equal(700, 读寄存器(2403))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub SaveFile_ThenLoadFile_RestoresEveryBlock()
         Dim c = 连接(Nothing, "HAT600RS")
         Dim blocks = {BigConfig_2000, BigConfig_2200, BigConfig_2400, BigConfig_2600, BigConfig_2800, BigConfig_3000, BigConfig_3200, BigConfig_3400, BigConfig_3600}

@@ -130,7 +130,7 @@ Public Class PagesTests
         Assert.Equal("65541:07:09", 控件(Of Label)(f, "Label90").Text)
         Assert.Equal("1234.5", 控件(Of Label)(f, "Label94").Text)
         Assert.Equal("65539", 控件(Of Label)(f, "Label110").Text)
-        Assert.Equal("Electricity Display 2", f.Text)
+        Assert.Equal("Electricity Display 2", Common.TopLable.Text)
         Common.Frm_MDI.Close()
     End Sub
 
