@@ -97,7 +97,8 @@ Module Define
             If k < 1 Then Continue For
             Dim key As String = line.Substring(0, k).Trim
             Dim v As String = line.Substring(k + 1).Trim
-            If Array.IndexOf(InitStr, key) >= 0 Then InitValue(Array.IndexOf(InitStr, key)) = v
+            Dim i As Integer = Array.IndexOf(InitStr, key)
+            If i >= 0 Then InitValue(i) = v
             Select Case key
                 Case "模块" : Common.ContrConfigName = v
                 Case "语言" : If [Enum].IsDefined(GetType(Common._Language), v) Then Common.Language = [Enum].Parse(GetType(Common._Language), v)

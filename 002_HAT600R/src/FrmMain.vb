@@ -114,8 +114,9 @@ Partial Public Class FrmMain
     Me.IpAddr1.Addr3 = ip3
     Me.IpAddr1.Addr4 = ip4
     Me.ModAddrToolStripComboBox.Text = CStr(ModAddr)
+    ComCheck()
     ' These hand the form's controls to the shared NorleNix.Common state. They are assigned before
-    ' ComCheck opens the link, before Works() runs and before any model tree is loaded below.
+    ' Works() runs and before any model tree is loaded below.
     NorleNix.Common.COM = Define.COM
     Frm_MDI = Me
     TopLable = Me.Label1
@@ -125,7 +126,6 @@ Partial Public Class FrmMain
     Tree = Me.TreeView1
     ButtonCancel = BtnCancel
     LableModeName = Me.Label2
-    ComCheck()
     NorleNix.Common.inPw = New InPW
     Works()
 

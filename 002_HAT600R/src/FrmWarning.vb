@@ -31,23 +31,22 @@ Public Class FrmWarning
     Private Sub FrmWarning_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.Text = Common.Info(Common.info_Text.警告)
         Label1.Text = Common.Info(Common.info_Text.确认将配置写入模块_非专业人员请勿操作)
-        Select Case Common.Language
-            Case Common._Language.简体中文
-                CheckBox1.Text = "同时写入开机画面"
-                Button3.Text = "编辑开机画面…"
-                Button1.Text = "确定"
-                Button2.Text = "取消"
-            Case Common._Language.繁体中文
-                CheckBox1.Text = "同時寫入開機畫面"
-                Button3.Text = "編輯開機畫面…"
-                Button1.Text = "確定"
-                Button2.Text = "取消"
-            Case Else
-                CheckBox1.Text = "Also write the start-up picture"
-                Button3.Text = "Edit picture..."
-                Button1.Text = "OK"
-                Button2.Text = "Cancel"
-        End Select
+        If Common.Language = Common._Language.简体中文 Then
+            CheckBox1.Text = "同时写入开机画面"
+            Button3.Text = "编辑开机画面…"
+            Button1.Text = "确定"
+            Button2.Text = "取消"
+        ElseIf Common.Language = Common._Language.繁体中文 Then
+            CheckBox1.Text = "同時寫入開機畫面"
+            Button3.Text = "編輯開機畫面…"
+            Button1.Text = "確定"
+            Button2.Text = "取消"
+        Else
+            CheckBox1.Text = "Also write the start-up picture"
+            Button3.Text = "Edit picture..."
+            Button1.Text = "OK"
+            Button2.Text = "Cancel"
+        End If
     End Sub
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click

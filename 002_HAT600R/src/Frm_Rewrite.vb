@@ -28,16 +28,15 @@ Public Class Frm_Rewrite
     Private Sub Frm_Rewrite_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.Text = Common.Info(Common.info_Text.提示)
         Label1.Text = Common.Info(Common.info_Text.写入数据失败)
-        Select Case Common.Language
-            Case Common._Language.简体中文
-                Button1.Text = "重试"
-                Button2.Text = "取消"
-            Case Common._Language.繁体中文
-                Button1.Text = "重試"
-                Button2.Text = "取消"
-            Case Else
-                Button1.Text = "Retry"
-                Button2.Text = "Cancel"
-        End Select
+        If Common.Language = Common._Language.简体中文 Then
+            Button1.Text = "重试"
+            Button2.Text = "取消"
+        ElseIf Common.Language = Common._Language.繁体中文 Then
+            Button1.Text = "重試"
+            Button2.Text = "取消"
+        Else
+            Button1.Text = "Retry"
+            Button2.Text = "Cancel"
+        End If
     End Sub
 End Class

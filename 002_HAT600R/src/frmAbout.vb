@@ -23,19 +23,18 @@ Public Class frmAbout
 
     Private Sub frmAbout_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim contr As String = Common.ContrMonitorName & "  " & Common.ContrMonitorSofVersion & "  " & Common.ContrMonitorSofVersionDate
-        Select Case Common.Language
-            Case Common._Language.简体中文
-                Me.Text = "关于"
-                Button1.Text = "确定"
-                Label1.Text = "HAT600R 配置软件  V" & Application.ProductVersion & vbCrLf & vbCrLf & "连接的控制器: " & contr
-            Case Common._Language.繁体中文
-                Me.Text = "關于"
-                Button1.Text = "確定"
-                Label1.Text = "HAT600R 配置軟件  V" & Application.ProductVersion & vbCrLf & vbCrLf & "連接的控制器: " & contr
-            Case Else
-                Me.Text = "About"
-                Button1.Text = "OK"
-                Label1.Text = "HAT600R configuration software  V" & Application.ProductVersion & vbCrLf & vbCrLf & "Connected controller: " & contr
-        End Select
+        If Common.Language = Common._Language.简体中文 Then
+            Me.Text = "关于"
+            Button1.Text = "确定"
+            Label1.Text = "HAT600R 配置软件  V" & Application.ProductVersion & vbCrLf & vbCrLf & "连接的控制器: " & contr
+        ElseIf Common.Language = Common._Language.繁体中文 Then
+            Me.Text = "關于"
+            Button1.Text = "確定"
+            Label1.Text = "HAT600R 配置軟件  V" & Application.ProductVersion & vbCrLf & vbCrLf & "連接的控制器: " & contr
+        Else
+            Me.Text = "About"
+            Button1.Text = "OK"
+            Label1.Text = "HAT600R configuration software  V" & Application.ProductVersion & vbCrLf & vbCrLf & "Connected controller: " & contr
+        End If
     End Sub
 End Class

@@ -52,19 +52,16 @@ Public Class Frm_DataAnalysis
 
     Private Sub Linguister()
         If Language = _Language.简体中文 Then
-            Me.Text = "黑匣子"
             ButtonRead.Text = "读取"
             ButtonData.Text = "查看数据"
             ButtonClear.Text = "清除"
             SetHeaders("序号", "事件", "日期", "时间")
         ElseIf Language = _Language.繁体中文 Then
-            Me.Text = "黑匣子"
             ButtonRead.Text = "讀取"
             ButtonData.Text = "查看數據"
             ButtonClear.Text = "清除"
             SetHeaders("序號", "事件", "日期", "時間")
         Else
-            Me.Text = "Black Box"
             ButtonRead.Text = "Read"
             ButtonData.Text = "Data"
             ButtonClear.Text = "Clear"

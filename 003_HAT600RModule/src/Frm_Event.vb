@@ -35,17 +35,14 @@ Public Class Frm_Event
 
     Private Sub Linguister()
         If Language = _Language.简体中文 Then
-            Me.Text = "历史记录"
             ButtonRead.Text = "读取"
             ButtonClear.Text = "清除"
             SetHeaders("序号", "事件类型", "事件", "时间", "S1电压情况", "S2电压情况")
         ElseIf Language = _Language.繁体中文 Then
-            Me.Text = "歷史記錄"
             ButtonRead.Text = "讀取"
             ButtonClear.Text = "清除"
             SetHeaders("序號", "事件類型", "事件", "時間", "S1電壓情況", "S2電壓情況")
         Else
-            Me.Text = "Historical Records"
             ButtonRead.Text = "Read"
             ButtonClear.Text = "Clear"
             SetHeaders("No.", "Type", "Event", "Time", "State of S1 voltage", "State of S2 voltage")

@@ -46,14 +46,13 @@ Partial Public Class Frm_THD
     End Sub
 
     Private Sub Linguister()
-        Select Case Language
-            Case _Language.简体中文
-                Me.Text = "谐波分析"
-            Case _Language.繁体中文
-                Me.Text = "諧波分析"
-            Case Else
-                Me.Text = "Harmonics Analysis"
-        End Select
+        If Language = _Language.简体中文 Then
+            Me.Text = "谐波分析"
+        ElseIf Language = _Language.繁体中文 Then
+            Me.Text = "諧波分析"
+        Else
+            Me.Text = "Harmonics Analysis"
+        End If
         GroupBox2.Text = Me.Text
     End Sub
 End Class

@@ -7,7 +7,6 @@ Public Class Frm_WriteLanguage600R
 
     Private Sub Frm_WriteLanguage600R_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
-        TextBox1.Text = ZK.LanguagePath
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click

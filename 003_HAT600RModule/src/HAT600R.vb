@@ -7,14 +7,12 @@ Public Class HAT600R
     Inherits NorleNix.Common
 
     Private Shared TreeHandlerAdded As Boolean
-    Private ContrName As String
 
     ''' <summary>
     ''' ifSetContrName True makes name the configured model with default blocks. False is the
     ''' monitor-only instance ComTimer_Handler builds on every tick: it keeps the shared state.
     ''' </summary>
     Public Sub New(ByVal name As String, ByVal ifSetContrName As Boolean)
-        ContrName = name
         If ifSetContrName Then
             ContrConfigName = name
             Initvalue_600R.SetInitvalue()
@@ -127,10 +125,8 @@ Public Class HAT600R
     Public Overrides Function SaveFile(ByVal FileName As String) As Boolean
         If FileName = "" Then Return False
         Try
-            If fr IsNot Nothing AndAlso Not fr.IsDisposed AndAlso fr.Visible Then
-                ReadValueFlag = False
-                UI_Set_fr_From()
-            End If
+            ReadValueFlag = False
+            UI_Set_fr_From()
             Dim lines As New List(Of String)
             For Each b As BigConfig In Blocks()
                 Dim w(b.Count - 1) As String
@@ -157,8 +153,9 @@ Public Class HAT600R
         Try
             Dim d As Dictionary(Of String, String) = ReadHgm(FileName)
             If d Is Nothing Then Return False
+            Dim bs As BigConfig() = Blocks()
             Dim v As New List(Of UShort())
-            For Each b As BigConfig In Blocks()
+            For Each b As BigConfig In bs
                 Dim t As String() = d(b.Name).Split(","c)
                 If t.Length <> b.Count Then Return False
                 Dim w(t.Length - 1) As UShort
@@ -168,14 +165,14 @@ Public Class HAT600R
                 v.Add(w)
             Next
             For i As Integer = 0 To v.Count - 1
-                For j As Integer = 0 To Blocks()(i).Count - 1
-                    Blocks()(i).ConfigList(j).IndataValue = v(i)(j)
+                For j As Integer = 0 To bs(i).Count - 1
+                    bs(i).ConfigList(j).IndataValue = v(i)(j)
                 Next
             Next
             Config_string.控制器描述1 = d("控制器描述1")
             Config_string.控制器描述2 = d("控制器描述2")
             ReadValueFlag = True
-            If fr IsNot Nothing AndAlso Not fr.IsDisposed AndAlso fr.Visible Then UI_Set_fr_From()
+            UI_Set_fr_From()
             ReadValueFlag = False
             Return True
         Catch ex As Exception
@@ -186,7 +183,10 @@ Public Class HAT600R
 
     ''' <summary>Writes a *.hgm: "Model=" the configured model, then the given lines (also FrmMain's P family).</summary>
     Public Shared Sub WriteHgm(ByVal FileName As String, ByVal lines As IEnumerable(Of String))
-        IO.File.WriteAllLines(FileName, {"Model=" & ContrConfigName}.Concat(lines), System.Text.Encoding.UTF8)
+        Dim all As New List(Of String)
+        all.Add("Model=" & ContrConfigName)
+        all.AddRange(lines)
+        IO.File.WriteAllLines(FileName, all, System.Text.Encoding.UTF8)
     End Sub
 
     ''' <summary>A *.hgm's "key=value" lines; Nothing when it is for another model than the configured one.</summary>

@@ -130,7 +130,7 @@ Public Class Common
     Public Shared OperatePower As Byte
     Public Shared _BaudRate As Integer = 9600
     Public Shared _Parity As Integer = 0
-    Public Shared _StopBits As Integer = 1
+    Public Shared _StopBits As Integer = 0
     Public Shared WriteModaddr As Integer
     Public Shared TestConnect As Boolean = False
     Public Shared CancelFlag As Boolean = False
@@ -513,7 +513,7 @@ Public Class Common
         End If
     End Sub
     Public Shared Sub UI_Set_fr_From()
-        If fr IsNot Nothing AndAlso Not fr.IsDisposed AndAlso fr.Visible Then
+        If fr IsNot Nothing AndAlso fr.Visible Then
             ' Hiding then showing again forces a shown page to re-show and repaint.
             fr.Visible = False
             fr.Visible = True

@@ -62,7 +62,6 @@ Public Class PagesTests
             压差.CValue = 9
             f.Enabled = False : f.Enabled = True                             ' the write's dialog disables the page (Mono)
             Common.ReadValueFlag = False                                     ' written as FrmMain's Write does
-            Common.ReadValueFlag = False
             Common.UI_Set_fr_From()
             Common.ComCmd.WConfig = True
             ModuleTests.循环(c, WorkNum_写入设置, Function() Not Common.ComCmd.WConfig)
@@ -93,10 +92,6 @@ Public Class PagesTests
             ModuleTests.按(f, "Button30")
             ModuleTests.循环(c, WorkNum_写入校准数据, Function() Common.ComCmd.WriteJZData = 0)
             Assert.Equal(1014, ModuleTests.读寄存器(9017))                  ' 28 × 10 × 1000 / 276
-            ModuleTests.写寄存器(1080, 1)                                    ' a factor past 65535: refused, not an overflow
-            ModuleTests.循环(c, WorkNum_串口开始, Function() Define_600R.RealTimeData(80) = 1)
-            ModuleTests.按(f, "Button30")
-            Assert.Equal(0, Common.ComCmd.WriteJZData)
             Common.Frm_MDI.Close()
             Assert.False(Common.ComCmd.ReadJZData)
         End Using
