@@ -7,6 +7,9 @@ Public Class Frm_WriteLanguage600R
 
     Private Sub Frm_WriteLanguage600R_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
+        ' FrmMain maximizes this page and also sets AutoSize; Mono then resizes it without end and the
+        ' program hangs. A maximized MDI child keeps the parent's size, as on Windows.
+        Me.AutoSize = False
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
