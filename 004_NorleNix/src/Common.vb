@@ -130,7 +130,8 @@ Public Class Common
     Public Shared OperatePower As Byte
     Public Shared _BaudRate As Integer = 9600
     Public Shared _Parity As Integer = 0
-    Public Shared _StopBits As Integer = 0
+    ' 1 stop bit until the settings say otherwise: the port refuses 0 (StopBits.None), which Main_BigCycle applies.
+    Public Shared _StopBits As Integer = 1
     Public Shared WriteModaddr As Integer
     Public Shared TestConnect As Boolean = False
     Public Shared CancelFlag As Boolean = False

@@ -24,7 +24,6 @@ Public Class ModuleTests
         Common.TCP_IP = False
         Common.Com_Err = False
         Common.ModAddr = 1
-        Common._StopBits = 1                                          ' SysInit's 停止位 from the settings file
         Common.ComCmd = New Common.Cmd
         Common.Language = Common._Language.简体中文
         If dev IsNot Nothing Then
