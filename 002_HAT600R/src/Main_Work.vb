@@ -170,6 +170,7 @@ Module Main_Work
                                 RaiseEvent Ev_ProgressBarShow(100)
                                 ReadValueFlag = True
                                 RaiseEvent Ev_Set_fr_From()
+                                ReadValueFlag = False
 
                                 RaiseEvent Ev_ProgressBarShow(-1)
                                 If SwZKConfig Then

@@ -24,7 +24,6 @@ Public Class Frm_WriteLanguage600R
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
         If ComCmd.WriteLangString Then Exit Sub
-        Dim 原字数 As Integer = Len(AddFontStr)
         ZK.WriteNewChinese = False
         ZK.MenuString = ""
         For Each 文本 As String In TextBox2.Lines
@@ -35,7 +34,7 @@ Public Class Frm_WriteLanguage600R
         If Integer.Parse(ContrMonitorSofVersion.Replace("V", "").Replace(".", "")) < 16 Then
             ComCmd.WriteClearFlash = ZK.WriteNewChinese
         Else
-            NewLangString_WriteZk = Len(AddFontStr) > 原字数
+            NewLangString_WriteZk = Len(AddFontStr) > AddFontUum
         End If
         ComCmd.WriteLangString = True
     End Sub

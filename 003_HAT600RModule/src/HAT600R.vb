@@ -36,11 +36,12 @@ Public Class HAT600R
     End Sub
 
     Private Shared OpenNode As String = ""
+    Private Shared TreePage As Form
     Private Shared TreeLanguage As _Language
 
     Public Overrides Sub LoadTree(ByRef TV As TreeView)
-        ' A language switch rebuilds the tree: the open page is opened again in the new language.
-        Dim reopen As Boolean = TreeLanguage <> Language AndAlso OpenNode <> "" AndAlso fr IsNot Nothing AndAlso Not fr.IsDisposed
+        ' A language switch rebuilds the tree: the page the tree opened is opened again in the new language.
+        Dim reopen As Boolean = TreeLanguage <> Language AndAlso OpenNode <> "" AndAlso fr Is TreePage AndAlso Not fr.IsDisposed
         TreeLanguage = Language
         BuildTree(TV)
         If reopen Then
@@ -106,6 +107,7 @@ Public Class HAT600R
         fr.Show()
         TopLable.Text = e.Node.Text
         OpenNode = e.Node.Name
+        TreePage = fr
     End Sub
 
     Public Overrides Sub Main_Cycle()

@@ -310,7 +310,17 @@ Public Class ModbusTCP
     ''' Callers poll ReadSuccess and ReadData. ReadSuccess was cleared in WriteAsyncData.
     ''' </summary>
     Private Sub OnReceive(result As IAsyncResult)
-        If Not result.IsCompleted Then
+        Dim n As Integer = 0
+        Try
+            n = DirectCast(result.AsyncState, Socket).EndReceive(result)
+        Catch ex As Exception
+        End Try
+        If n = 0 Then
+            ' The device closed or reset the link: the socket is closed so Connected turns False and
+            ' the next OpenCom links again.
+            DirectCast(result.AsyncState, Socket).Close()
+            ReadSuccess = False
+        ElseIf Not result.IsCompleted Then
             ReadSuccess = False
 
             CallReturnInfo(&HFF, &HFF, InfoNum.Err_ReadFail)

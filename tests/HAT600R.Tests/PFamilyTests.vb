@@ -48,6 +48,7 @@ Public Class PFamilyTests
             Assert.Equal("HAT600P", NorleNix.Common.ContrConfigName)
             Assert.Equal(4321, CInt(Prog.D("IndataConfig")(10)))
             Assert.Equal(100, CInt(Prog.D("IndataConfig")(11)))
+            Assert.False(NorleNix.Common.ReadValueFlag)                     ' a page's edits are not reloaded at the next dialog
 
             Prog.D("IndataConfig")(11) = 77
             Prog.Reply = DialogResult.OK

@@ -181,13 +181,18 @@ Public Class PagesTests
             Dim f As New Frm_WriteLanguage600R With {.MdiParent = Common.Frm_MDI}   ' as FrmMain's 写入语言包
             f.Show()
             Assert.Equal("写入语言包", f.Text)
-            控件(Of TextBox)(f, "TextBox2").Lines = {"Menu", "控制器"}
+            控件(Of TextBox)(f, "TextBox2").Lines = {"Menu", "控制自动"}                  ' 自动: two new glyphs
+            ModuleTests.写寄存器(3408, 2)                                    ' refused first: no remote configuration
+            ModuleTests.按(f, "Button2")
+            ModuleTests.循环(c, WorkNum_写标准文本, Function() Not Common.ComCmd.WriteLangString)
+            ModuleTests.写寄存器(3408, 0)
             ModuleTests.按(f, "Button2")
             Dim 文本 = Mod_RWWord600R.ZK.MenuString
             Assert.Equal(88, 文本.Length)                                    ' two entries of 22 bytes
             Assert.StartsWith("4D656E7520", 文本)
             ModuleTests.循环(c, WorkNum_写标准文本, Function() Not Common.ComCmd.WriteLangString)
             Dim m = GetType(Frm_Data).Assembly.GetType("HAT600R_Module.NewReadWriteFont")
+            Assert.Equal(2, m.GetField("AddFontUum").GetValue(Nothing))          ' the new glyphs were written too
             Dim 读回 = CType(m.GetField("readzkList").GetValue(Nothing), List(Of Byte))
             读回.Clear()
             Assert.True(m.GetMethod("ReadWriteZiKuNew").Invoke(Nothing, {CByte(0), CByte(11), &H8038000UL, CUShort(88), "0", False, CByte(0), CByte(100)}))

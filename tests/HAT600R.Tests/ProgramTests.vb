@@ -25,11 +25,41 @@ Public Class ProgramTests
     <Fact>
     Public Sub TcpLink_ShowsTheConnectedModel()
         Using dev As New DeviceStandIn("R")
+            Prog.Main()
+            Prog.C("HAT600RToolStripMenuItem").PerformClick()                ' the R family's cycle
             Dim f = Prog.Connect(dev, DialogResult.Cancel)
             Assert.True(Prog.Pump(Function() Prog.C("ModConnToolStripStatusLabel").Text = "HAT600R" And Prog.C("TXTConnToolStripStatusLabel").Text = "已连接-"))
             Assert.True(Prog.C("ReadToolStripButton").Enabled)
             Assert.Equal("V1.6", NorleNix.Common.ContrMonitorSofVersion)
+            dev.Dispose()                                                   ' the device drops the link
+            Assert.True(Prog.Pump(Function() Prog.C("TXTConnToolStripStatusLabel").Text = "未连接"))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub About_ShowsTheConnectedModelAndVersion()
+        Using dev As New DeviceStandIn("R")
+            Dim f = Prog.Connect(dev, DialogResult.Cancel)
+            Assert.True(Prog.Pump(Function() NorleNix.Common.ContrMonitorName = "HAT600R"))
+            Prog.C("AboutToolStripMenuItem").PerformClick()
+            Dim forms = GetType(HAT600R.FrmMain).Assembly.GetType("HAT600R.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+            Dim shown = CType(forms.GetType().GetField("m_frmAbout").GetValue(forms), Form).Controls(0).Text   ' the default instance FrmMain showed
+            Assert.Contains("连接的控制器: HAT600R  V1.6", shown)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CtrlJThenCtrlZ_ShowsAndHidesTheCalibrationNode()
+        Dim f = Prog.Main()
+        Dim keys = Sub()
+                       For Each k In {ChrW(10), ChrW(26)}
+                           f.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New KeyPressEventArgs(k)})
+                       Next
+                   End Sub
+        keys()
+        Assert.Equal("数据校准", Prog.C("TreeView1").Nodes(2).Nodes("数据校准")?.Text)
+        keys()
+        Assert.Null(Prog.C("TreeView1").Nodes(2).Nodes("数据校准"))
     End Sub
 
     <Fact>
@@ -82,7 +112,9 @@ Public Class ProgramTests
             Assert.Equal("&File", Prog.C("FileMenu").Text)
             Assert.Equal("Harmonics Analysis", NorleNix.Common.fr.Text)   ' the open page too
             Assert.Equal("None", Prog.C("ToolStripComboBox2").Items(0))
+            Prog.C("写入语言包ToolStripMenuItem").PerformClick()
             Prog.C("繁体中文ToolStripMenuItem").PerformClick()
+            Assert.IsType(Of HAT600R_Module.Frm_WriteLanguage600R)(NorleNix.Common.fr)  ' a page the tree did not open stays
             Assert.Equal("打開配置(&O)", Prog.C("OpenToolStripMenuItem").Text)
             Assert.Equal("無校驗", Prog.C("ToolStripComboBox2").Items(0))
             Prog.C("HAT600RBIToolStripMenuItem1").PerformClick()
@@ -141,6 +173,7 @@ Friend Module Prog
         If NorleNix.Common.TCPClient IsNot Nothing Then NorleNix.Common.TCPClient.DisConnect()
         NorleNix.Common.TCPClient = Nothing
         Prog.SetD("TCPPort", 1)
+        Reply = DialogResult.OK                 ' an earlier test may have left Cancel
         ' what FrmMain_Load handed to NorleNix.Common, which other tests' code replaces
         NorleNix.Common.COM = D("COM")
         NorleNix.Common.Frm_MDI = f
