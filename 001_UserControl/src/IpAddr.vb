@@ -54,16 +54,17 @@ Public Class IpAddr
         End Get
 
         Set(ByVal value As String)
-            ' On a parse error a message box appears and _IpAddress keeps its previous value.
+            ' On a parse error or an address that is not IPv4 a message box appears and _IpAddress keeps its previous value.
             Try
                 Dim ipad As System.Net.IPAddress
                 ipad = System.Net.IPAddress.Parse(value)
+                If ipad.AddressFamily <> System.Net.Sockets.AddressFamily.InterNetwork Then Throw New FormatException(value)
                 Dim sp As String() = ipad.ToString.Split(New Char() {"."c})
                 txtIp1.Text = sp(0)
                 txtIp2.Text = sp(1)
                 txtIp3.Text = sp(2)
                 txtIp4.Text = sp(3)
-                _IpAddress = value
+                _IpAddress = ipad.ToString
             Catch ex As Exception
                 MsgBox("Ip Error")
             End Try

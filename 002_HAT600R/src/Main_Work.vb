@@ -886,7 +886,7 @@ Module Main_Work
     ''' <summary>
     ''' Writes IndataConfig to the controller one register at a time and shows a retry dialog after
     ''' three failed attempts on one register. It returns False only when Com_Hold is set or the
-    ''' operator declines the retry.
+    ''' operator declines the retry or cancels.
     ''' </summary>
     Function WriteConfig() As Boolean
 
@@ -931,7 +931,7 @@ Module Main_Work
             k = 3
             ' A register is written only when the wanted value differs from the last value read
             ' from the controller, and only while CancelFlag is 1. If CancelFlag changes, the
-            ' remaining registers are skipped and the function still returns True.
+            ' remaining registers are skipped and the function returns False.
             Do While (ModConfig(j) <> IndataConfig(j)) And CancelFlag = 1
                 k = k - 1
                 If ReadWriteData(ModAddr, MODBUS_CMD._0x06H, add, IndataConfig(j), 0) Then
@@ -978,7 +978,7 @@ notWrite:
         Next
         RaiseEvent Ev_ProgressBarShow(-1)
         ExitButtonShow(False)
-        WriteFlag = True '12-21 新增，没有这个就是函数返回了一个没有赋值的变量，默认为false了
+        WriteFlag = (CancelFlag = 1) '12-21 新增，没有这个就是函数返回了一个没有赋值的变量，默认为false了
         Return WriteFlag
     End Function
 

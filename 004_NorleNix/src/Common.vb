@@ -327,11 +327,12 @@ Public Class Common
 
         If exceptionFlag = True Or debugLogFile = True Then
             AppLogFilePath = My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData + "\Log.txt"
+            TempLogFilePath = My.Computer.FileSystem.SpecialDirectories.Temp + "\Log.txt"
         End If
         If exceptionFlag = True And debugException = True Then
             Debug.Print(msg)
             Try
-                If FileLen(TempLogFilePath) > 512 * 1024 Then ''文件大于512K 字符
+                If File.Exists(TempLogFilePath) AndAlso FileLen(TempLogFilePath) > 512 * 1024 Then ''文件大于512K 字符
                     FileCopy(TempLogFilePath, TempLogFilePath + Format(Now, "yyyyMMddHHmmss").ToString() + ".txt")
                     File.Create(TempLogFilePath).Close()
                 End If

@@ -56,14 +56,16 @@ Public Class Frm_EditPic
         ' from -7 to -1 would otherwise map to column 0. MouseMove keeps reporting positions
         ' outside the box while the button is held.
         If X < 0 Or y < 0 Then Return
-        Dim graph As Graphics = Graphics.FromImage(BMP)
         Dim XX As Integer = X \ CellSize
         Dim YY As Integer = y \ CellSize
         If XX > 131 Or YY > 63 Then Return
+        Dim graph As Graphics = Graphics.FromImage(BMP)
         Dim SB As New SolidBrush(SBColor)
         ' The +1 offset and the CellSize - 1 size keep the dotted grid line visible. With CellSize
         ' 8, cell (2, 3) fills x 17 to 23 and y 25 to 31.
         graph.FillRectangle(SB, CellSize * XX + 1, CellSize * YY + 1, CellSize - 1, CellSize - 1)
+        SB.Dispose()
+        graph.Dispose()
 
         PictureBox1.Image = BMP
         If SBColor = Color.Black Then
@@ -87,8 +89,10 @@ Public Class Frm_EditPic
                 End If
                 Dim SB As New SolidBrush(SBColor)
                 graph.FillRectangle(SB, CellSize * i + 1, CellSize * j + 1, CellSize - 1, CellSize - 1)
+                SB.Dispose()
             Next
         Next
+        graph.Dispose()
         PictureBox1.Image = BMP
     End Sub
     Private Sub DrawTable()
@@ -101,6 +105,8 @@ Public Class Frm_EditPic
         For i = CellSize To PicWidthCell Step CellSize
             graph.DrawLine(pin, i, 1, i, PicHeightCell)
         Next
+        pin.Dispose()
+        graph.Dispose()
         PictureBox1.Image = BMP
     End Sub
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -243,7 +249,9 @@ Public Class Frm_EditPic
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        ' This steps to an older snapshot and is disabled once the oldest entry is shown.
+        ' This steps to an older snapshot and is disabled once the oldest entry is shown. The first
+        ' step back records the picture as it stands, so that redo can return to it.
+        If CurrIndex = -1 Then Call AddRecord() : CurrIndex = 0
         CurrIndex += 1
         CopyArr(TempArrList(CurrIndex), PointArr)
         Call DrawPic()
@@ -296,7 +304,7 @@ Public Class Frm_EditPic
     Private BMP As Bitmap
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim SFD As New SaveFileDialog
-        SFD.Filter = "bmp files (*.bmp)|"
+        SFD.Filter = "bmp files (*.bmp)|*.bmp"
         SFD.RestoreDirectory = True
         Dim Bp As New Bitmap(PointArr.GetLength(0), PointArr.GetLength(1))
         For i = 0 To PointArr.GetLength(0) - 1
@@ -309,8 +317,8 @@ Public Class Frm_EditPic
             Next
         Next
         If SFD.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' ".bmp" is appended to whatever name the dialog returns.
-            Bp.Save(SFD.FileName & ".bmp", Imaging.ImageFormat.Bmp)
+            ' The dialog appends ".bmp" to a name typed without it.
+            Bp.Save(SFD.FileName, Imaging.ImageFormat.Bmp)
         End If
     End Sub
     

@@ -11,6 +11,7 @@ Public Class ModbusTCP
     Private write_data As Byte()
     Private tcpSyncClBuffer As Byte() = New Byte(256) {}
     Private ReadByteLen As UShort = 2, StartByte As UShort = 9, DataByteLen As UShort = 2
+    Private RecLen As Integer
     ''' <summary>
     ''' Shared by all instances, so setting Timeout on one client changes it for every client. A
     ''' socket only picks it up at the next Connect.
@@ -62,8 +63,8 @@ Public Class ModbusTCP
     End Sub
 
     ''' <summary>
-    ''' This only starts the attempt. The outcome is raised later through OnRetrunInfo from
-    ''' ConnectCallback. An unparsable IP raises Err_IP at once.
+    ''' This only starts the attempt and returns True once it has started. The outcome is raised
+    ''' later through OnRetrunInfo from ConnectCallback. An unparsable IP raises Err_IP at once.
     ''' </summary>
     Public Function Connect() As Boolean
         Try
@@ -74,12 +75,14 @@ Public Class ModbusTCP
                 Return False
             End If
 
+            If tcpAsyCl IsNot Nothing Then tcpAsyCl.Close()
             tcpAsyCl = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             tcpAsyCl.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.SendTimeout, _timeout)
             tcpAsyCl.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReceiveTimeout, _timeout)
             Dim ipep As New IPEndPoint(ip, _port)
             AsynConnecting = True
             tcpAsyCl.BeginConnect(ipep, New AsyncCallback(AddressOf ConnectCallback), tcpAsyCl)
+            Return True
         Catch ex As System.Exception
             _connected = False
 
@@ -220,8 +223,14 @@ Public Class ModbusTCP
         If Not (tcpAsyCl Is Nothing) AndAlso (tcpAsyCl.Connected) Then
             Try
                 tcpSyncClBuffer = New Byte((ReadByteLen - 1) + 1 - 1) {}
-                ' The receive timeout is the Timeout value as it was at Connect.
-                tcpAsyCl.Receive(tcpSyncClBuffer, tcpSyncClBuffer.Length, 0)
+                ' The receive timeout is the Timeout value as it was at Connect. A reply may come in
+                ' more than one segment, so this receives until the whole length has come.
+                Dim n As Integer = 0
+                While n < tcpSyncClBuffer.Length
+                    Dim r As Integer = tcpAsyCl.Receive(tcpSyncClBuffer, n, tcpSyncClBuffer.Length - n, 0)
+                    If r = 0 Then Throw New SocketException(SocketError.ConnectionReset)
+                    n += r
+                End While
                 inData = New Byte((DataByteLen - 1) + 1 - 1) {}
                 Array.Copy(tcpSyncClBuffer, StartByte, inData, 0, inData.Length)
 
@@ -255,7 +264,7 @@ Public Class ModbusTCP
                 End While
 
 
-                tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, AddressOf OnSend, Nothing)
+                tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, AddressOf OnSend, tcpAsyCl)
                 ' reveive
                 Select Case write_data(7)
                     Case 3, 4
@@ -289,8 +298,10 @@ Public Class ModbusTCP
                 Next
 
                 RecTimes = 0
+                RecLen = 0
                 tcpAsyCl.BeginReceive(tcpSyncClBuffer, 0, tcpSyncClBuffer.Length, SocketFlags.None, AddressOf OnReceive, tcpAsyCl)
             Catch ex As System.Exception
+                CallReturnInfo(FunNum, FunNum, InfoNum.Err_SendFail)
                 ' Reconnect only when the failure dropped the link. The request is not resent.
                 If Not tcpAsyCl.Connected Then
                     Me.Connect()
@@ -302,7 +313,12 @@ Public Class ModbusTCP
     End Sub
 
     Private Sub OnSend(result As IAsyncResult)
-        If Not result.IsCompleted Then
+        Dim n As Integer = 0
+        Try
+            n = DirectCast(result.AsyncState, Socket).EndSend(result)
+        Catch ex As Exception
+        End Try
+        If n = 0 Then
             CallReturnInfo(&HFF, &HFF, InfoNum.Err_SendFail)
         End If
     End Sub
@@ -315,11 +331,19 @@ Public Class ModbusTCP
             n = DirectCast(result.AsyncState, Socket).EndReceive(result)
         Catch ex As Exception
         End Try
+        RecLen += n
         If n = 0 Then
             ' The device closed or reset the link: the socket is closed so Connected turns False and
             ' the next OpenCom links again.
             DirectCast(result.AsyncState, Socket).Close()
             ReadSuccess = False
+        ElseIf RecLen < tcpSyncClBuffer.Length Then
+            ' The reply came in more than one segment: the rest is received into the same buffer.
+            Try
+                DirectCast(result.AsyncState, Socket).BeginReceive(tcpSyncClBuffer, RecLen, tcpSyncClBuffer.Length - RecLen, SocketFlags.None, AddressOf OnReceive, result.AsyncState)
+            Catch ex As Exception
+                CallReturnInfo(&HFF, &HFF, InfoNum.Err_ReadFail)
+            End Try
         ElseIf Not result.IsCompleted Then
             ReadSuccess = False
 

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports NorleNix
 
-''' <summary>004_NorleNix: the picture editor.</summary>
+''' <summary>004_NorleNix: the picture editor and the Modbus TCP link.</summary>
 Public Class NorleNixTests
 
     Private Shared Sub Mouse(ByVal pb As PictureBox, ByVal ev As String, ByVal b As MouseButtons, ByVal x As Integer, ByVal y As Integer)
@@ -23,6 +23,12 @@ Public Class NorleNixTests
             Mouse(pb, "MouseClick", MouseButtons.Left, p.X * 8 + 3, p.Y * 8 + 3)
             Mouse(pb, "MouseUp", MouseButtons.Left, p.X * 8 + 3, p.Y * 8 + 3)
         Next
+        Click(f, "Button8")          ' undo both cells, then redo both
+        Click(f, "Button8")
+        Assert.False(CType(f.Controls.Find("Button8", True)(0), Button).Enabled)
+        Click(f, "Button9")
+        Click(f, "Button9")
+        Assert.False(CType(f.Controls.Find("Button9", True)(0), Button).Enabled)
         Click(f, "Button2")          ' OK
         Assert.Equal(DialogResult.OK, f.DialogResult)
         Dim bmp As Bitmap = PicDefine.selectPic
@@ -30,6 +36,41 @@ Public Class NorleNixTests
         Assert.Equal(Color.Black.ToArgb, bmp.GetPixel(5, 7).ToArgb)
         Assert.Equal(Color.Black.ToArgb, bmp.GetPixel(9, 2).ToArgb)
         Assert.Equal(Color.White.ToArgb, bmp.GetPixel(6, 7).ToArgb)
+    End Sub
+
+    <Fact>
+    Public Sub ModbusTCP_TakesAReplyThatComesInTwoSegments()
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim reply As Byte() = {0, 3, 0, 0, 0, 5, 0, 3, 2, &H12, &H34}
+        Dim device = Threading.Tasks.Task.Run(Sub()
+                                                  Using s = l.AcceptSocket()
+                                                      For i = 1 To 2
+                                                          Dim req(11) As Byte
+                                                          s.Receive(req)
+                                                          s.Send(reply, 5, Net.Sockets.SocketFlags.None)
+                                                          Threading.Thread.Sleep(200)
+                                                          s.Send(reply, 5, reply.Length - 5, Net.Sockets.SocketFlags.None)
+                                                      Next
+                                                  End Using
+                                              End Sub)
+        Dim c As New ModbusTCP("127.0.0.1", CType(l.LocalEndpoint, Net.IPEndPoint).Port)
+        Assert.True(c.Connect())
+        Dim t = Now.AddSeconds(5)
+        While c.AsynConnecting And Now < t
+            Threading.Thread.Sleep(10)
+        End While
+        c.WriteAsyncData(500, 1, 3)
+        While Not c.ReadSuccess And Now < t
+            Threading.Thread.Sleep(10)
+        End While
+        Assert.Equal(New Byte() {&H12, &H34}, c.ReadData)
+        Dim d As Byte() = Nothing
+        Assert.True(c.WriteSyncData(500, 1, 3))
+        Assert.True(c.ReadSyncData(d))
+        Assert.Equal(New Byte() {&H12, &H34}, d)
+        c.DisConnect()
+        l.Stop()
     End Sub
 
 End Class

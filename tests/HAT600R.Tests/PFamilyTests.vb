@@ -62,6 +62,23 @@ Public Class PFamilyTests
     End Sub
 
     <Fact>
+    Public Sub RemoteConfigRefused_NeitherCalibratesNorClearsTheLog()
+        Using dev As New DeviceStandIn("P")
+            Register(dev, 3408, 2)
+            Dim f = Prog.Connect(dev, DialogResult.Cancel)
+            Assert.True(Prog.Pump(Function() NorleNix.Common.ContrMonitorName = "HAT600P"))
+            Prog.SetD("JZDataBuf", New UShort() {7, 8})
+            NorleNix.Common.ComCmd.WriteJZData = 9000
+            Assert.True(Prog.Pump(Function() NorleNix.Common.ComCmd.WriteJZData = 0))
+            NorleNix.Common.ComCmd.ClrEventLog = True
+            Assert.True(Prog.Pump(Function() Not NorleNix.Common.ComCmd.ClrEventLog))
+            Assert.Equal(2, Prog.Boxes.FindAll(Function(b) b = "写入失败，下位机不允许远程配置").Count)
+            Assert.Equal(0, Register(dev, 0))                               ' nothing written from base 0
+            Assert.Equal(3, Register(dev, 10000))                           ' the log is kept
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SaveThenOpen_RestoresTheConfiguration()
         Dim f = Prog.Main()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "prog-test-p.hgm")
