@@ -337,8 +337,9 @@ Public Class ModbusTCP
             ' the next OpenCom links again.
             DirectCast(result.AsyncState, Socket).Close()
             ReadSuccess = False
-        ElseIf RecLen < tcpSyncClBuffer.Length Then
-            ' The reply came in more than one segment: the rest is received into the same buffer.
+        ElseIf RecLen < 6 OrElse RecLen < Math.Min(tcpSyncClBuffer.Length, 6 + tcpSyncClBuffer(4) * 256 + tcpSyncClBuffer(5)) Then
+            ' The reply (the 6 header bytes and the length they give) came in more than one segment:
+            ' the rest is received into the same buffer.
             Try
                 DirectCast(result.AsyncState, Socket).BeginReceive(tcpSyncClBuffer, RecLen, tcpSyncClBuffer.Length - RecLen, SocketFlags.None, AddressOf OnReceive, result.AsyncState)
             Catch ex As Exception

@@ -45,9 +45,13 @@ Public Class NorleNixTests
         Dim reply As Byte() = {0, 3, 0, 0, 0, 5, 0, 3, 2, &H12, &H34}
         Dim device = Threading.Tasks.Task.Run(Sub()
                                                   Using s = l.AcceptSocket()
-                                                      For i = 1 To 2
-                                                          Dim req(11) As Byte
+                                                      For i = 1 To 3
+                                                          Dim req(63) As Byte
                                                           s.Receive(req)
+                                                          If i = 1 Then                 ' function 10: a short reply, whole
+                                                              s.Send(New Byte() {0, 10, 0, 0, 0, 7, 1, 10, 8, 3, &HF0, 0, 4})
+                                                              Continue For
+                                                          End If
                                                           s.Send(reply, 5, Net.Sockets.SocketFlags.None)
                                                           Threading.Thread.Sleep(200)
                                                           s.Send(reply, 5, reply.Length - 5, Net.Sockets.SocketFlags.None)
@@ -56,14 +60,17 @@ Public Class NorleNixTests
                                               End Sub)
         Dim c As New ModbusTCP("127.0.0.1", CType(l.LocalEndpoint, Net.IPEndPoint).Port)
         Assert.True(c.Connect())
-        Dim t = Now.AddSeconds(5)
-        While c.AsynConnecting And Now < t
-            Threading.Thread.Sleep(10)
-        End While
+        Dim wait = Sub(seconds As Double)
+                       Dim t = Now.AddSeconds(seconds)
+                       While (c.AsynConnecting Or Not c.ReadSuccess) And Now < t
+                           Threading.Thread.Sleep(10)
+                       End While
+                   End Sub
+        wait(1)
+        c.WriteAsyncData(&H803F000, 4, 10, New Byte() {1, 10, 8, 3, &HF0, 0, 4, 1, 2, 3, 4, 0, 0})
+        wait(1)
         c.WriteAsyncData(500, 1, 3)
-        While Not c.ReadSuccess And Now < t
-            Threading.Thread.Sleep(10)
-        End While
+        wait(5)
         Assert.Equal(New Byte() {&H12, &H34}, c.ReadData)
         Dim d As Byte() = Nothing
         Assert.True(c.WriteSyncData(500, 1, 3))
