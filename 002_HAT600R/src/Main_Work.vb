@@ -85,8 +85,8 @@ Module Main_Work
                                 ' &HD49 is configuration index 226.
                                 If Not ReadWriteData(0, MODBUS_CMD._0x06H, &HD49, CUShort(WriteModaddr), 0) Then
                                     WorkNum = 0
-                                    WriteModaddr = 0
                                 End If
+                                WriteModaddr = 0
                                 TestConnect = False
                         End Select
                     End If

@@ -21,7 +21,7 @@ Public Module Common_600R
     End Enum
     ''' <summary>
     ''' Reads or writes controller registers, leaving one UInt16 per register in InData. Function 3
-    ''' reads longer than one pack are split into several requests.
+    ''' and 4 reads longer than one pack are split into several requests.
     ''' </summary>
     Function ReadWriteData(Addr As Byte, FunNum As Byte, StartAddr As UInt16, DataLeng As UInt16, Optional ByteNum As UInt16 = 0, Optional BarValueStart As Int32 = -1, Optional BarValueEnd As Integer = 100) As Boolean
         debugPrint("#############880 波特率" & COM.BaudRate, False)
@@ -67,7 +67,7 @@ ZL0:
         Else
             Max_Byte_Of_Pack = 120
         End If
-        If DataLeng > Max_Byte_Of_Pack And FunNum = 3 Then
+        If DataLeng > Max_Byte_Of_Pack And (FunNum = 3 Or FunNum = 4) Then
             Num_Of_Bytes = Max_Byte_Of_Pack
         Else
             Num_Of_Bytes = DataLeng
@@ -397,6 +397,7 @@ ErrEnd:
         BarValue = 0
         TotalDL = CUShort(ByteLen)
         Com_Hold = True
+        On Error GoTo Err
 
 ZL0:
 
@@ -422,6 +423,7 @@ ZL0:
 
         End If
 ReTry:
+        IsJYSucc = False
         ComCmd.WritePicture = False
         If Com_Err = True Then GoTo Err
         If USB_Com = False And TCP_IP = True Then
@@ -546,8 +548,8 @@ ZL3:
                 End If
             End If
 
-            ' Integer.Parse throws if the text is not a number once "V" and "." are removed. This
-            ' function has no error handler, so the exception reaches the caller.
+            ' Integer.Parse throws if the text is not a number once "V" and "." are removed; like a
+            ' port error, the exception goes to Err and the call fails.
             Temp = Integer.Parse(ContrMonitorSofVersion.Replace("V", "").Replace(".", ""))
             If Temp >= 16 Then ReDim SendData(10)
         End If
@@ -885,10 +887,10 @@ Err:
                 Lng = System.Text.Encoding.Default.GetBytes(Left(sender.Text, I)).Length
                 If Lng = MaxByte Then
                     sender.Text = Left(sender.Text, I)
-                    Exit Sub
+                    Exit For
                 ElseIf Lng > MaxByte Then
                     sender.Text = Left(sender.Text, I - 1)
-                    Exit Sub
+                    Exit For
                 End If
             Next
         End If

@@ -43,7 +43,7 @@ Public Module Mod_RWWord600R
 
     ''' <summary>
     ''' Unlocks the glyph area and erases the pages WriteFlashZK will write. Normally that is all
-    ''' four 2 KB pages from 0x803C800. When StrDefaultNum &gt; 256 it is only the last one, at
+    ''' four 2 KB pages from 0x803C800. When StrDefaultNum &gt;= 256 it is only the last one, at
     ''' 0x803C800 + 3 × 2048 = 0x803E000. With WriteOther it erases the single page at 0x803E800.
     ''' Any failed step sets WorkNum to 0 and stops.
     ''' </summary>
@@ -55,7 +55,7 @@ Public Module Mod_RWWord600R
                 WorkNum = 0 : Exit Sub
             Else
                 For i = 0 To 3
-                    If ZK.StrDefaultNum > 256 And i < 3 Then
+                    If ZK.StrDefaultNum >= 256 And i < 3 Then
                     Else
                         '擦除
                         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除", False)
@@ -114,8 +114,8 @@ Public Module Mod_RWWord600R
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK写入起始" & "&H803C800 ", False)
             End If
             ' 4080 hex digits are 2040 bytes, 85 glyphs of 24 bytes, which fits one 2048-byte
-            ' page. Glyphs beyond that are dropped.
-            If Len(ZK.ByteNum) > 4080 Then
+            ' page. Written to the last page alone, glyphs beyond that are dropped.
+            If ZK.StrDefaultNum >= 256 And Len(ZK.ByteNum) > 4080 Then
                 ZK.ByteNum = ZK.ByteNum.Substring(0, 4080)
             End If
 
@@ -124,7 +124,7 @@ Public Module Mod_RWWord600R
             Else
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写汉字加锁", False)
                 For i = 0 To 3
-                    If ZK.StrDefaultNum > 256 And i < 3 Then
+                    If ZK.StrDefaultNum >= 256 And i < 3 Then
                     Else
                         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除", False)
                         If Not ReadWriteZiKu(0, 9, &H803C800 + 2048 * i, 2) Then
@@ -143,7 +143,7 @@ Public Module Mod_RWWord600R
 
         ElseIf ZK.WriteOther = True Then
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写字符", False)
-            If Not ReadWriteZiKu(0, 10, &H803E800, Len(ZK.ByteNum), ZK.ByteNum) Then
+            If Not ReadWriteZiKu(0, 10, &H803E800, Len(ZK.ByteNum) / 2, ZK.ByteNum) Then
                 WorkNum = 0 : Exit Sub
             Else
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写字符加锁", False)
@@ -695,7 +695,8 @@ Public Module Mod_RWWord600R
                 If buf(i) >= &HFA Then
                     ' A byte of &HFA or more starts a two-byte index. FA 03 gives position 4 in
                     ' ZK.StrWord, and an index past its end shows a space. Advancing i consumes
-                    ' the second byte.
+                    ' the second byte; a lead byte in the last place is dropped.
+                    If i = 19 Then Exit For
                     Point = (buf(i) - &HFA) * 256 + buf(i + 1) + 1
                     If Point <= Len(ZK.StrWord) Then
                         str = str & Mid(ZK.StrWord, Point, 1)
@@ -809,9 +810,10 @@ Public Module Mod_RWWord600R
         RecLen = 0
         Offset = 0
         TotalLen = ByteLen
-        ' Com_Hold stays True for the whole exchange. Every failure leaves through Exit While, so
-        ' the tail below always clears it and sets ComData_Err.
+        ' Com_Hold stays True for the whole exchange. Every failure leaves through Exit While or,
+        ' raised by the port, through ErrExit, so the tail below always clears it and sets ComData_Err.
         Com_Hold = True
+        On Error GoTo ErrExit
         While True
             ' Each chunk advances the progress bar by 3 when ComCmd.WriteLangString is set, else
             ' by 5. It stops advancing at 95.
@@ -997,6 +999,7 @@ Public Module Mod_RWWord600R
             Offset = Offset + MaxLen
             ByteLen = ByteLen - MaxLen
         End While
+ErrExit:
         If Not Result Then
             ComData_Err = True
         Else

@@ -105,10 +105,11 @@ Module NewReadWriteFont
                 Return False
             Else
                 ' If the user cancels or the write fails, NewReWriteZK stays True, and beforeWrite
-                ' then refuses the write.
+                ' then refuses the write. NewZK_Write rereads and checks the font again, and a
+                ' cancel there stands.
                 Dim result2 As MsgBoxResult = MsgBox(Info(ParaSet_600R.info_Text.字库不正确是否重写字库), MsgBoxStyle.OkCancel Or MsgBoxStyle.Information, Info(ParaSet_600R.info_Text.提示))
                 If result2 = MsgBoxResult.Ok Then
-                    If NewZK_Write() = True Then
+                    If NewZK_Write() = True And NewReWriteZK = False Then
                         NewReWriteZK = False
                         result = MsgBox(Info(ParaSet_600R.info_Text.模块配置写入完成), MsgBoxStyle.Information, Info(ParaSet_600R.info_Text.提示))
                     Else

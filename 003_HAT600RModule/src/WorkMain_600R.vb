@@ -68,8 +68,8 @@ Module WorkMain_600R
                     End If
                 Case WorkNum_串口开始
                     ' A pending address change needs the same handshake and password check as a
-                    ' config write, and any refusal clears WriteModaddr so the request is not
-                    ' repeated.
+                    ' config write, and any refusal or the write itself clears WriteModaddr so the
+                    ' request is not repeated.
                     If WriteModaddr > 0 Then
                         Dim kk As Integer
                         kk = ReadModuleRCC()
@@ -107,13 +107,14 @@ Module WorkMain_600R
                         ' ModAddr; TestConnect is True only for this one exchange.
                         If Not ReadWriteData(0, 6, Addr_Config_3400 + 1, CUShort(WriteModaddr), 0, -1, 100) Then
                             WorkNum = 0
-                            WriteModaddr = 0
                         End If
+                        WriteModaddr = 0
                         TestConnect = False
                     End If
                     ' Jumps to WorkNum_读取字库 - 1 so the increment on the next call lands on the
-                    ' font read, then returns without polling status in this pass.
-                    If ComCmd.ReadUcode Or NewReadWriteFont.CommonStr = "" Then
+                    ' font read, then returns without polling status in this pass. Either table read
+                    ' (ZK.StrWord below version 16, CommonStr from 16) ends the diversion.
+                    If ComCmd.ReadUcode Or (NewReadWriteFont.CommonStr = "" And ZK.StrWord = "") Then
                         WorkNum = WorkNum_读取字库 - 1
                         ComCmd.ReadUcode = True
                         Exit Sub

@@ -118,6 +118,38 @@ Public Class ModuleTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ReadWritePic_FailsWhenALaterPackIsNotSent()
+        Using dev As New DeviceStandIn("R")
+            连接(dev)
+            Common.ProgressBar.Visible = False
+            AddHandler Common.ProgressBar.VisibleChanged, Sub() USB_HID_600R.Close()   ' the second pack shows the bar
+            Assert.False(ReadWritePic(0, 10, &H803F000, 60, New String("0"c, 120)))      ' 52 + 8 bytes over USB
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Main_BigCycle_BelowV16_ReadsTheFontOncePollsAndReadsTheDescription()
+        Using dev As New DeviceStandIn("R")
+            Dim c = 连接(dev)
+            Common.ContrMonitorSofVersion = "V1.5"                         ' its font table is ZK.StrWord
+            Mod_RWWord600R.ZK.StrWord = ""
+            GetType(Frm_Data).Assembly.GetType("HAT600R_Module.NewReadWriteFont").GetField("CommonStr").SetValue(Nothing, "")
+            Common.公共故障报警 = False
+            写寄存器(500, &H504)                                             ' bit 2: common fault
+            Common.WriteModaddr = 1                                         ' the address it has
+            循环(c, WorkNum_串口开始, Function() Common.公共故障报警)
+            Assert.Equal(0, Common.WriteModaddr)
+            For i = 0 To 8
+                写寄存器(3415 + i, &H4241 + i * &H202)                       ' "ABCD...R"
+            Next
+            写寄存器(3424, &HFA53)                                            ' "S", then the lead byte of an index
+            Common.ComCmd.RConfig = True
+            循环(c, WorkNum_读取参数, Function() Not Common.ComCmd.RConfig)
+            Assert.Equal("ABCDEFGHIJKLMNOPQRS", Define_600R.Config_string.控制器描述1)
+        End Using
+    End Sub
+
     Friend Shared Function 打开(c As Common, key As String) As Form
         Dim tv As New TreeView
         c.LoadTree(tv)
