@@ -54,7 +54,8 @@ Public Class IpAddr
         End Get
 
         Set(ByVal value As String)
-            ' On a parse error or an address that is not IPv4 a message box appears and _IpAddress keeps its previous value.
+            ' On a parse error or an address that is not IPv4 a message box appears and _IpAddress
+            ' keeps its previous value.
             Try
                 Dim ipad As System.Net.IPAddress
                 ipad = System.Net.IPAddress.Parse(value)
