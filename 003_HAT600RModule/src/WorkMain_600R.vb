@@ -745,9 +745,9 @@ Module WorkMain_600R
                                     ' Only the data-analysis form shows these records, so only
                                     ' that form is cleared.
                                     If TypeOf fr Is Frm_DataAnalysis Then
-                                        Dim _Frm_Event As Frm_DataAnalysis
-                                        _Frm_Event = CType(fr, Frm_DataAnalysis)
-                                        _Frm_Event.ClearLog_Handler()
+                                        Dim _Frm_DataAnalysis As Frm_DataAnalysis
+                                        _Frm_DataAnalysis = CType(fr, Frm_DataAnalysis)
+                                        _Frm_DataAnalysis.ClearLog_Handler()
                                     End If
 
                                 End If
