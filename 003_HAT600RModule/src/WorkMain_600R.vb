@@ -105,7 +105,7 @@ Module WorkMain_600R
                         TestConnect = True
                         ' The new address goes to slave address 0 with function code 6, not to
                         ' ModAddr; TestConnect is True only for this one exchange.
-                        If Not ReadWriteData(0, 6, Addr_Config_3400 + 1, CUShort(WriteModaddr), 0, -1, 100) Then
+                        If Not ReadWriteData(0, FunCode_Write, Addr_Config_3400 + 1, CUShort(WriteModaddr), 0, -1, 100) Then
                             WorkNum = 0
                         End If
                         WriteModaddr = 0
