@@ -89,9 +89,9 @@ Module WorkMain_600R
 
                         kk = ReadModulePassword()
                         Select Case kk
-                            ' A password result of 0 is handled as a CRC error, and any value
-                            ' other than 0 or HandShake_PasswordeWrong lets the write go ahead.
-                            Case 0 '错误的CRC
+                            ' A password result of 通讯失败 is handled as a CRC error, and any value
+                            ' other than that or HandShake_PasswordeWrong lets the write go ahead.
+                            Case ReadPWResult.通讯失败 '错误的CRC
                                 WriteModaddr = 0
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                                 Exit Sub
@@ -256,7 +256,7 @@ Module WorkMain_600R
                     End Select
                     kk = ReadModulePassword()
                     Select Case kk
-                        Case 0 '错误的CRC
+                        Case ReadPWResult.通讯失败 '错误的CRC
                             ComCmd.WConfig = False
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败", False)
@@ -393,7 +393,7 @@ Module WorkMain_600R
                     End Select
                     kk = ReadModulePassword()
                     Select Case kk
-                        Case 0 '错误的CRC
+                        Case ReadPWResult.通讯失败 '错误的CRC
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
@@ -466,7 +466,7 @@ Module WorkMain_600R
                     End Select
                     kk = ReadModulePassword()
                     Select Case kk
-                        Case 0 '错误的CRC
+                        Case ReadPWResult.通讯失败 '错误的CRC
                             ComCmd.ClrEventLog = False
                             MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
@@ -728,7 +728,7 @@ Module WorkMain_600R
                     If ComCmd.ClrMoreEventLog Then
                         kk = ReadModulePassword()
                         Select Case kk
-                            Case 0 '错误的CRC
+                            Case ReadPWResult.通讯失败 '错误的CRC
                                 ComCmd.ClrMoreEventLog = False
                                 MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                                 Exit Sub
