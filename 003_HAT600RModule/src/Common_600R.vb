@@ -383,7 +383,6 @@ ErrEnd:
         Dim ReTryNum, PacketTryNum, PacketReTryNum, i0 As Byte
         Dim IsJYSucc As Boolean
         Dim BarValue As Integer
-        Dim Language As Integer
         Dim Temp As Integer
         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWritePic功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & ByteLen & "内容" & ByteStr, False)
 
