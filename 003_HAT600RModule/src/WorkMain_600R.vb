@@ -89,9 +89,9 @@ Module WorkMain_600R
 
                         kk = ReadModulePassword()
                         Select Case kk
-                            ' A password result of 0 is handled as a CRC error, and any value
-                            ' other than 0 or HandShake_PasswordeWrong lets the write go ahead.
-                            Case 0 '错误的CRC
+                            ' A password result of 通讯失败 is handled as a CRC error, and any value
+                            ' other than that or HandShake_PasswordeWrong lets the write go ahead.
+                            Case ReadPWResult.通讯失败 '错误的CRC
                                 WriteModaddr = 0
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                                 Exit Sub
@@ -105,7 +105,7 @@ Module WorkMain_600R
                         TestConnect = True
                         ' The new address goes to slave address 0 with function code 6, not to
                         ' ModAddr; TestConnect is True only for this one exchange.
-                        If Not ReadWriteData(0, 6, Addr_Config_3400 + 1, CUShort(WriteModaddr), 0, -1, 100) Then
+                        If Not ReadWriteData(0, FunCode_Write, Addr_Config_3400 + 1, CUShort(WriteModaddr), 0, -1, 100) Then
                             WorkNum = 0
                         End If
                         WriteModaddr = 0
@@ -256,7 +256,7 @@ Module WorkMain_600R
                     End Select
                     kk = ReadModulePassword()
                     Select Case kk
-                        Case 0 '错误的CRC
+                        Case ReadPWResult.通讯失败 '错误的CRC
                             ComCmd.WConfig = False
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败", False)
@@ -393,7 +393,7 @@ Module WorkMain_600R
                     End Select
                     kk = ReadModulePassword()
                     Select Case kk
-                        Case 0 '错误的CRC
+                        Case ReadPWResult.通讯失败 '错误的CRC
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
@@ -466,7 +466,7 @@ Module WorkMain_600R
                     End Select
                     kk = ReadModulePassword()
                     Select Case kk
-                        Case 0 '错误的CRC
+                        Case ReadPWResult.通讯失败 '错误的CRC
                             ComCmd.ClrEventLog = False
                             MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
@@ -728,7 +728,7 @@ Module WorkMain_600R
                     If ComCmd.ClrMoreEventLog Then
                         kk = ReadModulePassword()
                         Select Case kk
-                            Case 0 '错误的CRC
+                            Case ReadPWResult.通讯失败 '错误的CRC
                                 ComCmd.ClrMoreEventLog = False
                                 MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                                 Exit Sub
@@ -745,9 +745,9 @@ Module WorkMain_600R
                                     ' Only the data-analysis form shows these records, so only
                                     ' that form is cleared.
                                     If TypeOf fr Is Frm_DataAnalysis Then
-                                        Dim _Frm_Event As Frm_DataAnalysis
-                                        _Frm_Event = CType(fr, Frm_DataAnalysis)
-                                        _Frm_Event.ClearLog_Handler()
+                                        Dim _Frm_DataAnalysis As Frm_DataAnalysis
+                                        _Frm_DataAnalysis = CType(fr, Frm_DataAnalysis)
+                                        _Frm_DataAnalysis.ClearLog_Handler()
                                     End If
 
                                 End If
