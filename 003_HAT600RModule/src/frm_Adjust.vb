@@ -428,7 +428,7 @@ Partial Public Class frm_Adjust
             Exit Sub
         End If
         ' This restores only I1 to I3 at addresses 13 to 15. IN at address 30 is restored by
-        ' Button7.
+        ' ButtonMR5.
         ReDim JZDataBuf(2)
 
         JZDataBuf(0) = 1000    'Load I1
@@ -571,7 +571,7 @@ Partial Public Class frm_Adjust
         ComCmd.WriteJZData = 17 + Addr_Adjust_9000
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMR5.Click
+    Private Sub ButtonMR5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMR5.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
