@@ -317,7 +317,7 @@ Partial Public Class frm_Adjust
         ' live reading RealTimeData(40). For example, entering 50 with a reading of 500 and a
         ' stored factor of 1000 gives 50 × 10 × 1000 ÷ 500 = 1000, which leaves the factor
         ' unchanged. With a reading of 520 the same entry gives about 961.
-        JZDataBuf(0) = (CDec(NumericUpDown13.Value) * 10 * CDec(JZCSData(13))) / CDec(RealTimeData(40))
+        JZDataBuf(0) = (NumericUpDown13.Value * 10 * CDec(JZCSData(13))) / CDec(RealTimeData(40))
 
         ' Only factors from 700 to 1300 are written, a band of ±30 % around the default 1000 that
         ' the restore buttons send. Outside it nothing is sent, a message box is shown, and the
@@ -348,7 +348,7 @@ Partial Public Class frm_Adjust
 
         ReDim JZDataBuf(0)
 
-        JZDataBuf(0) = (CDec(NumericUpDown18.Value) * 10 * CDec(JZCSData(14))) / CDec(RealTimeData(41))
+        JZDataBuf(0) = (NumericUpDown18.Value * 10 * CDec(JZCSData(14))) / CDec(RealTimeData(41))
 
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 14 + Addr_Adjust_9000
@@ -374,7 +374,7 @@ Partial Public Class frm_Adjust
 
         ReDim JZDataBuf(0)
 
-        JZDataBuf(0) = (CDec(NumericUpDown17.Value) * 10 * CDec(JZCSData(15))) / CDec(RealTimeData(42))
+        JZDataBuf(0) = (NumericUpDown17.Value * 10 * CDec(JZCSData(15))) / CDec(RealTimeData(42))
 
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 15 + Addr_Adjust_9000
@@ -402,7 +402,7 @@ Partial Public Class frm_Adjust
 
         ' Unlike I1 to I3, this factor has no × 10, so NumericUpDown19 is taken at the reading's
         ' own scale. Entering 220 with a factor of 1000 and a reading of 220 gives 1000.
-        JZDataBuf(0) = (CDec(NumericUpDown19.Value) * CDec(JZCSData(30))) / CDec(RealTimeData(79))
+        JZDataBuf(0) = (NumericUpDown19.Value * CDec(JZCSData(30))) / CDec(RealTimeData(79))
 
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 30 + Addr_Adjust_9000
@@ -469,7 +469,7 @@ Partial Public Class frm_Adjust
             ' channel's error marker untouched.
             JZDataBuf(0) = &HFFFF
         Else
-            JZDataBuf(0) = (CDec(NumericUpDown13.Value) * 10 * CDec(JZCSData(13))) / CDec(RealTimeData(40))
+            JZDataBuf(0) = (NumericUpDown13.Value * 10 * CDec(JZCSData(13))) / CDec(RealTimeData(40))
             If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown13, "")
             Else
@@ -486,7 +486,7 @@ Partial Public Class frm_Adjust
         If RealTimeData(41) = 0 Then
             JZDataBuf(1) = &HFFFF
         Else
-            JZDataBuf(1) = (CDec(NumericUpDown18.Value) * 10 * CDec(JZCSData(14))) / CDec(RealTimeData(41))
+            JZDataBuf(1) = (NumericUpDown18.Value * 10 * CDec(JZCSData(14))) / CDec(RealTimeData(41))
             If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown18, "")
             Else
@@ -500,7 +500,7 @@ Partial Public Class frm_Adjust
         If RealTimeData(42) = 0 Then
             JZDataBuf(2) = &HFFFF
         Else
-            JZDataBuf(2) = (CDec(NumericUpDown17.Value) * 10 * CDec(JZCSData(15))) / CDec(RealTimeData(42))
+            JZDataBuf(2) = (NumericUpDown17.Value * 10 * CDec(JZCSData(15))) / CDec(RealTimeData(42))
             If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown17, "")
             Else
@@ -540,7 +540,7 @@ Partial Public Class frm_Adjust
         ' The battery factor uses the reading RealTimeData(80) and the present factor
         ' JZCSData(17). Entering 27.6 with a reading of 276 and a factor of 1000 gives 27.6 × 10 ×
         ' 1000 ÷ 276 = 1000.
-        JZDataBuf(0) = (CDec(NumericUpDown14.Value) * 10 * CDec(JZCSData(17))) / CDec(RealTimeData(80))
+        JZDataBuf(0) = (NumericUpDown14.Value * 10 * CDec(JZCSData(17))) / CDec(RealTimeData(80))
 
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 17 + Addr_Adjust_9000
@@ -604,7 +604,7 @@ Partial Public Class frm_Adjust
 
         ' This uses the same calculation, range and address as Button30, but it does not clear the
         ' error marker on NumericUpDown14.
-        JZDataBuf(0) = (CDec(NumericUpDown14.Value) * 10 * CDec(JZCSData(17))) / CDec(RealTimeData(80))
+        JZDataBuf(0) = (NumericUpDown14.Value * 10 * CDec(JZCSData(17))) / CDec(RealTimeData(80))
 
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 17 + Addr_Adjust_9000
@@ -651,7 +651,7 @@ Partial Public Class frm_Adjust
         ReDim JZDataBuf(0)
 
         ' The version is sent in tenths, so 1.0 becomes 10 and 2.3 becomes 23.
-        JZDataBuf(0) = CDec(NumericUpDown15.Value) * 10
+        JZDataBuf(0) = NumericUpDown15.Value * 10
 
         ComCmd.WriteJZData = 10 + Addr_ModuleInfo
     End Sub
