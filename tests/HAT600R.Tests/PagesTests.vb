@@ -15,12 +15,12 @@ Public Class PagesTests
     Private Shared Sub 计时(f As Form)
         f.GetType().GetMethod("Timer1_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
     End Sub
-    ' The page named by a node key that the tree may not hold (数据校准 comes with Ctrl+J Ctrl+Z).
     Private Shared Function 在线(Optional model As String = "HAT600R") As Common
         Dim c = ModuleTests.连接(Nothing, model)
         Common.ComData_Err = False
         Return c
     End Function
+    ' The page named by a node key that the tree may not hold (数据校准 comes with Ctrl+J Ctrl+Z).
     Private Shared Function 打开节点(c As Common, key As String) As Form
         c.TreeViewEvents(New TreeViewEventArgs(New TreeNode With {.Name = key}))
         Return Common.fr
