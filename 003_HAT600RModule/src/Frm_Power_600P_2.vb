@@ -2,11 +2,11 @@ Imports NorleNix
 
 Public Class Frm_Power_600P_2
 
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Power_600P_2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
     End Sub
 
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_Power_600P_2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ComCmd.RMonitorConfig = True
         ComCmd.OnCommunicationSet = False
 

@@ -1,5 +1,5 @@
 Public Class Frm_Sync
-    Private Sub Frm_Timers_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
+    Private Sub Frm_Sync_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
         ' The shared ReadValueFlag decides the direction. Either the controls reload from the
         ' configuration, or the current edits are pushed into it before other code uses it.
         If NorleNix.Common.ReadValueFlag Then
@@ -8,11 +8,11 @@ Public Class Frm_Sync
             WriteValue()
         End If
     End Sub
-    Private Sub Frm_Timers_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Frm_Sync_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Saves edits even when the form closes without being hidden or disabled first.
         WriteValue()
     End Sub
-    Private Sub Frm_Timers_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Sync_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '读取初始值
 
         If NorleNix.Common.ContrConfigName = "HAT600RS" Then

@@ -3,13 +3,13 @@ Imports NorleNix.Common
 Partial Public Class Frm_THD
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_THD_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' This undoes the flag set on load. FormClosed runs whether the user or code closes the
         ' window, so monitoring is not left on once this form is gone.
         ComCmd.RMonitorConfig = False
     End Sub
 
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_THD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Monitoring is switched on before the timer starts and before the first refresh, so every
         ' refresh, including the immediate one, runs with the flag already set.
         ComCmd.RMonitorConfig = True

@@ -483,7 +483,7 @@ Partial Public Class frmWatch600R
     ''' Hides the tooltip as soon as the pointer leaves either LED, instead of waiting for the
     ''' ToolTip's own delay.
     ''' </summary>
-    Private Sub PicLed4_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicLed2.MouseLeave, PicLed1.MouseLeave
+    Private Sub PicLed_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicLed2.MouseLeave, PicLed1.MouseLeave
         ToolTip1.Hide(CType(sender, System.Windows.Forms.IWin32Window))
 
     End Sub
@@ -496,7 +496,7 @@ Partial Public Class frmWatch600R
         Common.ComCmd.RMonitorConfig = False
     End Sub
 
-    Private Sub frmWatch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWatch600R_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' A Windows Forms Timer raises Tick through the message loop on the UI thread, so the
         ' first Tick cannot run before Load finishes setting the flags below.
         Timer1.Enabled = True
@@ -731,73 +731,73 @@ Partial Public Class frmWatch600R
     ''' RemoteControl code, and WorkNum = 8. Each BtnA_n/BtnB_n pair sends the same code (&amp;HD,
     ''' then 14 to 18) and differs only in the flag: 1 for A and 0 for B.
     ''' </summary>
-    Private Sub Btn_11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_1.Click
+    Private Sub BtnA_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_1.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = &HD
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Btn_12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_1.Click
+    Private Sub BtnB_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_1.Click
         Common.RemoteContorlFlag = 0
         Common.ComCmd.RemoteControl = &HD
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_2.Click
+    Private Sub BtnA_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_2.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 14
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_2.Click
+    Private Sub BtnB_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_2.Click
         Common.RemoteContorlFlag = 0
         Common.ComCmd.RemoteControl = 14
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_3.Click
+    Private Sub BtnA_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_3.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 15
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_3.Click
+    Private Sub BtnB_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_3.Click
         Common.RemoteContorlFlag = 0
         Common.ComCmd.RemoteControl = 15
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_4.Click
+    Private Sub BtnA_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_4.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 16
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_4.Click
+    Private Sub BtnB_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_4.Click
         Common.RemoteContorlFlag = 0
         Common.ComCmd.RemoteControl = 16
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_5.Click
+    Private Sub BtnA_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_5.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 17
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_5.Click
+    Private Sub BtnB_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_5.Click
         Common.RemoteContorlFlag = 0
         Common.ComCmd.RemoteControl = 17
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_6.Click
+    Private Sub BtnA_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnA_6.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 18
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_6.Click
+    Private Sub BtnB_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnB_6.Click
         Common.RemoteContorlFlag = 0
         Common.ComCmd.RemoteControl = 18
         Common.WorkNum = 8
@@ -807,13 +807,13 @@ Partial Public Class frmWatch600R
     ''' Manual and Auto send the same code, 5; only RemoteContorlFlag tells them apart, with 0 for
     ''' manual and 1 for auto.
     ''' </summary>
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonManual.Click
+    Private Sub ButtonManual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonManual.Click
         Common.RemoteContorlFlag = 0
         Common.ComCmd.RemoteControl = 5
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAuto.Click
+    Private Sub ButtonAuto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAuto.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 5
         Common.WorkNum = 8
@@ -824,49 +824,49 @@ Partial Public Class frmWatch600R
     ''' 1, open 2, S2 close 3, S1 main 6, S2 main 7, generator start 9, generator stop 10. These
     ''' handlers only set the shared fields; nothing here waits for or confirms a reply.
     ''' </summary>
-    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonReset.Click
+    Private Sub ButtonReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonReset.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 8
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonS1.Click
+    Private Sub ButtonS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonS1.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 1
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOpen.Click
+    Private Sub ButtonOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOpen.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 2
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonS2.Click
+    Private Sub ButtonS2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonS2.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 3
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonS1Main.Click
+    Private Sub ButtonS1Main_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonS1Main.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 6
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonS2Main.Click
+    Private Sub ButtonS2Main_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonS2Main.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 7
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenStart.Click
+    Private Sub ButtonGenStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenStart.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 9
         Common.WorkNum = 8
     End Sub
 
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenStop.Click
+    Private Sub ButtonGenStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonGenStop.Click
         Common.RemoteContorlFlag = 1
         Common.ComCmd.RemoteControl = 10
         Common.WorkNum = 8
