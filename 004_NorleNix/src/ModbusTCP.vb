@@ -133,7 +133,7 @@ Public Class ModbusTCP
             ' of dataBuf are copied; the last two are dropped. Example: n = 10 gives a 14-byte
             ' frame with length 8. A dataBuf shorter than 2 or longer than 257 bytes makes this
             ' throw.
-            data = New Byte(5 + dataBuf.Length - 3 + 1) {}
+            data = New Byte(dataBuf.Length + 3) {}
             data(0) = CByte(id >> 8)
             data(1) = CByte(id And &HFF)
             data(2) = &H0
@@ -141,7 +141,7 @@ Public Class ModbusTCP
             data(4) = &H0
             data(5) = CByte(dataBuf.Length - 2)
 
-            For i As Integer = 0 To dataBuf.Length - 3 + 1 - 1
+            For i As Integer = 0 To dataBuf.Length - 3
                 data(6 + i) = dataBuf(i)
             Next
         Else
@@ -194,22 +194,21 @@ Public Class ModbusTCP
     ''' <param name="inData"></param>
     ''' <returns></returns>
     Public Function ReadSyncData(ByRef inData As Byte()) As Boolean
-        ' write_data comes from the last WriteSyncData, so calling this first throws. Function 3
-        ' maps to 0, 5 to 2 and 6 to 3.
-        Select Case write_data(7) - 3
-            Case 0
+        ' write_data comes from the last WriteSyncData, so calling this first throws.
+        Select Case write_data(7)
+            Case 3
                 ' The reply is 9 header bytes plus two bytes per register, counted from the low
                 ' quantity byte only. Example: 10 registers read 29 bytes, with data at 9..28.
                 ReadByteLen = CUShort(write_data(11) * 2 + 9)
                 StartByte = 9
 
                 DataByteLen = CUShort(write_data(11) * 2)
-            Case 3
+            Case 6
                 ' This is a 12-byte echo whose last two bytes hold the written value.
                 ReadByteLen = 12
                 StartByte = 10
                 DataByteLen = 2
-            Case 2
+            Case 5
                 ReadByteLen = 12
                 StartByte = 10
                 DataByteLen = 2
@@ -222,7 +221,7 @@ Public Class ModbusTCP
 
         If Not (tcpAsyCl Is Nothing) AndAlso (tcpAsyCl.Connected) Then
             Try
-                tcpSyncClBuffer = New Byte((ReadByteLen - 1) + 1 - 1) {}
+                tcpSyncClBuffer = New Byte(ReadByteLen - 1) {}
                 ' The receive timeout is the Timeout value as it was at Connect. A reply may come in
                 ' more than one segment, so this receives until the whole length has come.
                 Dim n As Integer = 0
@@ -231,7 +230,7 @@ Public Class ModbusTCP
                     If r = 0 Then Throw New SocketException(SocketError.ConnectionReset)
                     n += r
                 End While
-                inData = New Byte((DataByteLen - 1) + 1 - 1) {}
+                inData = New Byte(DataByteLen - 1) {}
                 Array.Copy(tcpSyncClBuffer, StartByte, inData, 0, inData.Length)
 
                 Return True
@@ -265,7 +264,7 @@ Public Class ModbusTCP
 
 
                 tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, AddressOf OnSend, tcpAsyCl)
-                ' reveive
+                ' receive
                 Select Case write_data(7)
                     Case 3, 4
                         ReadByteLen = CUShort(write_data(11) * 2 + 9)
@@ -292,8 +291,8 @@ Public Class ModbusTCP
                 End Select
 
 
-                tcpSyncClBuffer = New Byte((ReadByteLen - 1) + 1 - 1) {}
-                For i As Integer = 0 To ReadByteLen - 1 + 0
+                tcpSyncClBuffer = New Byte(ReadByteLen - 1) {}
+                For i As Integer = 0 To ReadByteLen - 1
                     tcpSyncClBuffer(i) = &H0
                 Next
 
@@ -350,7 +349,7 @@ Public Class ModbusTCP
 
             CallReturnInfo(&HFF, &HFF, InfoNum.Err_ReadFail)
         Else
-            ReadData = New Byte((DataByteLen - 1) + 1 - 1) {}
+            ReadData = New Byte(DataByteLen - 1) {}
             ' Copies DataByteLen bytes, starting at StartByte, from the buffer of the current
             ' request.
             Array.Copy(tcpSyncClBuffer, StartByte, ReadData, 0, ReadData.Length)
