@@ -1,7 +1,7 @@
 Public Class Frm_EditPic
     Private Enum Direction
         top = 0
-        button = 1
+        bottom = 1
         left = 2
         right = 3
     End Enum
@@ -109,7 +109,7 @@ Public Class Frm_EditPic
         graph.Dispose()
         PictureBox1.Image = BMP
     End Sub
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_EditPic_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
         If PicDefine.selectPic IsNot Nothing Then
             For i = 0 To PointArr.GetLength(0) - 1
@@ -170,7 +170,7 @@ Public Class Frm_EditPic
                 PointArr(i, 63) = False
             Next
             Call DrawPic()
-        ElseIf direc = Direction.button Then
+        ElseIf direc = Direction.bottom Then
             For i = 0 To 131
                 For j = 1 To 63
                     ' Rows are copied from the bottom upward so each row is read before it is
@@ -237,7 +237,7 @@ Public Class Frm_EditPic
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        Call MovePic(Direction.button)
+        Call MovePic(Direction.bottom)
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
