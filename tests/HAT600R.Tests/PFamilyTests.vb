@@ -1,5 +1,5 @@
 ''' <summary>
-''' 002 P family (issue 7): Main_Work's cycle on 003's link layer, driven through FrmMain against the stand-in's P
+''' 002 P family: Main_Work's cycle on 003's link layer, driven through FrmMain against the stand-in's P
 ''' image (HAT600P, V1.2).
 ''' </summary>
 Public Class PFamilyTests

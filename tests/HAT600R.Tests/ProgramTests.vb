@@ -1,5 +1,5 @@
 ''' <summary>
-''' 002 FrmMain (issue 6): each job through FrmMain's own handlers and timers, against the device stand-in over
+''' 002 FrmMain through its own handlers and timers, against the device stand-in over
 ''' TCP. All tests share one FrmMain (its Load hooks Main_Work's events once), kept by Prog.
 ''' </summary>
 Public Class ProgramTests
