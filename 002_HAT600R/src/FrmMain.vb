@@ -1344,7 +1344,7 @@ Partial Public Class FrmMain
             TimerMain.Enabled = True
         Catch ex As Exception
             TimerMain.Enabled = True
-            debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ComTimer_Handler,异常 重启啦！！！！！！！！！！！！！！！！！！！！！！！！！！！！！！" & ex.ToString, False)
+            debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff") & "ComTimer_Handler,异常 重启啦！！！！！！！！！！！！！！！！！！！！！！！！！！！！！！" & ex.ToString, False)
 
         End Try
 

@@ -60,7 +60,7 @@ Module Main_Work
                             Case 4
                                 WriteModaddr = 0
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
-                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败")
+                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
                             Case 2, 3
                                 WriteModaddr = 0
@@ -193,7 +193,7 @@ Module Main_Work
                             Case 4
                                 ComCmd.WConfig = False
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
-                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败")
+                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
                             Case 2, 3
                                 ComCmd.WConfig = False
@@ -205,7 +205,7 @@ Module Main_Work
                             Case 0
                                 ComCmd.WConfig = False
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
-                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败")
+                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
                             Case 2
                                 ComCmd.WConfig = False
@@ -283,7 +283,7 @@ Module Main_Work
                             Case 4
                                 ComCmd.WriteJZData = 0
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
-                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败")
+                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
                             Case 2, 3
                                 ComCmd.WriteJZData = 0
@@ -336,7 +336,7 @@ Module Main_Work
                             Case 4
                                 ComCmd.ClrEventLog = False
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
-                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败")
+                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
                             Case 2, 3
                                 ComCmd.ClrEventLog = False
@@ -370,7 +370,7 @@ Module Main_Work
                             Case 4
                                 RemoteContorlFlag = 1
                                 ComCmd.RemoteControl = 0
-                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败")
+                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
                             Case 1, 3
                                 RemoteContorlFlag = 1
@@ -448,7 +448,7 @@ Module Main_Work
                             Case 4
                                 ComCmd.WriteLangString = False
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
-                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败")
+                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 SetProgressBarValue(-1)
                                 Exit Sub
                             Case 2, 3
@@ -569,7 +569,7 @@ Module Main_Work
                             Case 4
                                 ComCmd.ClrMoreEventLog = False
                                 MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
-                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "写配置失败")
+                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
                             Case 2, 3
                                 ComCmd.ClrMoreEventLog = False
@@ -948,10 +948,10 @@ Module Main_Work
                 ' k starts at 3, so each register gets three write attempts before the operator is
                 ' asked whether to retry.
                 If k > 0 Then
-                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "WriteConfig写数据失败,进行silentRetry。")
+                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "WriteConfig写数据失败,进行silentRetry。")
                     Continue Do
                 End If
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "WriteConfig写数据失败。")
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "WriteConfig写数据失败。")
                 Frm_Rewrite.TopMost = True
                 Frm_Rewrite.ShowDialog()
                 If Frm_Rewrite.DialogResult = Windows.Forms.DialogResult.OK Then

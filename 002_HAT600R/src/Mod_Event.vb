@@ -53,8 +53,7 @@ Module Mod_Event
     Public Event Clear_Event()
     Public Function ReadEventlogF() As Boolean
         ' Each record is 19 registers (&H13), one per Event_Index entry from 事件 to S1S2电压情况.
-        Dim i As Int16 = CInt(&H13)
-        i = &H13
+        Dim i As Int16 = &H13
         Dim TemE As Int16
         Dim EventStartP As Int16
         Dim EventEndP As Int16
