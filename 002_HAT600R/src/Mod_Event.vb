@@ -62,7 +62,7 @@ Module Mod_Event
 
         ' The two header registers at EventAddr hold the record count (InData(0)) and the split
         ' point used for ordering (InData(1)). The records follow from EventAddr + 2.
-        If ReadWriteData(NorleNix.Common.ModAddr, 3, CInt(EventAddr), 2, 0, -1, 100) = False Then Return False
+        If ReadWriteData(NorleNix.Common.ModAddr, MODBUS_CMD._0x03H, CInt(EventAddr), 2, 0, -1, 100) = False Then Return False
         EventStartP = InData(0)
         eventAmount = InData(1)
         ' An empty log leaves a single blank record and returns without raising ReadOverEvent.
@@ -72,7 +72,7 @@ Module Mod_Event
         End If
         ReDim EventRecord(EventStartP - 1)
         ' Reads every record in one request. For example, 10 records read 190 registers.
-        If ReadWriteData(NorleNix.Common.ModAddr, 3, CInt(EventAddr) + 2, CUShort(i * EventStartP), 0, 10, 90) = False Then Return False
+        If ReadWriteData(NorleNix.Common.ModAddr, MODBUS_CMD._0x03H, CInt(EventAddr) + 2, CUShort(i * EventStartP), 0, 10, 90) = False Then Return False
         m = 0
         For TemE = 0 To CInt(EventStartP * i) - 1 Step i
             ' The high byte of the first register selects the event type and the low byte selects
@@ -131,10 +131,10 @@ Module Mod_Event
     ''' runs only if the first succeeds, and Clear_Event is raised only after both succeed.
     ''' </summary>
     Public Function ClearEvent() As Boolean
-        If ReadWriteData(0, 6, CInt(EventAddr), 0, 0, -1, 100) = False Then
+        If ReadWriteData(0, MODBUS_CMD._0x06H, CInt(EventAddr), 0, 0, -1, 100) = False Then
             Return False
         End If
-        If ReadWriteData(0, 6, CInt(EventAddr) + 1, 0, 0, -1, 100) = False Then
+        If ReadWriteData(0, MODBUS_CMD._0x06H, CInt(EventAddr) + 1, 0, 0, -1, 100) = False Then
             Return False
         End If
         RaiseEvent Clear_Event()

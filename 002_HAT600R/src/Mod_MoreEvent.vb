@@ -94,7 +94,7 @@ Module Mod_MoreEvent
 
             SetProgressBarValue(20)
 
-            If ReadWriteData(ModAddr, 3, MoreEventAddr, 2, 0, -1, 100) = False Then
+            If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, MoreEventAddr, 2, 0, -1, 100) = False Then
                 Return False
             End If
 
@@ -115,7 +115,7 @@ Module Mod_MoreEvent
             End If
 
             For MoreEvent = 0 To eventPtr - 1
-                If ReadWriteData(ModAddr, 3, 30002 + addr * MoreEvent, 4, 0, -1, 100) = False Then Return False
+                If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, 30002 + addr * MoreEvent, 4, 0, -1, 100) = False Then Return False
                 SetProgressBarValue(40 + 10 * (MoreEvent + 1))
 
                 EventType = InData(0)
@@ -161,7 +161,7 @@ Module Mod_MoreEvent
         Try
             ' Skips the 4 header registers and reads all 60 snapshots at once, 15*60 = 900
             ' registers.
-            If ReadWriteData(ModAddr, 3, startAddr + 4, event_Num * 60, 0, 0, 90) = False Then
+            If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, startAddr + 4, event_Num * 60, 0, 0, 90) = False Then
                 Return False
             End If
 
@@ -205,12 +205,12 @@ Module Mod_MoreEvent
     End Function
 
     Public Function ClearMoreEvent() As Boolean
-        ' &H7530 and &H7531 are the same two registers read at MoreEventAddr (30000), the count
-        ' and split point. Zeroing both empties the log.
-        If ReadWriteData(0, 6, &H7530UI, 0, 0, -1, 100) = False Then
+        ' The two registers at MoreEventAddr (30000) are the count and split point that
+        ' ReadMoreEventlog_Big reads. Zeroing both empties the log.
+        If ReadWriteData(0, MODBUS_CMD._0x06H, MoreEventAddr, 0, 0, -1, 100) = False Then
             Return False
         End If
-        If ReadWriteData(0, 6, &H7531UI, 0, 0, -1, 100) = False Then
+        If ReadWriteData(0, MODBUS_CMD._0x06H, MoreEventAddr + 1, 0, 0, -1, 100) = False Then
             Return False
         End If
 
