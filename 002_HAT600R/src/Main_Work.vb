@@ -99,9 +99,9 @@ Module Main_Work
                         If ComCmd.OnCommunicationSet Then
                             ReadMod通讯()
                         End If
-                        ' This reads Config_Add = 11 status words from &H1F4. In word 0, bit 2 is
-                        ' the common fault and bit 1 the common warning.
-                        If Not ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &H1F4, Config_Add, 0) Then
+                        ' This reads Config_Add = 11 status words from Addr_JianKong. In word 0,
+                        ' bit 2 is the common fault and bit 1 the common warning.
+                        If Not ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_JianKong, Config_Add, 0) Then
                             WorkNum = 0
                         Else
                             InData.CopyTo(BitData, 0)
@@ -119,9 +119,9 @@ Module Main_Work
                             End If
 
                             If ComCmd.RMonitorConfig Then
-                                ' Monitor_Add = 249 registers from &H3E8 fill RealTimeData, which
-                                ' Works sizes to 249.
-                                If Not ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &H3E8, Monitor_Add, 0) Then
+                                ' Monitor_Add = 249 registers from Addr_Monitor fill RealTimeData,
+                                ' which Works sizes to 249.
+                                If Not ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Monitor, Monitor_Add, 0) Then
                                     WorkNum = 0
                                 Else
                                     InData.CopyTo(RealTimeData, 0)
@@ -264,9 +264,9 @@ Module Main_Work
                     If ComCmd.ReadJZData = False Then
                         Exit Sub
                     Else
-                        ' Reads 42 calibration registers from &H2328. ReadJZData is not cleared
-                        ' here, so the read repeats every round while it is set.
-                        If Not ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &H2328, 42, 0) Then
+                        ' Reads 42 calibration registers from Addr_CompanyJZ. ReadJZData is not
+                        ' cleared here, so the read repeats every round while it is set.
+                        If Not ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_CompanyJZ, CompanyJZ.总数, 0) Then
                             WorkNum = 0
                         Else
                             For i = 0 To 41
@@ -388,7 +388,7 @@ Module Main_Work
                             ' writes it ON with 65280 (&HFF00), the Modbus function 05 ON value.
                             ' The coil number is 15000 + command − 1, so command 3 addresses coil
                             ' 15002.
-                            If Not ReadWriteData(ModAddr, MODBUS_CMD._0x05H, CUShort(15000 + ComCmd.RemoteControl - 1), 0, 0) Then
+                            If Not ReadWriteData(ModAddr, MODBUS_CMD._0x05H, CUShort(Addr_Fun_05 + ComCmd.RemoteControl - 1), 0, 0) Then
                                 WorkNum = 0 : Exit Sub
                             End If
                         ElseIf RemoteContorlFlag = -1 Then
@@ -398,7 +398,7 @@ Module Main_Work
                                 WorkNum = 0 : Exit Sub
                             End If
                         Else
-                            If Not ReadWriteData(ModAddr, MODBUS_CMD._0x05H, CUShort(15000 + ComCmd.RemoteControl - 1), 65280, 0) Then
+                            If Not ReadWriteData(ModAddr, MODBUS_CMD._0x05H, CUShort(Addr_Fun_05 + ComCmd.RemoteControl - 1), 65280, 0) Then
                                 WorkNum = 0 : Exit Sub
                             End If
                         End If
@@ -645,13 +645,13 @@ Module Main_Work
 
     Function ReadMod通讯() As Boolean
         Dim k As UInt16
-        ' &H23 = 35 registers from &HD48 land at index &HE1 = 225, the same slice that
-        ' ReadModConfig fills.
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &HD48, &H23, 0) Then
-            InData.CopyTo(ModConfig, &HE1)
+        ' The 35 registers from Addr_Module land at index PY_Module = 225, the same
+        ' slice that ReadModConfig fills.
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Module, Config_Module.总数, 0) Then
+            InData.CopyTo(ModConfig, PY_Module)
             k = 0
             For Each ub In InData
-                debugPrint((&HD48 + k).ToString & vbTab & ub.ToString & vbTab & InitConfig(&HE1 + k).ToString)
+                debugPrint((Addr_Module + k).ToString & vbTab & ub.ToString & vbTab & InitConfig(PY_Module + k).ToString)
                 k += 1
             Next
         Else
@@ -675,16 +675,16 @@ Module Main_Work
         'WriteConfigNow---立即写配置前调用，此时不显示退出按钮，防止关闭窗口
         RaiseEvent Ev_ProgressBarShow(5)
         If WriteConfigNow Then ExitButtonShow(True)
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &H7D0, 35, 0) Then
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_ACVolt, Config_ACVolt.总数, 0) Then
             If WriteConfigNow Then
                 RaiseEvent Ev_ProgressBarShow(5)
             Else
                 RaiseEvent Ev_ProgressBarShow(20)
             End If
-            InData.CopyTo(Data1, 0) '数据复制到ModConfig
+            InData.CopyTo(Data1, PY_ACVolt) '数据复制到ModConfig
             k = 0
             For Each j In InData
-                debugPrint((&H7D0 + k).ToString & vbTab & j.ToString & vbTab & InitConfig(0 + k).ToString)
+                debugPrint((Addr_ACVolt + k).ToString & vbTab & j.ToString & vbTab & InitConfig(PY_ACVolt + k).ToString)
                 k += 1
             Next
         Else
@@ -694,16 +694,16 @@ Module Main_Work
             Exit Function
         End If
 
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &H898, 31, 0) Then
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_ATS, Config_ATS.总数, 0) Then
             If WriteConfigNow Then
                 RaiseEvent Ev_ProgressBarShow(10)
             Else
                 RaiseEvent Ev_ProgressBarShow(30)
             End If
-            InData.CopyTo(Data1, 35) '数据复制到ModConfig
+            InData.CopyTo(Data1, PY_ATS) '数据复制到ModConfig
             k = 0
             For Each j In InData
-                debugPrint((&H898 + k).ToString & vbTab & j.ToString & vbTab & InitConfig(35 + k).ToString)
+                debugPrint((Addr_ATS + k).ToString & vbTab & j.ToString & vbTab & InitConfig(PY_ATS + k).ToString)
                 k += 1
             Next
         Else
@@ -713,16 +713,16 @@ Module Main_Work
             Exit Function
         End If
 
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &H960, 21, 0) Then
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Gens, Config_Gens.总数, 0) Then
             If WriteConfigNow Then
                 RaiseEvent Ev_ProgressBarShow(15)
             Else
                 RaiseEvent Ev_ProgressBarShow(50)
             End If
-            InData.CopyTo(Data1, 66) '数据复制到ModConfig
+            InData.CopyTo(Data1, PY_Gens) '数据复制到ModConfig
             k = 0
             For Each j In InData
-                debugPrint((&H960 + k).ToString & vbTab & j.ToString & vbTab & InitConfig(66 + k).ToString)
+                debugPrint((Addr_Gens + k).ToString & vbTab & j.ToString & vbTab & InitConfig(PY_Gens + k).ToString)
                 k += 1
             Next
         Else
@@ -732,16 +732,16 @@ Module Main_Work
             Exit Function
         End If
 
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &HA28, 23, 0) Then
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Timer, Config_Timer.总数, 0) Then
             If WriteConfigNow Then
                 RaiseEvent Ev_ProgressBarShow(20)
             Else
                 RaiseEvent Ev_ProgressBarShow(60)
             End If
-            InData.CopyTo(Data1, 87) '数据复制到ModConfig
+            InData.CopyTo(Data1, PY_Timer) '数据复制到ModConfig
             k = 0
             For Each j In InData
-                debugPrint((&HA28 + k).ToString & vbTab & j.ToString & vbTab & InitConfig(87 + k).ToString)
+                debugPrint((Addr_Timer + k).ToString & vbTab & j.ToString & vbTab & InitConfig(PY_Timer + k).ToString)
                 k += 1
             Next
         Else
@@ -752,17 +752,17 @@ Module Main_Work
         End If
 
         ' Here j holds the register count, and it is then reused as the loop variable.
-        j = 31
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &HAF0, j, 0) Then
+        j = Config_Load.总数
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Load, j, 0) Then
             If WriteConfigNow Then
                 RaiseEvent Ev_ProgressBarShow(25)
             Else
                 RaiseEvent Ev_ProgressBarShow(70)
             End If
-            InData.CopyTo(Data1, 110) '数据复制到ModConfig
+            InData.CopyTo(Data1, PY_Load) '数据复制到ModConfig
             k = 0
             For Each j In InData
-                debugPrint((&HAF0 + k).ToString & vbTab & j.ToString & vbTab & InitConfig(110 + k).ToString)
+                debugPrint((Addr_Load + k).ToString & vbTab & j.ToString & vbTab & InitConfig(PY_Load + k).ToString)
                 k += 1
             Next
         Else
@@ -772,16 +772,16 @@ Module Main_Work
             Exit Function
         End If
 
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &HBB8, &H18, 0) Then
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Input, Config_Input.总数, 0) Then
             If WriteConfigNow Then
                 RaiseEvent Ev_ProgressBarShow(&H1E)
             Else
                 RaiseEvent Ev_ProgressBarShow(&H5A)
             End If
-            InData.CopyTo(Data1, &H8D) '数据复制到ModConfig
+            InData.CopyTo(Data1, PY_Input) '数据复制到ModConfig
             k = 0
             For Each j In InData
-                debugPrint((&HBB8 + k).ToString & vbTab & j.ToString & vbTab & InitConfig(&H8D + k).ToString)
+                debugPrint((Addr_Input + k).ToString & vbTab & j.ToString & vbTab & InitConfig(PY_Input + k).ToString)
                 k += 1
             Next
         Else
@@ -791,17 +791,17 @@ Module Main_Work
             Exit Function
         End If
 
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &HC80, &H3C, 0) Then
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Output, Config_Output.总数, 0) Then
 
             If WriteConfigNow Then
                 RaiseEvent Ev_ProgressBarShow(&H23)
             Else
                 RaiseEvent Ev_ProgressBarShow(&H5F)
             End If
-            InData.CopyTo(Data1, &HA5) '数据复制到ModConfig
+            InData.CopyTo(Data1, PY_Output) '数据复制到ModConfig
             k = 0
             For Each j In InData
-                debugPrint((&HC80 + k).ToString & vbTab & j.ToString & vbTab & InitConfig(&HA5 + k).ToString)
+                debugPrint((Addr_Output + k).ToString & vbTab & j.ToString & vbTab & InitConfig(PY_Output + k).ToString)
                 k += 1
             Next
         Else
@@ -810,17 +810,17 @@ Module Main_Work
             ReadFlag = False
             Exit Function
         End If
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &HD48, &H23, 0) Then
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Module, Config_Module.总数, 0) Then
             If WriteConfigNow Then
                 RaiseEvent Ev_ProgressBarShow(&H28)
 
             Else
                 RaiseEvent Ev_ProgressBarShow(&H62)
             End If
-            InData.CopyTo(Data1, &HE1) '数据复制到ModConfig
+            InData.CopyTo(Data1, PY_Module) '数据复制到ModConfig
             k = 0
             For Each j In InData
-                debugPrint((&HD48 + k).ToString & vbTab & j.ToString & vbTab & InitConfig(&HE1 + k).ToString)
+                debugPrint((Addr_Module + k).ToString & vbTab & j.ToString & vbTab & InitConfig(PY_Module + k).ToString)
                 k += 1
             Next
         Else
@@ -829,17 +829,17 @@ Module Main_Work
             ReadFlag = False
             Exit Function
         End If
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &HE10, 66, 0) Then
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Net, Config_Net.总数, 0) Then
             If WriteConfigNow Then
                 RaiseEvent Ev_ProgressBarShow(&H28)
             Else
                 RaiseEvent Ev_ProgressBarShow(&H62)
             End If
-            InData.CopyTo(Data1, &H104)
+            InData.CopyTo(Data1, PY_Net)
 
             k = 0
             For Each j In InData
-                debugPrint((&HE10 + k).ToString & vbTab & j.ToString & vbTab & InitConfig(&H104 + k).ToString)
+                debugPrint((Addr_Net + k).ToString & vbTab & j.ToString & vbTab & InitConfig(PY_Net + k).ToString)
                 k += 1
             Next
         Else
@@ -861,20 +861,20 @@ Module Main_Work
         Dim ReadFlag As Boolean = False
         '只读取显示在主菜单的信号
 
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &H7D0, 35, 0) Then
-            InData.CopyTo(Data1, 0) '数据复制到ModConfig
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_ACVolt, Config_ACVolt.总数, 0) Then
+            InData.CopyTo(Data1, PY_ACVolt) '数据复制到ModConfig
         Else
             ReadFlag = False
             Exit Function
         End If
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &HBB8, 24, 0) Then
-            InData.CopyTo(Data1, &H8D) '数据复制到ModConfig
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Input, Config_Input.总数, 0) Then
+            InData.CopyTo(Data1, PY_Input) '数据复制到ModConfig
         Else
             ReadFlag = False
             Exit Function
         End If
-        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, &HC80, &H3C, 0) Then
-            InData.CopyTo(Data1, &HA5) '数据复制到ModConfig
+        If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Output, Config_Output.总数, 0) Then
+            InData.CopyTo(Data1, PY_Output) '数据复制到ModConfig
         Else
             ReadFlag = False
             Exit Function
@@ -901,24 +901,24 @@ Module Main_Work
             ' This maps a config index to its holding register, and the nine blocks match the
             ' reads in ReadModConfig. For example, j = 228 falls in the 225–259 block, giving
             ' &HD48 + 3 = &HD4B.
-            If j < 35 Then
-                add = &H7D0US + j
-            ElseIf j < 66 Then
-                add = &H898US + j - 35
-            ElseIf j < 87 Then
-                add = &H960US + j - 66
-            ElseIf j < 110 Then
-                add = &HA28US + j - 87
-            ElseIf j < 141 Then
-                add = &HAF0US + j - 110
-            ElseIf j < 165 Then
-                add = &HBB8US + j - 141
-            ElseIf j < 225 Then
-                add = &HC80US + j - 165
-            ElseIf j < 260 Then
-                add = &HD48US + j - 225
-            ElseIf j < 326 Then
-                add = &HE10US + j - 260
+            If j < PY_ATS Then
+                add = Addr_ACVolt + j
+            ElseIf j < PY_Gens Then
+                add = Addr_ATS + j - PY_ATS
+            ElseIf j < PY_Timer Then
+                add = Addr_Gens + j - PY_Gens
+            ElseIf j < PY_Load Then
+                add = Addr_Timer + j - PY_Timer
+            ElseIf j < PY_Input Then
+                add = Addr_Load + j - PY_Load
+            ElseIf j < PY_Output Then
+                add = Addr_Input + j - PY_Input
+            ElseIf j < PY_Module Then
+                add = Addr_Output + j - PY_Output
+            ElseIf j < PY_Net Then
+                add = Addr_Module + j - PY_Module
+            ElseIf j < PY_Total Then
+                add = Addr_Net + j - PY_Net
             End If
             ' Register &HD4B (index 228) is written only when IFWriteContrPassword is set.
             ' Skipping it also skips its progress update.
