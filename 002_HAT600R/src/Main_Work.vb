@@ -774,9 +774,9 @@ Module Main_Work
 
         If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Input, Config_Input.总数, 0) Then
             If WriteConfigNow Then
-                RaiseEvent Ev_ProgressBarShow(&H1E)
+                RaiseEvent Ev_ProgressBarShow(30)
             Else
-                RaiseEvent Ev_ProgressBarShow(&H5A)
+                RaiseEvent Ev_ProgressBarShow(90)
             End If
             InData.CopyTo(Data1, PY_Input) '数据复制到ModConfig
             k = 0
@@ -794,9 +794,9 @@ Module Main_Work
         If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Output, Config_Output.总数, 0) Then
 
             If WriteConfigNow Then
-                RaiseEvent Ev_ProgressBarShow(&H23)
+                RaiseEvent Ev_ProgressBarShow(35)
             Else
-                RaiseEvent Ev_ProgressBarShow(&H5F)
+                RaiseEvent Ev_ProgressBarShow(95)
             End If
             InData.CopyTo(Data1, PY_Output) '数据复制到ModConfig
             k = 0
@@ -812,10 +812,10 @@ Module Main_Work
         End If
         If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Module, Config_Module.总数, 0) Then
             If WriteConfigNow Then
-                RaiseEvent Ev_ProgressBarShow(&H28)
+                RaiseEvent Ev_ProgressBarShow(40)
 
             Else
-                RaiseEvent Ev_ProgressBarShow(&H62)
+                RaiseEvent Ev_ProgressBarShow(98)
             End If
             InData.CopyTo(Data1, PY_Module) '数据复制到ModConfig
             k = 0
@@ -831,9 +831,9 @@ Module Main_Work
         End If
         If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, Addr_Net, Config_Net.总数, 0) Then
             If WriteConfigNow Then
-                RaiseEvent Ev_ProgressBarShow(&H28)
+                RaiseEvent Ev_ProgressBarShow(40)
             Else
-                RaiseEvent Ev_ProgressBarShow(&H62)
+                RaiseEvent Ev_ProgressBarShow(98)
             End If
             InData.CopyTo(Data1, PY_Net)
 
