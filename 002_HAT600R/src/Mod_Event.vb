@@ -53,7 +53,7 @@ Module Mod_Event
     Public Event Clear_Event()
     Public Function ReadEventlogF() As Boolean
         ' Each record is 19 registers (&H13), one per Event_Index entry from 事件 to S1S2电压情况.
-        Dim i As Int16 = &H13
+        Dim recordLen As Int16 = &H13
         Dim TemE As Int16
         Dim EventStartP As Int16
         Dim EventEndP As Int16
@@ -63,18 +63,18 @@ Module Mod_Event
         ' The two header registers at EventAddr hold the record count (InData(0)) and the split
         ' point used for ordering (InData(1)). The records follow from EventAddr + 2.
         If ReadWriteData(NorleNix.Common.ModAddr, MODBUS_CMD._0x03H, CInt(EventAddr), 2, 0, -1, 100) = False Then Return False
-        EventStartP = InData(0)
-        eventAmount = InData(1)
+        eventAmount = InData(0)
+        EventStartP = InData(1)
         ' An empty log leaves a single blank record and returns without raising ReadOverEvent.
-        If EventStartP = 0 Then
+        If eventAmount = 0 Then
             ReDim EventRecord(0)
             Return True
         End If
-        ReDim EventRecord(EventStartP - 1)
+        ReDim EventRecord(eventAmount - 1)
         ' Reads every record in one request. For example, 10 records read 190 registers.
-        If ReadWriteData(NorleNix.Common.ModAddr, MODBUS_CMD._0x03H, CInt(EventAddr) + 2, CUShort(i * EventStartP), 0, 10, 90) = False Then Return False
+        If ReadWriteData(NorleNix.Common.ModAddr, MODBUS_CMD._0x03H, CInt(EventAddr) + 2, CUShort(recordLen * eventAmount), 0, 10, 90) = False Then Return False
         m = 0
-        For TemE = 0 To CInt(EventStartP * i) - 1 Step i
+        For TemE = 0 To CInt(eventAmount * recordLen) - 1 Step recordLen
             ' The high byte of the first register selects the event type and the low byte selects
             ' the item within that type.
             EventRecord(m).EventType = GetDisplayStr(Event_Type_C, Event_Type_TW, Event_Type_E, InData(TemE) >> 8)
@@ -113,15 +113,15 @@ Module Mod_Event
             m += 1
         Next
         ' With fewer than 99 records, or a zero split point, the whole list is reversed. Otherwise
-        ' the two segments on either side of eventAmount are each reversed in place. For example,
-        ' with 99 records and eventAmount 30, indices 0–29 and 30–98 are reversed separately.
-        If EventStartP < 99 Then
+        ' the two segments on either side of EventStartP are each reversed in place. For example,
+        ' with 99 records and EventStartP 30, indices 0–29 and 30–98 are reversed separately.
+        If eventAmount < 99 Then
             Array.Reverse(EventRecord)
-        ElseIf eventAmount = 0 Then
+        ElseIf EventStartP = 0 Then
             Array.Reverse(EventRecord)
         Else
-            Array.Reverse(EventRecord, 0, eventAmount)
-            Array.Reverse(EventRecord, eventAmount, EventStartP - eventAmount)
+            Array.Reverse(EventRecord, 0, EventStartP)
+            Array.Reverse(EventRecord, EventStartP, eventAmount - EventStartP)
         End If
         RaiseEvent ReadOverEvent()
         Return True

@@ -88,7 +88,7 @@ Module Mod_MoreEvent
 
         ' Stride of one event block: 4 header registers plus 60 snapshots of 15 registers, so 4 +
         ' 15*60 = 904. Event 2's header sits at 30002 + 2*904 = 31810.
-        Dim addr As Integer = 4 + enum_MoreEventRecord_Small.总数 * 60
+        Dim stride As Integer = 4 + enum_MoreEventRecord_Small.总数 * 60
 
         Try
 
@@ -102,20 +102,20 @@ Module Mod_MoreEvent
 
             ' The first register is the count of stored events and sets the array length. The
             ' second only picks the split point for the reordering below.
-            eventPtr = InData(0)
-            eventNum = InData(1)
+            eventNum = InData(0)
+            eventPtr = InData(1)
 
             ' A zero count gives an empty array, not Nothing, so readers can loop over it without
             ' a null check.
-            If eventPtr = 0 Then
+            If eventNum = 0 Then
                 ReDim MoreEventRecord_Big(-1)
                 Return True
             Else
-                ReDim MoreEventRecord_Big(eventPtr - 1)
+                ReDim MoreEventRecord_Big(eventNum - 1)
             End If
 
-            For MoreEvent = 0 To eventPtr - 1
-                If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, 30002 + addr * MoreEvent, 4, 0, -1, 100) = False Then Return False
+            For MoreEvent = 0 To eventNum - 1
+                If ReadWriteData(ModAddr, MODBUS_CMD._0x03H, 30002 + stride * MoreEvent, 4, 0, -1, 100) = False Then Return False
                 SetProgressBarValue(40 + 10 * (MoreEvent + 1))
 
                 EventType = InData(0)
@@ -124,21 +124,21 @@ Module Mod_MoreEvent
                 MoreEventRecord_Big(MoreEvent).EventTime = Format(InData(2) >> 8, "00") & ":" & Format(InData(3) Mod 256, "00") & ":" & Format(InData(3) >> 8, "00")
                 ' Holds the header address. ReadMoreEventlog_Small adds 4 itself, so this must not
                 ' point past the header.
-                MoreEventRecord_Big(MoreEvent).MoreEvent_SmallAddr = 30002 + addr * MoreEvent
+                MoreEventRecord_Big(MoreEvent).MoreEvent_SmallAddr = 30002 + stride * MoreEvent
             Next
 
             SetProgressBarValue(95)
 
-            ' With eventPtr = 5 and eventNum = 2, the order 0,1,2,3,4 becomes 1,0,4,3,2. Each run
+            ' With eventNum = 5 and eventPtr = 2, the order 0,1,2,3,4 becomes 1,0,4,3,2. Each run
             ' is reversed on its own and the two runs are never swapped.
-            If eventPtr < 5 Then
+            If eventNum < 5 Then
                 Array.Reverse(MoreEventRecord_Big)
             Else
-                If eventNum = 0 Then
+                If eventPtr = 0 Then
                     Array.Reverse(MoreEventRecord_Big)
                 Else
-                    Array.Reverse(MoreEventRecord_Big, 0, eventNum)
-                    Array.Reverse(MoreEventRecord_Big, eventNum, eventPtr - eventNum)
+                    Array.Reverse(MoreEventRecord_Big, 0, eventPtr)
+                    Array.Reverse(MoreEventRecord_Big, eventPtr, eventNum - eventPtr)
                 End If
             End If
             Return True
