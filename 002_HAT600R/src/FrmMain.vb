@@ -780,7 +780,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 打印PToolStripMenuItem.Click
-        PrintConfig.a()
+        PrintConfig.Print()
 
     End Sub
 

@@ -6,7 +6,7 @@ Module PrintConfig
     Private lines As List(Of String)
     Private n As Integer
 
-    Sub a()
+    Sub Print()
         lines = New List(Of String)
         lines.Add(Common.ContrConfigName)
         For i = 0 To IndataConfig.Length - 1
