@@ -1079,7 +1079,7 @@ Module Enums
 
 #Region "未归类类"
     ''' <summary>
-    ''' Offsets from Addr_ModuleInfo. The module ID spans 9918 (low) and 9919 (high), and 总数 is 20.
+    ''' Offsets from Addr_ModuleInfo. The module ID spans 9917 (low) and 9918 (high), and 总数 is 19.
     ''' </summary>
     Enum ModuleInfo
         BootLoader版本

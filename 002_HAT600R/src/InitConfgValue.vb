@@ -105,8 +105,6 @@ Module InitConfgValue
         Define.InitConfig(61) = 130
         Define.InitConfig(62) = 0
         Define.InitConfig(63) = 0
-        ' The first six alarm status words start with all 16 bits set. The last word is 4095,
-        ' which sets only the low 12 bits.
         Define.InitConfig(64) = 0
         Define.InitConfig(65) = 0
 
@@ -168,6 +166,8 @@ Module InitConfgValue
         Define.InitConfig(95) = 4095
 
         '元件告警接点状态
+        ' The first six alarm status words start with all 16 bits set. The last word is 4095,
+        ' which sets only the low 12 bits.
         Define.InitConfig(96) = 65535
         Define.InitConfig(97) = 65535
         Define.InitConfig(98) = 65535
