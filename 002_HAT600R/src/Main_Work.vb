@@ -57,21 +57,21 @@ Module Main_Work
                 Case 2
                     If WriteModaddr > 0 Then
                         Select Case ReadModuleRCC()
-                            Case 4
+                            Case ReadRCCResult.通讯失败
                                 WriteModaddr = 0
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
-                            Case 2, 3
+                            Case ReadRCCResult.遥调不使能, ReadRCCResult.遥调遥控不使能
                                 WriteModaddr = 0
                                 MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                             Case Else
                                 Select Case ReadModulePassword()
-                                    Case 0
+                                    Case ReadPWResult.通讯失败
                                         WriteModaddr = 0
                                         MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                         Exit Sub
-                                    Case 2
+                                    Case ReadPWResult.密码错误
                                         WriteModaddr = 0
                                         Common.ProgressBar.Visible = False
                                         MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
@@ -190,24 +190,24 @@ Module Main_Work
                         Exit Sub
                     Else
                         Select Case ReadModuleRCC()
-                            Case 4
+                            Case ReadRCCResult.通讯失败
                                 ComCmd.WConfig = False
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
-                            Case 2, 3
+                            Case ReadRCCResult.遥调不使能, ReadRCCResult.遥调遥控不使能
                                 ComCmd.WConfig = False
                                 Common.ProgressBar.Visible = False
                                 MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 Exit Sub
                         End Select
                         Select Case ReadModulePassword()
-                            Case 0
+                            Case ReadPWResult.通讯失败
                                 ComCmd.WConfig = False
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
-                            Case 2
+                            Case ReadPWResult.密码错误
                                 ComCmd.WConfig = False
                                 Common.ProgressBar.Visible = False
                                 MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
@@ -280,22 +280,22 @@ Module Main_Work
                         Exit Sub
                     Else
                         Select Case ReadModuleRCC()
-                            Case 4
+                            Case ReadRCCResult.通讯失败
                                 ComCmd.WriteJZData = 0
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
-                            Case 2, 3
+                            Case ReadRCCResult.遥调不使能, ReadRCCResult.遥调遥控不使能
                                 ComCmd.WriteJZData = 0
                                 MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 Exit Sub
                         End Select
                         Select Case ReadModulePassword()
-                            Case 0
+                            Case ReadPWResult.通讯失败
                                 ComCmd.WriteJZData = 0
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 Exit Sub
-                            Case 2
+                            Case ReadPWResult.密码错误
                                 ComCmd.WriteJZData = 0
                                 MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 Exit Sub
@@ -333,22 +333,22 @@ Module Main_Work
                         Exit Sub
                     Else
                         Select Case ReadModuleRCC()
-                            Case 4
+                            Case ReadRCCResult.通讯失败
                                 ComCmd.ClrEventLog = False
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
-                            Case 2, 3
+                            Case ReadRCCResult.遥调不使能, ReadRCCResult.遥调遥控不使能
                                 ComCmd.ClrEventLog = False
                                 MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 Exit Sub
                         End Select
                         Select Case ReadModulePassword()
-                            Case 0
+                            Case ReadPWResult.通讯失败
                                 ComCmd.ClrEventLog = False
                                 MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 Exit Sub
-                            Case 2
+                            Case ReadPWResult.密码错误
                                 ComCmd.ClrEventLog = False
                                 Common.ProgressBar.Visible = False
                                 MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
@@ -367,20 +367,20 @@ Module Main_Work
                         Exit Sub
                     Else
                         Select Case ReadModuleRCC()
-                            Case 4
+                            Case ReadRCCResult.通讯失败
                                 RemoteContorlFlag = 1
                                 ComCmd.RemoteControl = 0
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
-                            Case 1, 3
+                            Case ReadRCCResult.遥控不使能, ReadRCCResult.遥调遥控不使能
                                 RemoteContorlFlag = 1
                                 ComCmd.RemoteControl = 0
                                 MsgBox(Info(info_Text.操作失败下位机不允许远程控制), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                         End Select
 
                         ' A denial above cleared RemoteControl, so nothing is sent. This step
-                        ' blocks on RCC results 1 and 3, while the configuration steps block on 2
-                        ' and 3.
+                        ' blocks on 遥控不使能 and 遥调遥控不使能, while the configuration steps
+                        ' block on 遥调不使能 and 遥调遥控不使能.
                         If ComCmd.RemoteControl = 0 Then Exit Sub
 
                         If RemoteContorlFlag = 0 Then
@@ -445,13 +445,13 @@ Module Main_Work
                         Exit Sub
                     Else
                         Select Case ReadModuleRCC()
-                            Case 4
+                            Case ReadRCCResult.通讯失败
                                 ComCmd.WriteLangString = False
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 SetProgressBarValue(-1)
                                 Exit Sub
-                            Case 2, 3
+                            Case ReadRCCResult.遥调不使能, ReadRCCResult.遥调遥控不使能
                                 ComCmd.WriteLangString = False
                                 MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 SetProgressBarValue(-1)
@@ -566,12 +566,12 @@ Module Main_Work
                         Exit Sub
                     Else
                         Select Case ReadModuleRCC()
-                            Case 4
+                            Case ReadRCCResult.通讯失败
                                 ComCmd.ClrMoreEventLog = False
                                 MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败")
                                 Exit Sub
-                            Case 2, 3
+                            Case ReadRCCResult.遥调不使能, ReadRCCResult.遥调遥控不使能
                                 ComCmd.ClrMoreEventLog = False
                                 MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                         End Select
@@ -581,11 +581,11 @@ Module Main_Work
                             Exit Sub
                         Else
                             Select Case ReadModulePassword()
-                                Case 0
+                                Case ReadPWResult.通讯失败
                                     ComCmd.ClrMoreEventLog = False
                                     MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
                                     Exit Sub
-                                Case 2
+                                Case ReadPWResult.密码错误
                                     ComCmd.ClrMoreEventLog = False
                                     Common.ProgressBar.Visible = False
                                     MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
