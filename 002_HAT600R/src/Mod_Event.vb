@@ -1,4 +1,3 @@
-Imports HAT600R.Common
 Module Mod_Event
     Public Const EventAddr As UInt32 = 10000
     Public EventRecord() As _EventRecord
@@ -56,7 +55,6 @@ Module Mod_Event
         Dim recordLen As Int16 = &H13
         Dim TemE As Int16
         Dim EventStartP As Int16
-        Dim EventEndP As Int16
         Dim eventAmount As Int16
         Dim m As Int16
 
