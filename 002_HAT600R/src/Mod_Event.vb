@@ -104,10 +104,10 @@ Module Mod_Event
             EventRecord(m).PF = Format(Cint16(InData(TemE + 15)) / 100, "0.00")
             ' Power spans two registers, high word at offset 17 and low word at 16, in tenths. For
             ' example, high 1 and low 10 give 65546, shown as "6554.6".
-            EventRecord(m).kW = Format(Cint32(InData(TemE + &H11) * 65536.0 + InData(TemE + &H10)) / 10, "0.0")
+            EventRecord(m).kW = Format(Cint32(InData(TemE + 17) * 65536.0 + InData(TemE + 16)) / 10, "0.0")
             ' The low byte of register 18 is the S1 status and the high byte is the S2 status.
-            EventRecord(m).VoltStatus1 = GetDisplayStr(Volt_status1_C, Volt_status1_TW, Volt_status1_E, InData(TemE + &H12) And &HFF)
-            EventRecord(m).VoltStatus2 = GetDisplayStr(Volt_status2_C, Volt_status2_TW, Volt_status2_E, InData(TemE + &H12) >> 8)
+            EventRecord(m).VoltStatus1 = GetDisplayStr(Volt_status1_C, Volt_status1_TW, Volt_status1_E, InData(TemE + 18) And &HFF)
+            EventRecord(m).VoltStatus2 = GetDisplayStr(Volt_status2_C, Volt_status2_TW, Volt_status2_E, InData(TemE + 18) >> 8)
             m += 1
         Next
         ' With fewer than 99 records, or a zero split point, the whole list is reversed. Otherwise
