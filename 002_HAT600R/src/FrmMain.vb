@@ -780,7 +780,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 打印PToolStripMenuItem.Click
-        PrintConfig.a()
+        PrintConfig.Print()
 
     End Sub
 
@@ -1344,7 +1344,7 @@ Partial Public Class FrmMain
             TimerMain.Enabled = True
         Catch ex As Exception
             TimerMain.Enabled = True
-            debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ComTimer_Handler,异常 重启啦！！！！！！！！！！！！！！！！！！！！！！！！！！！！！！" & ex.ToString, False)
+            debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff") & "ComTimer_Handler,异常 重启啦！！！！！！！！！！！！！！！！！！！！！！！！！！！！！！" & ex.ToString, False)
 
         End Try
 

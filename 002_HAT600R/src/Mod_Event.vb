@@ -1,4 +1,3 @@
-Imports HAT600R.Common
 Module Mod_Event
     Public Const EventAddr As UInt32 = 10000
     Public EventRecord() As _EventRecord
@@ -53,29 +52,27 @@ Module Mod_Event
     Public Event Clear_Event()
     Public Function ReadEventlogF() As Boolean
         ' Each record is 19 registers (&H13), one per Event_Index entry from 事件 to S1S2电压情况.
-        Dim i As Int16 = CInt(&H13)
-        i = &H13
+        Dim recordLen As Int16 = &H13
         Dim TemE As Int16
         Dim EventStartP As Int16
-        Dim EventEndP As Int16
         Dim eventAmount As Int16
         Dim m As Int16
 
         ' The two header registers at EventAddr hold the record count (InData(0)) and the split
         ' point used for ordering (InData(1)). The records follow from EventAddr + 2.
-        If ReadWriteData(NorleNix.Common.ModAddr, 3, CInt(EventAddr), 2, 0, -1, 100) = False Then Return False
-        EventStartP = InData(0)
-        eventAmount = InData(1)
+        If ReadWriteData(NorleNix.Common.ModAddr, MODBUS_CMD._0x03H, CInt(EventAddr), 2, 0, -1, 100) = False Then Return False
+        eventAmount = InData(0)
+        EventStartP = InData(1)
         ' An empty log leaves a single blank record and returns without raising ReadOverEvent.
-        If EventStartP = 0 Then
+        If eventAmount = 0 Then
             ReDim EventRecord(0)
             Return True
         End If
-        ReDim EventRecord(EventStartP - 1)
+        ReDim EventRecord(eventAmount - 1)
         ' Reads every record in one request. For example, 10 records read 190 registers.
-        If ReadWriteData(NorleNix.Common.ModAddr, 3, CInt(EventAddr) + 2, CUShort(i * EventStartP), 0, 10, 90) = False Then Return False
+        If ReadWriteData(NorleNix.Common.ModAddr, MODBUS_CMD._0x03H, CInt(EventAddr) + 2, CUShort(recordLen * eventAmount), 0, 10, 90) = False Then Return False
         m = 0
-        For TemE = 0 To CInt(EventStartP * i) - 1 Step i
+        For TemE = 0 To CInt(eventAmount * recordLen) - 1 Step recordLen
             ' The high byte of the first register selects the event type and the low byte selects
             ' the item within that type.
             EventRecord(m).EventType = GetDisplayStr(Event_Type_C, Event_Type_TW, Event_Type_E, InData(TemE) >> 8)
@@ -107,22 +104,22 @@ Module Mod_Event
             EventRecord(m).PF = Format(Cint16(InData(TemE + 15)) / 100, "0.00")
             ' Power spans two registers, high word at offset 17 and low word at 16, in tenths. For
             ' example, high 1 and low 10 give 65546, shown as "6554.6".
-            EventRecord(m).kW = Format(Cint32(InData(TemE + &H11) * 65536.0 + InData(TemE + &H10)) / 10, "0.0")
+            EventRecord(m).kW = Format(Cint32(InData(TemE + 17) * 65536.0 + InData(TemE + 16)) / 10, "0.0")
             ' The low byte of register 18 is the S1 status and the high byte is the S2 status.
-            EventRecord(m).VoltStatus1 = GetDisplayStr(Volt_status1_C, Volt_status1_TW, Volt_status1_E, InData(TemE + &H12) And &HFF)
-            EventRecord(m).VoltStatus2 = GetDisplayStr(Volt_status2_C, Volt_status2_TW, Volt_status2_E, InData(TemE + &H12) >> 8)
+            EventRecord(m).VoltStatus1 = GetDisplayStr(Volt_status1_C, Volt_status1_TW, Volt_status1_E, InData(TemE + 18) And &HFF)
+            EventRecord(m).VoltStatus2 = GetDisplayStr(Volt_status2_C, Volt_status2_TW, Volt_status2_E, InData(TemE + 18) >> 8)
             m += 1
         Next
         ' With fewer than 99 records, or a zero split point, the whole list is reversed. Otherwise
-        ' the two segments on either side of eventAmount are each reversed in place. For example,
-        ' with 99 records and eventAmount 30, indices 0–29 and 30–98 are reversed separately.
-        If EventStartP < 99 Then
+        ' the two segments on either side of EventStartP are each reversed in place. For example,
+        ' with 99 records and EventStartP 30, indices 0–29 and 30–98 are reversed separately.
+        If eventAmount < 99 Then
             Array.Reverse(EventRecord)
-        ElseIf eventAmount = 0 Then
+        ElseIf EventStartP = 0 Then
             Array.Reverse(EventRecord)
         Else
-            Array.Reverse(EventRecord, 0, eventAmount)
-            Array.Reverse(EventRecord, eventAmount, EventStartP - eventAmount)
+            Array.Reverse(EventRecord, 0, EventStartP)
+            Array.Reverse(EventRecord, EventStartP, eventAmount - EventStartP)
         End If
         RaiseEvent ReadOverEvent()
         Return True
@@ -132,10 +129,10 @@ Module Mod_Event
     ''' runs only if the first succeeds, and Clear_Event is raised only after both succeed.
     ''' </summary>
     Public Function ClearEvent() As Boolean
-        If ReadWriteData(0, 6, CInt(EventAddr), 0, 0, -1, 100) = False Then
+        If ReadWriteData(0, MODBUS_CMD._0x06H, CInt(EventAddr), 0, 0, -1, 100) = False Then
             Return False
         End If
-        If ReadWriteData(0, 6, CInt(EventAddr) + 1, 0, 0, -1, 100) = False Then
+        If ReadWriteData(0, MODBUS_CMD._0x06H, CInt(EventAddr) + 1, 0, 0, -1, 100) = False Then
             Return False
         End If
         RaiseEvent Clear_Event()
