@@ -5,20 +5,20 @@
 ''' </summary>
 Public Module Mod_Event600R
     Public Function ReadEventlogF() As Boolean
-        Dim i As Integer = &H13
+        Dim recordLen As Integer = &H13
         Dim TemE, m As Integer
-        Dim EventStartP, eventAmount As Integer
+        Dim eventAmount, EventStartP As Integer
         If ReadWriteData(ModAddr, FunCode_Read, EventAddr, 2, 0, -1, 100) = False Then Return False
-        EventStartP = InData(0)
-        eventAmount = InData(1)
-        If EventStartP = 0 Then
+        eventAmount = InData(0)
+        EventStartP = InData(1)
+        If eventAmount = 0 Then
             ReDim EventRecord(-1)
             Return True
         End If
-        If ReadWriteData(ModAddr, FunCode_Read, EventAddr + 2, CUShort(i * EventStartP), 0, -1, 100) = False Then Return False
-        ReDim EventRecord(EventStartP - 1)
+        If ReadWriteData(ModAddr, FunCode_Read, EventAddr + 2, CUShort(recordLen * eventAmount), 0, -1, 100) = False Then Return False
+        ReDim EventRecord(eventAmount - 1)
         m = 0
-        For TemE = 0 To EventStartP * i - 1 Step i
+        For TemE = 0 To eventAmount * recordLen - 1 Step recordLen
             ' High byte of the first register: event type; low byte: the item within that type.
             EventRecord(m).EventType = GetDisplayStr(Event_Type_C, Event_Type_TW, Event_Type_E, InData(TemE) >> 8)
             Select Case (InData(TemE) >> 8)
@@ -51,11 +51,11 @@ Public Module Mod_Event600R
         Next
         ' Newest first: below 99 records or with no split point the whole list is reversed, else
         ' the two parts on either side of the split point.
-        If EventStartP < 99 Or eventAmount = 0 Then
+        If eventAmount < 99 Or EventStartP = 0 Then
             Array.Reverse(EventRecord)
         Else
-            Array.Reverse(EventRecord, 0, eventAmount)
-            Array.Reverse(EventRecord, eventAmount, EventStartP - eventAmount)
+            Array.Reverse(EventRecord, 0, EventStartP)
+            Array.Reverse(EventRecord, EventStartP, eventAmount - EventStartP)
         End If
         Return True
     End Function
