@@ -29,7 +29,7 @@ Public Module Common_600R
 
         Dim i0 As Integer
 
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng, False)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteData功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng, False)
         Dim ReTryNum As Short
         Dim SendData() As Byte
         Dim ReceiveData() As Byte
@@ -92,7 +92,7 @@ ZL0:
         End If
 ReTry:
         If ReTryNum < 3 Then
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "@@@@@@@@@@@@@@@@@@@@@@@@@@@ReadWriteData的ReTryNum值是" & ReTryNum, False)
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "@@@@@@@@@@@@@@@@@@@@@@@@@@@ReadWriteData的ReTryNum值是" & ReTryNum, False)
         End If
         IsJYSucc = False
         If Com_Err = True Then
@@ -178,10 +178,10 @@ ReTry:
         Calc_CRC(SendData(5))
         SendData(6) = CRCL
         SendData(7) = CRCH
-        If TCP_IP = False Then debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData" & IIf(USB_Com = True, "USB", "COM") & "发送数据" & vbTab & SharedFun.ByteArray2HexString(SendData), False)
+        If TCP_IP = False Then debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteData" & IIf(USB_Com = True, "USB", "COM") & "发送数据" & vbTab & SharedFun.ByteArray2HexString(SendData), False)
         If USB_Com = True Then
             If USB_HID_600R.WriteReport(SendData) = 0 Then
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteDataUSB发送数据失败", False)
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteDataUSB发送数据失败", False)
                 GoTo ErrEnd
             End If
         Else
@@ -196,7 +196,7 @@ ReTry:
                 COM.Write(SendData, 0, 8)
             Else
                 If TCPClient IsNot Nothing Then
-                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData" & vbTab & "TCP_IP发送数据" & vbTab & "起始地址：" & StartAddr + Pack_Counts & "功能码：" & FunNum & "数据长度：" & Num_Of_Bytes, False)
+                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteData" & vbTab & "TCP_IP发送数据" & vbTab & "起始地址：" & StartAddr + Pack_Counts & "功能码：" & FunNum & "数据长度：" & Num_Of_Bytes, False)
                     ' Over TCP the client builds its own frame. The reply is awaited for up to 5 s
                     ' through ReadSuccess and holds data bytes only, read from index 0 below with
                     ' no CRC check.
@@ -270,15 +270,15 @@ Loop001:
                     COM.Read(ReceiveData, 0, ByteNum)
                 Else
                     ReTryNum -= 1
-                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据", False)
+                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "数据失败Com口没有回数据", False)
                     If ReTryNum > 0 Then GoTo ReTry Else GoTo ErrEnd
                 End If
             End If
         End If
 
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData收到数据" & vbTab & SharedFun.ByteArray2HexString(ReceiveData), False)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteData收到数据" & vbTab & SharedFun.ByteArray2HexString(ReceiveData), False)
         If ReTryNum < 3 Then
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData的ReTryNum值是" & ReTryNum, False)
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteData的ReTryNum值是" & ReTryNum, False)
         End If
         ' The CRC runs over all bytes but the last two, which must hold it low byte first.
         If USB_Com = True Or TCP_IP = False Then
@@ -320,9 +320,9 @@ Loop001:
             End If
         End If
         If IsJYSucc = True Then
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "校验成功", False)
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "校验成功", False)
         Else
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "校验失败#######################################################################################################################", False)
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "校验失败#######################################################################################################################", False)
         End If
 
         If IsJYSucc = False Then
@@ -384,7 +384,7 @@ ErrEnd:
         Dim IsJYSucc As Boolean
         Dim BarValue As Integer
         Dim Temp As Integer
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWritePic功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & ByteLen & "内容" & ByteStr, False)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWritePic功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & ByteLen & "内容" & ByteStr, False)
 
         ReDim SendData(0)
         Pack_Counts = 0
@@ -492,7 +492,7 @@ ZL3:
             debugPrint("ByteLen数值" & ByteLen, False)
             debugPrint("TotalDL数值" & ByteLen1, False)
         End If
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWritePic发送数据" & vbTab & SharedFun.ByteArray2HexString(SendData), False)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWritePic发送数据" & vbTab & SharedFun.ByteArray2HexString(SendData), False)
         If USB_Com = True Then
             If USB_HID_600R.WriteReport(SendData) = 0 Then GoTo Err
         Else
@@ -506,7 +506,7 @@ ZL3:
             Else
                 If TCPClient IsNot Nothing Then
                     Thread.Sleep(100)
-                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWritePic" & vbTab & "TCP_IP发送数据" & vbTab & "起始地址：" & StartAddr + Pack_Counts & "功能码：" & FunNum & "数据长度：" & Num_Of_Bytes, False)
+                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWritePic" & vbTab & "TCP_IP发送数据" & vbTab & "起始地址：" & StartAddr + Pack_Counts & "功能码：" & FunNum & "数据长度：" & Num_Of_Bytes, False)
                     TCPClient.WriteAsyncData(StartAddr + Pack_Counts, Num_Of_Bytes, FunNum, SendData)
                     ' Over TCP function 10 frames are not awaited. Only function 9 waits up to 5
                     ' s, and its reply replaces SendData.
@@ -565,7 +565,7 @@ ZL3:
                     If SendData(1) = 0 And SendData(2) = 0 And SendData(3) = 0 And _
                         SendData(4) = 0 And SendData(5) = 0 And SendData(6) = 0 Then
                         Thread.Sleep(200)
-                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWritePic 收到全0数据, 则等待200ms再接收一次", False)
+                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWritePic 收到全0数据, 则等待200ms再接收一次", False)
                         USB_HID_600R.ReadReport(SendData)
                     End If
                     Exit While
@@ -598,7 +598,7 @@ ZL3:
             End If
         End If
 
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWritePic收到数据" & vbTab & SharedFun.ByteArray2HexString(SendData), False)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWritePic收到数据" & vbTab & SharedFun.ByteArray2HexString(SendData), False)
 
         ' Function 10 replies and all TCP replies count as success without a check.
         If FunNum = 10 Or TCP_IP = True Then

@@ -50,7 +50,7 @@ Public Module Mod_RWWord600R
     Sub ClrFlashZK()
         Dim i As Integer
         If ZK.WriteNewChinese = True Then
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK解锁", False)     '解锁
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ClrFlashZK解锁", False)     '解锁
             If Not ReadWriteZiKu(0, 9, &H803C800, 0) Then
                 WorkNum = 0 : Exit Sub
             Else
@@ -58,8 +58,8 @@ Public Module Mod_RWWord600R
                     If ZK.StrDefaultNum >= 256 And i < 3 Then
                     Else
                         '擦除
-                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除", False)
-                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除" & "&H803C800 + " & i & " 后2k ", False)
+                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ClrFlashZK擦除", False)
+                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ClrFlashZK擦除" & "&H803C800 + " & i & " 后2k ", False)
                         If Not ReadWriteZiKu(0, 9, &H803C800 + 2048 * i, 1) Then
                             WorkNum = 0 : Exit Sub     '擦除汉字所存地址以后的
                         End If
@@ -68,12 +68,12 @@ Public Module Mod_RWWord600R
             End If
 
         ElseIf ZK.WriteOther = True Then
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK解锁", False)     '解锁
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ClrFlashZK解锁", False)     '解锁
             If Not ReadWriteZiKu(0, 9, &H803E800, 0) Then
                 WorkNum = 0 : Exit Sub
             Else
                 '擦除
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除", False)
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ClrFlashZK擦除", False)
                 If Not ReadWriteZiKu(0, 9, &H803E800, 1) Then
                     WorkNum = 0 : Exit Sub     '擦除汉字所存地址以后的
                 Else
@@ -102,16 +102,16 @@ Public Module Mod_RWWord600R
                     If ZK.StrDefaultNum >= 256 And i <= 256 Then
                     Else
                         ZK.ByteNum = ZK.ByteNum & GetZiku(AscW(Mid(ZK.StrWord, i, 1)))
-                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff ").ToString & "发现新字 " & Mid(ZK.StrWord, i, 1), False)
+                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff ") & "发现新字 " & Mid(ZK.StrWord, i, 1), False)
                     End If
                 End If
             Next i
 
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写汉字", False)
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "WriteFlashZK写汉字", False)
             If ZK.StrDefaultNum >= 256 Then
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK写入起始" & "&H803C800 + 6k ", False)
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ClrFlashZK写入起始" & "&H803C800 + 6k ", False)
             Else
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK写入起始" & "&H803C800 ", False)
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ClrFlashZK写入起始" & "&H803C800 ", False)
             End If
             ' 4080 hex digits are 2040 bytes, 85 glyphs of 24 bytes, which fits one 2048-byte
             ' page. Written to the last page alone, glyphs beyond that are dropped.
@@ -122,11 +122,11 @@ Public Module Mod_RWWord600R
             If Not ReadWriteZiKu(0, 10, (IIf(ZK.StrDefaultNum >= 256, &H803C800 + 6 * 1024, &H803C800)), Len(ZK.ByteNum) / 2, ZK.ByteNum) Then
                 WorkNum = 0 : Exit Sub
             Else
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写汉字加锁", False)
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "WriteFlashZK写汉字加锁", False)
                 For i = 0 To 3
                     If ZK.StrDefaultNum >= 256 And i < 3 Then
                     Else
-                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除", False)
+                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ClrFlashZK擦除", False)
                         If Not ReadWriteZiKu(0, 9, &H803C800 + 2048 * i, 2) Then
                             WorkNum = 0 : Exit Sub     '加锁
                         End If
@@ -142,11 +142,11 @@ Public Module Mod_RWWord600R
 
 
         ElseIf ZK.WriteOther = True Then
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写字符", False)
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "WriteFlashZK写字符", False)
             If Not ReadWriteZiKu(0, 10, &H803E800, Len(ZK.ByteNum) / 2, ZK.ByteNum) Then
                 WorkNum = 0 : Exit Sub
             Else
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写字符加锁", False)
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "WriteFlashZK写字符加锁", False)
                 If Not ReadWriteZiKu(0, 9, &H803E800, 2) Then
                     WorkNum = 0 : Exit Sub
                 End If
@@ -247,10 +247,10 @@ Public Module Mod_RWWord600R
         ' fits one page.
         If Len(ZK.StrWord) > 341 Then ZK.StrWord = ZK.StrWord.Substring(0, 341)
 
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode写入汉字的个数", False)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "WriteUcode写入汉字的个数", False)
         ' The count goes to &H4E21 before the table is erased and written.
         ReadWriteData(0, 6, &H4E21, Len(ZK.StrWord), 0, -1, 100)   '被查询汉字数置为当前汉字总数
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode写Ucode码", False)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "WriteUcode写Ucode码", False)
 
         ZK.StrWordUcode = ""
         Ucode = ""
@@ -269,24 +269,24 @@ Public Module Mod_RWWord600R
             ' pages plus 1.
             C1 = ((Len(ZK.StrWordUcode) / 2) \ 2048)    '需要擦除扇区总数
             If Len(ZK.StrWordUcode) / 2 Mod 2048 <> 0 Then C1 = C1 + 1 '不成整数，则查询扇区总数+1
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode解锁", False)
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "WriteUcode解锁", False)
             If Not ReadWriteZiKu(0, 9, &H803C000, 0) Then
                 WorkNum = 0 : Exit Sub   '解锁
             Else
                 '擦除
                 For i = 0 To C1 - 1
-                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode擦除", False)
+                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "WriteUcode擦除", False)
                     If Not ReadWriteZiKu(0, 9, &H803C000 + i * 2048, 1) Then
                         WorkNum = 0 : Exit Sub     '擦除汉字所存地址以后的
                     End If
                 Next i
 
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode写数据", False)
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "WriteUcode写数据", False)
                 If Not ReadWriteZiKu(0, 10, &H803C000, Len(ZK.StrWordUcode) / 2, ZK.StrWordUcode) Then
                     '这一步不一定能成功 要么利用保存的起始地址来重新再写 要么FLASH全部写入完再集中烧一遍要写的所有 
-                    MsgBox(Info(ParaSet_600R.info_Text.写入数据失败), MsgBoxStyle.OkOnly, Info(ParaSet_600R.info_Text.提示)) : debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff@@@@@@@@@@@@@@@@@@@@@@@@").ToString & "WriteUcode写入数据失败", False) : WorkNum = 0 : Exit Sub
+                    MsgBox(Info(ParaSet_600R.info_Text.写入数据失败), MsgBoxStyle.OkOnly, Info(ParaSet_600R.info_Text.提示)) : debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff@@@@@@@@@@@@@@@@@@@@@@@@") & "WriteUcode写入数据失败", False) : WorkNum = 0 : Exit Sub
                 Else
-                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteUcode加锁", False)
+                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "WriteUcode加锁", False)
                     If Not ReadWriteZiKu(0, 9, &H803C000, 2) Then '加锁
                         WorkNum = 0 : Exit Sub
                     End If
@@ -336,7 +336,7 @@ Public Module Mod_RWWord600R
             End If
             ProgressBarShow(10)
             If Not ReadWriteZiKuNew(0, 10, &H8038000, Len(ZK.MenuString), ZK.MenuString, False, 0, 100) Then
-                MsgBox(Info(ParaSet_600R.info_Text.写入数据失败)) : debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff@@@@@@@@@@@@@@@@@@@@@@@@").ToString & "WriteFlashString写入数据失败", False) : WorkNum = 0 : Exit Sub
+                MsgBox(Info(ParaSet_600R.info_Text.写入数据失败)) : debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff@@@@@@@@@@@@@@@@@@@@@@@@") & "WriteFlashString写入数据失败", False) : WorkNum = 0 : Exit Sub
             Else
             End If
             ProgressBarShow(50)
@@ -368,7 +368,7 @@ Public Module Mod_RWWord600R
             End If
             ' Here the length is given in bytes, half the hex length.
             If Not ReadWriteZiKu(0, 10, &H8038000, Len(ZK.MenuString) / 2, ZK.MenuString) Then
-                MsgBox(Info(ParaSet_600R.info_Text.写入数据失败), MsgBoxStyle.OkOnly, Info(ParaSet_600R.info_Text.提示)) : debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff@@@@@@@@@@@@@@@@@@@@@@@@").ToString & "WriteFlashString写入数据失败", False) : WorkNum = 0 : Exit Sub
+                MsgBox(Info(ParaSet_600R.info_Text.写入数据失败), MsgBoxStyle.OkOnly, Info(ParaSet_600R.info_Text.提示)) : debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff@@@@@@@@@@@@@@@@@@@@@@@@") & "WriteFlashString写入数据失败", False) : WorkNum = 0 : Exit Sub
             Else
                 SetProgressBarValue(-1)
                 MsgBox(Info(ParaSet_600R.info_Text.模块配置写入完成))
@@ -800,7 +800,7 @@ Public Module Mod_RWWord600R
         Dim RetryNum, ErrNum As Byte
         Dim StartTicks As Long
         Dim TotalLen As Integer
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & ByteLen & "内容" & ByteStr, False)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteZiKu功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & ByteLen & "内容" & ByteStr, False)
         ReDim DataBuf(0)
         DataLen = 0
         ' The three attempts cover the whole call, not each chunk. RetryNum is set once here and
@@ -891,10 +891,10 @@ Public Module Mod_RWWord600R
                     DataBuf(7 + SendLen) = CRCL
                     DataBuf(8 + SendLen) = CRCH
                 End If
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") & "发送数据" & ControlChars.Tab & NorleNix.SharedFun.ByteArray2HexString(DataBuf), False)
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") & "发送数据" & ControlChars.Tab & NorleNix.SharedFun.ByteArray2HexString(DataBuf), False)
                 If USB_Com Then
                     If USB_HID_600R.WriteReport(DataBuf) = 0 Then
-                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKuUSB发送数据失败", False)
+                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteZiKuUSB发送数据失败", False)
                         Exit While
                     End If
                 ElseIf Not TCP_IP Then
@@ -908,7 +908,7 @@ Public Module Mod_RWWord600R
                 Else
                     If TCPClient IsNot Nothing Then
                         System.Threading.Thread.Sleep(300)
-                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData" & vbTab & "TCP_IP发送数据" & vbTab & "起始地址：" & (StartAddr + Offset) & "功能码：" & FunNum & "数据长度：" & SendLen, False)
+                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteData" & vbTab & "TCP_IP发送数据" & vbTab & "起始地址：" & (StartAddr + Offset) & "功能码：" & FunNum & "数据长度：" & SendLen, False)
                         TCPClient.WriteAsyncData(StartAddr + Offset, SendLen, FunNum, DataBuf)
                         ' Only non-write commands wait for a TCP reply here. The wait ends on
                         ' ReadSuccess, or when Tmr_Rxd_Flag turns True, which counts as a failed
@@ -932,7 +932,7 @@ Public Module Mod_RWWord600R
                                 Exit While
                             End If
                         Else
-                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString, False)
+                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff"), False)
                         End If
                     Else
                         Exit While
@@ -969,12 +969,12 @@ Public Module Mod_RWWord600R
                         COM.Read(DataBuf, 0, DataBuf.Length)
                     Else
                         RetryNum = RetryNum - 1
-                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据", False)
+                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "数据失败Com口没有回数据", False)
                         If RetryNum > 0 Then Continue Do
                         Exit While
                     End If
                 End If
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu收到数据" & vbTab & NorleNix.SharedFun.ByteArray2HexString(DataBuf), False)
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteZiKu收到数据" & vbTab & NorleNix.SharedFun.ByteArray2HexString(DataBuf), False)
                 ' Write replies and all TCP replies are accepted without a CRC check. Only
                 ' function 9 replies over serial or USB are verified.
                 If FunNum = 10 Or TCP_IP Then

@@ -413,7 +413,7 @@ Module NewReadWriteFont
         Dim valStep As Byte
         Dim sendLen, ii, maxLen As UShort
         Dim valRange As Byte
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "ReadWriteZiKu功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng & "内容" & ByteNum, False)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteZiKu功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng & "内容" & ByteNum, False)
         Dim buf(0) As Byte
         Dim sendCount As UShort = 0
         Dim retry As Byte = 3
@@ -515,7 +515,7 @@ Module NewReadWriteFont
                 Thread.Sleep(50)
                 If USB_Com = True Then
                     If USB_HID_600R.WriteReport(buf) = 0 Then
-                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "ReadWriteZiKuUSB发送数据失败", False)
+                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteZiKuUSB发送数据失败", False)
                         GoTo ErrExit
                     End If
                 Else
@@ -525,7 +525,7 @@ Module NewReadWriteFont
                     COM.DiscardInBuffer()
                     COM.Write(buf, 0, buf.Length)
                 End If
-                debugPrint("Send  : " & Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString(), False)
+                debugPrint("Send  : " & Format(Now, "yyyy-MM-dd HH:mm:ss.fff"), False)
                 ReDim buf(9)
                 If FunNum = 11 Then
                     ' A read reply is 7 header bytes, sendLen/2 data bytes and 2 CRC bytes. Any
@@ -568,10 +568,10 @@ Module NewReadWriteFont
                         COM.Read(buf, 0, buf.Length)
                         COM.DiscardInBuffer()
                     Else
-                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "数据失败Com口没有回数据", False)
+                        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "数据失败Com口没有回数据", False)
                     End If
                 End If
-                debugPrint("Resver  : " & Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString(), False)
+                debugPrint("Resver  : " & Format(Now, "yyyy-MM-dd HH:mm:ss.fff"), False)
                 If FunNum = 11 Then
                     CRCH = 255
                     CRCL = 255

@@ -77,7 +77,7 @@ Module WorkMain_600R
                             Case HandShake_HandShakeWrongCRC '错误的CRC
                                 WriteModaddr = 0
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
-                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败", False)
+                                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                                 Exit Sub
                             ' HandShake_CorrectCRC is handled the same as HandShake_NoRemoteConfig
                             ' here; any other value goes on to the password check.
@@ -246,7 +246,7 @@ Module WorkMain_600R
                         Case HandShake_HandShakeWrongCRC '错误的CRC
                             ComCmd.WConfig = False
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
-                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败", False)
+                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
                         Case HandShake_CorrectCRC, HandShake_NoRemoteConfig    '未进入远程设置允许
                             ComCmd.WConfig = False
@@ -259,7 +259,7 @@ Module WorkMain_600R
                         Case ReadPWResult.通讯失败 '错误的CRC
                             ComCmd.WConfig = False
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
-                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败", False)
+                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
                         Case HandShake_PasswordeWrong
                             ComCmd.WConfig = False
@@ -384,7 +384,7 @@ Module WorkMain_600R
                         Case HandShake_HandShakeWrongCRC '错误的CRC
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
-                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败", False)
+                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
                         Case HandShake_CorrectCRC, HandShake_NoRemoteConfig   '未进入远程设置允许
                             ComCmd.WriteJZData = 0
@@ -457,7 +457,7 @@ Module WorkMain_600R
                         Case HandShake_HandShakeWrongCRC '错误的CRC
                             ComCmd.ClrEventLog = False
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
-                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败", False)
+                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
                         Case HandShake_CorrectCRC, HandShake_NoRemoteConfig    '未进入远程设置允许
                             ComCmd.ClrEventLog = False
@@ -502,7 +502,7 @@ Module WorkMain_600R
                         Case HandShake_HandShakeWrongCRC '错误的CRC
                             RemoteContorlFlag = 1 '0是没动作，1是完成，-1是等待执行
                             ComCmd.RemoteControl = 0
-                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败", False)
+                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
                         Case HandShake_CorrectCRC, HandShake_Anonymity
                             RemoteContorlFlag = 1 '0是没动作，1是完成，-1是等待执行
@@ -569,7 +569,7 @@ Module WorkMain_600R
                         Case HandShake_HandShakeWrongCRC '错误的CRC
                             ComCmd.WriteLangString = False
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
-                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败", False)
+                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             SetProgressBarValue(-1)
                             Exit Sub
                         Case HandShake_CorrectCRC, HandShake_NoRemoteConfig    '未进入远程设置允许
@@ -718,7 +718,7 @@ Module WorkMain_600R
                         Case HandShake_HandShakeWrongCRC '错误的CRC
                             ComCmd.ClrMoreEventLog = False
                             MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
-                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() & "写配置失败", False)
+                            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
                         Case HandShake_CorrectCRC, HandShake_NoRemoteConfig    '未进入远程设置允许
                             ComCmd.ClrMoreEventLog = False

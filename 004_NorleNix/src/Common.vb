@@ -333,14 +333,14 @@ Public Class Common
             Debug.Print(msg)
             Try
                 If File.Exists(TempLogFilePath) AndAlso FileLen(TempLogFilePath) > 512 * 1024 Then ''文件大于512K 字符
-                    FileCopy(TempLogFilePath, TempLogFilePath + Format(Now, "yyyyMMddHHmmss").ToString() + ".txt")
+                    FileCopy(TempLogFilePath, TempLogFilePath + Format(Now, "yyyyMMddHHmmss") + ".txt")
                     File.Create(TempLogFilePath).Close()
                 End If
                 File.AppendAllText(TempLogFilePath, msg + vbCrLf)
 
                 If File.Exists(AppLogFilePath) Then
                     If FileLen(AppLogFilePath) > 512 * 1024 Then ''文件大于512K 字符
-                        FileCopy(AppLogFilePath, AppLogFilePath + Format(Now, "yyyyMMddHHmmss").ToString() + ".txt")
+                        FileCopy(AppLogFilePath, AppLogFilePath + Format(Now, "yyyyMMddHHmmss") + ".txt")
                         File.Create(AppLogFilePath).Close()
                     End If
                     File.AppendAllText(AppLogFilePath, msg + vbCrLf)
@@ -367,7 +367,7 @@ Public Class Common
                     ' full path plus a yyyyMMddHHmmss stamp and .txt, and then the live file is
                     ' emptied.
                     If FileLen(AppLogFilePath) > 512 * 1024 Then ''文件大于512K 字符
-                        FileCopy(AppLogFilePath, AppLogFilePath + Format(Now, "yyyyMMddHHmmss").ToString() + ".txt")
+                        FileCopy(AppLogFilePath, AppLogFilePath + Format(Now, "yyyyMMddHHmmss") + ".txt")
                         File.Create(AppLogFilePath).Close()
                     End If
                     File.AppendAllText(AppLogFilePath, msg + vbCrLf)

@@ -353,7 +353,7 @@ Public Class ModbusTCP
             ' Copies DataByteLen bytes, starting at StartByte, from the buffer of the current
             ' request.
             Array.Copy(tcpSyncClBuffer, StartByte, ReadData, 0, ReadData.Length)
-            Common.debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString + "MdbusTCP收到数据" + vbTab & SharedFun.ByteArray2HexString(tcpSyncClBuffer), False)
+            Common.debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff") + "MdbusTCP收到数据" + vbTab & SharedFun.ByteArray2HexString(tcpSyncClBuffer), False)
             ReadSuccess = True
         End If
     End Sub
