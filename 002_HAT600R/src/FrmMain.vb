@@ -361,7 +361,7 @@ Partial Public Class FrmMain
   ''' below cannot re-enter while the modal dialog keeps the message loop running. The first tick
   ''' comes 30 ms after load, and every later one comes 500 ms after the previous tick finishes.
   ''' </summary>
-  Public Sub TmrWork_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrAlarm.Tick
+  Public Sub TmrAlarm_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrAlarm.Tick
     TmrAlarm.Stop()
     ' Either error flag counts as disconnected. Read and write are disabled and the alarm labels
     ' are hidden.
