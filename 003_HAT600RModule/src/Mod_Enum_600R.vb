@@ -1,6 +1,6 @@
 ''' <summary>
-''' Register addresses, cycle states, function codes and handshake codes of Main_BigCycle. The
-''' addresses are the decimal numbers in their names (002 Enums uses the same registers).
+''' Register addresses, cycle states and function codes of Main_BigCycle. The addresses are the
+''' decimal numbers in their names (002 Enums uses the same registers).
 ''' </summary>
 Public Module Mod_Enum_600R
     Public Const Addr_JianKong As UShort = 500
@@ -47,11 +47,4 @@ Public Module Mod_Enum_600R
     Public Const FunCode_Read As Byte = 3
     Public Const FunCode_ForceCoil As Byte = 5
     Public Const FunCode_Write As Byte = 6
-
-    ' The same values as Common_600R.ReadRCCResult and ReadPWResult.
-    Public Const HandShake_Anonymity As Integer = ReadRCCResult.遥控不使能
-    Public Const HandShake_NoRemoteConfig As Integer = ReadRCCResult.遥调不使能
-    Public Const HandShake_CorrectCRC As Integer = ReadRCCResult.遥调遥控不使能
-    Public Const HandShake_HandShakeWrongCRC As Integer = ReadRCCResult.通讯失败
-    Public Const HandShake_PasswordeWrong As Integer = ReadPWResult.密码错误
 End Module

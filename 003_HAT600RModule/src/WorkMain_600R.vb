@@ -74,14 +74,14 @@ Module WorkMain_600R
                         Dim kk As Integer
                         kk = ReadModuleRCC()
                         Select Case kk
-                            Case HandShake_HandShakeWrongCRC '错误的CRC
+                            Case ReadRCCResult.通讯失败 '错误的CRC
                                 WriteModaddr = 0
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                                 Exit Sub
-                            ' HandShake_CorrectCRC is handled the same as HandShake_NoRemoteConfig
+                            ' ReadRCCResult.遥调遥控不使能 is handled the same as ReadRCCResult.遥调不使能
                             ' here; any other value goes on to the password check.
-                            Case HandShake_CorrectCRC, HandShake_NoRemoteConfig
+                            Case ReadRCCResult.遥调遥控不使能, ReadRCCResult.遥调不使能
                                 WriteModaddr = 0
                                 MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information, Info(info_Text.提示))
                                 Exit Sub
@@ -90,12 +90,12 @@ Module WorkMain_600R
                         kk = ReadModulePassword()
                         Select Case kk
                             ' A password result of 通讯失败 is handled as a CRC error, and any value
-                            ' other than that or HandShake_PasswordeWrong lets the write go ahead.
+                            ' other than that or ReadPWResult.密码错误 lets the write go ahead.
                             Case ReadPWResult.通讯失败 '错误的CRC
                                 WriteModaddr = 0
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                                 Exit Sub
-                            Case HandShake_PasswordeWrong
+                            Case ReadPWResult.密码错误
                                 WriteModaddr = 0
                                 ProgressBar.Visible = False
                                 MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -243,12 +243,12 @@ Module WorkMain_600R
                     Dim kk As Integer
                     kk = ReadModuleRCC()
                     Select Case kk
-                        Case HandShake_HandShakeWrongCRC '错误的CRC
+                        Case ReadRCCResult.通讯失败 '错误的CRC
                             ComCmd.WConfig = False
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
-                        Case HandShake_CorrectCRC, HandShake_NoRemoteConfig    '未进入远程设置允许
+                        Case ReadRCCResult.遥调遥控不使能, ReadRCCResult.遥调不使能    '未进入远程设置允许
                             ComCmd.WConfig = False
                             ProgressBar.Visible = False
                             MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -261,7 +261,7 @@ Module WorkMain_600R
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
-                        Case HandShake_PasswordeWrong
+                        Case ReadPWResult.密码错误
                             ComCmd.WConfig = False
                             ProgressBar.Visible = False
                             MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -381,12 +381,12 @@ Module WorkMain_600R
                     Dim kk As Integer
                     kk = ReadModuleRCC()
                     Select Case kk
-                        Case HandShake_HandShakeWrongCRC '错误的CRC
+                        Case ReadRCCResult.通讯失败 '错误的CRC
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
-                        Case HandShake_CorrectCRC, HandShake_NoRemoteConfig   '未进入远程设置允许
+                        Case ReadRCCResult.遥调遥控不使能, ReadRCCResult.遥调不使能   '未进入远程设置允许
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
@@ -397,7 +397,7 @@ Module WorkMain_600R
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
-                        Case HandShake_PasswordeWrong
+                        Case ReadPWResult.密码错误
                             ComCmd.WriteJZData = 0
                             MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
@@ -454,12 +454,12 @@ Module WorkMain_600R
                     Dim kk As Integer
                     kk = ReadModuleRCC()
                     Select Case kk
-                        Case HandShake_HandShakeWrongCRC '错误的CRC
+                        Case ReadRCCResult.通讯失败 '错误的CRC
                             ComCmd.ClrEventLog = False
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
-                        Case HandShake_CorrectCRC, HandShake_NoRemoteConfig    '未进入远程设置允许
+                        Case ReadRCCResult.遥调遥控不使能, ReadRCCResult.遥调不使能    '未进入远程设置允许
                             ComCmd.ClrEventLog = False
                             MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
@@ -470,7 +470,7 @@ Module WorkMain_600R
                             ComCmd.ClrEventLog = False
                             MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
-                        Case HandShake_PasswordeWrong
+                        Case ReadPWResult.密码错误
                             ComCmd.ClrEventLog = False
                             ProgressBar.Visible = False
                             MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -496,15 +496,15 @@ Module WorkMain_600R
                     Dim kk As Integer
                     kk = ReadModuleRCC()
                     ' Remote control checks only the handshake and has no password step;
-                    ' HandShake_CorrectCRC and HandShake_Anonymity both count as a refusal, and a
+                    ' ReadRCCResult.遥调遥控不使能 and ReadRCCResult.遥控不使能 both count as a refusal, and a
                     ' CRC error is dropped without a message.
                     Select Case kk
-                        Case HandShake_HandShakeWrongCRC '错误的CRC
+                        Case ReadRCCResult.通讯失败 '错误的CRC
                             RemoteContorlFlag = 1 '0是没动作，1是完成，-1是等待执行
                             ComCmd.RemoteControl = 0
                             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
-                        Case HandShake_CorrectCRC, HandShake_Anonymity
+                        Case ReadRCCResult.遥调遥控不使能, ReadRCCResult.遥控不使能
                             RemoteContorlFlag = 1 '0是没动作，1是完成，-1是等待执行
                             ComCmd.RemoteControl = 0
                             MsgBox(Info(info_Text.操作失败下位机不允许远程控制), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -566,13 +566,13 @@ Module WorkMain_600R
                     Dim kk As Integer
                     kk = ReadModuleRCC()
                     Select Case kk
-                        Case HandShake_HandShakeWrongCRC '错误的CRC
+                        Case ReadRCCResult.通讯失败 '错误的CRC
                             ComCmd.WriteLangString = False
                             MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             SetProgressBarValue(-1)
                             Exit Sub
-                        Case HandShake_CorrectCRC, HandShake_NoRemoteConfig    '未进入远程设置允许
+                        Case ReadRCCResult.遥调遥控不使能, ReadRCCResult.遥调不使能    '未进入远程设置允许
                             ComCmd.WriteLangString = False
                             MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information, Info(info_Text.提示))
                             SetProgressBarValue(-1)
@@ -715,12 +715,12 @@ Module WorkMain_600R
                     Dim kk As Integer
                     kk = ReadModuleRCC()
                     Select Case kk
-                        Case HandShake_HandShakeWrongCRC '错误的CRC
+                        Case ReadRCCResult.通讯失败 '错误的CRC
                             ComCmd.ClrMoreEventLog = False
                             MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                             Exit Sub
-                        Case HandShake_CorrectCRC, HandShake_NoRemoteConfig    '未进入远程设置允许
+                        Case ReadRCCResult.遥调遥控不使能, ReadRCCResult.遥调不使能    '未进入远程设置允许
                             ComCmd.ClrMoreEventLog = False
                             MsgBox(Info(info_Text.写入失败下位机不允许远程配置), MsgBoxStyle.Information, Info(info_Text.提示))
                             Exit Sub
@@ -732,7 +732,7 @@ Module WorkMain_600R
                                 ComCmd.ClrMoreEventLog = False
                                 MsgBox(Info(info_Text.清除历史记录失败), MsgBoxStyle.Information, Info(info_Text.提示))
                                 Exit Sub
-                            Case HandShake_PasswordeWrong
+                            Case ReadPWResult.密码错误
                                 ComCmd.ClrMoreEventLog = False
                                 ProgressBar.Visible = False
                                 MsgBox(Info(info_Text.密码错误), MsgBoxStyle.Information, Info(info_Text.提示))
