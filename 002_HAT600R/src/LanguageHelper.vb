@@ -17,7 +17,7 @@ Public Class LanguageHelper
         Try
             Thread.CurrentThread.CurrentUICulture = System.Globalization.CultureInfo.GetCultureInfo(languageName)
             Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.GetCultureInfo(languageName)
-            Dim resources As New System.ComponentModel.ComponentResourceManager(frm.[GetType]())
+            Dim resources As New System.ComponentModel.ComponentResourceManager(frm.GetType())
             ' "$this" is the resource key that the Windows Forms designer uses for the form
             ' itself.
             resources.ApplyResources(frm, "$this")
@@ -35,7 +35,7 @@ Public Class LanguageHelper
             ApplyResouce(c, res)
             ' ToolStrip items are not part of Controls, so menus and toolbars need a separate walk
             ' over Items.
-            If (c.[GetType]() Is GetType(ToolStrip)) Or c.[GetType]().IsSubclassOf(GetType(ToolStrip)) Then
+            If (c.GetType() Is GetType(ToolStrip)) Or c.GetType().IsSubclassOf(GetType(ToolStrip)) Then
                 ApplyResouce(DirectCast(c, ToolStrip), res)
             End If
         Next
@@ -51,7 +51,7 @@ Public Class LanguageHelper
         resources.ApplyResources(item, item.Name)
         ' Recurses into drop-down items, so nested submenus of any depth get their text reapplied
         ' too.
-        If item.[GetType]().IsSubclassOf(GetType(ToolStripDropDownItem)) Then
+        If item.GetType().IsSubclassOf(GetType(ToolStripDropDownItem)) Then
             Dim parent As ToolStripDropDownItem = DirectCast(item, ToolStripDropDownItem)
             If parent.DropDownItems.Count > 0 Then
                 For Each o As ToolStripItem In parent.DropDownItems
@@ -59,8 +59,5 @@ Public Class LanguageHelper
                 Next
             End If
         End If
-    End Sub
-
-    Public Sub New()
     End Sub
 End Class
